@@ -1,0 +1,57 @@
+Partial Class Card
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label28 As Label
+    Friend WithEvents ComboBox5 As ComboBox
+    Friend WithEvents Button7 As Button
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Label30 As Label
+    Friend WithEvents TxtTani As TextBox
+    Friend WithEvents ComboBox6 As ComboBox
+    Friend WithEvents Button8 As Button
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents 枠の挿入下ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents 枠の削除ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Column17 As DataGridViewTextBoxColumn
+    Friend WithEvents Column20 As DataGridViewTextBoxColumn
+    Friend WithEvents Column18 As DataGridViewTextBoxColumn
+    Friend WithEvents Column21 As DataGridViewTextBoxColumn
+    Friend WithEvents Column19 As DataGridViewTextBoxColumn
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents BanTxt As TextBox
+    Friend WithEvents TabPage7 As TabPage
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents この枠に全員同じ値を書き込むToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents TabPage8 As TabPage
+    Friend WithEvents FlowLayoutPanel6 As FlowLayoutPanel
+    Friend WithEvents Column11 As DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents Column26 As DataGridViewTextBoxColumn
+    Friend WithEvents Column27 As DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolBarCode As ToolStripDropDownButton
+    Friend WithEvents 学級役員ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 部活動ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 中学校ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 担任所見ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolBarPrint As ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents ToolBarFind As ToolStripDropDownButton
+    Friend WithEvents 評定を有するものToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 単位数の過不足ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 評定平均値ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Button4 As Button
+End Class

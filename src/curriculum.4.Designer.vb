@@ -1,0 +1,4 @@
+Partial Class curriculum
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class kHyoutei2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents PrintDocument1 As Printing.PrintDocument
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents コピーToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 切り取りToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 貼り付けToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolBarPrint As ToolStripButton
+    Friend WithEvents ToolStripComboBox1 As ToolStripComboBox
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents CmbSUM As ToolStripComboBox
+    Friend WithEvents ToolBarAllBunpu As ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Friend WithEvents FlowLayoutPanel4 As FlowLayoutPanel
+    Friend WithEvents fComb As ComboBox
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Panel1 As FlowLayoutPanel
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Panel4 As FlowLayoutPanel
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents CkAve As CheckBox
+    Friend WithEvents CkKaokusu As CheckBox
+    Friend WithEvents CkChikoku As CheckBox
+    Friend WithEvents CkKetsuji As CheckBox
+    Friend WithEvents CkHyouka As CheckBox
+    Friend WithEvents fGrid As DataGridView
+    Friend WithEvents CkTani As CheckBox
+    Friend WithEvents ToolBarCopy As ToolStripButton
+    Friend WithEvents CmbData As ComboBox
+    Friend WithEvents kGrid As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents Notxt As TextBox
+    Friend WithEvents ToolRank As ToolStripComboBox
+    Friend WithEvents TabPage6 As TabPage
+    Friend WithEvents TableLayoutPanel8 As TableLayoutPanel
+    Friend WithEvents PrintDocument4 As Printing.PrintDocument
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents ComboBox3 As ComboBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+End Class

@@ -1,0 +1,55 @@
+Partial Class kousatest
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Grid0 As DataGridView
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents FlowLayoutPanel2 As FlowLayoutPanel
+    Friend WithEvents ToolStrip1 As ToolStrip
+    Friend WithEvents ToolBarReplace As ToolStripButton
+    Friend WithEvents ToolBarPrint As ToolStripButton
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents FlowLayoutPanel4 As FlowLayoutPanel
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Label10 As Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents kousaList As ToolStripComboBox
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Friend WithEvents sGrid As DataGridView
+    Friend WithEvents FlowLayoutPanel5 As FlowLayoutPanel
+    Friend WithEvents DOWN As Button
+    Friend WithEvents UP As Button
+    Friend WithEvents CkPhoto As CheckBox
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents CheckBox8 As CheckBox
+    Friend WithEvents CheckBox7 As CheckBox
+    Friend WithEvents CheckBox6 As CheckBox
+    Friend WithEvents CheckBox5 As CheckBox
+    Friend WithEvents CheckBox4 As CheckBox
+    Friend WithEvents CheckBox3 As CheckBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents TableLayoutPanel4 As TableLayoutPanel
+    Friend WithEvents fGrid As DataGridView
+    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents CmbFind As ComboBox
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ToolBarAllBunpu As ToolStripButton
+    Friend WithEvents ToolBarBunpu As ToolStripButton
+    Friend WithEvents ToolBarJun As ToolStripDropDownButton
+    Friend WithEvents 合計ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 平均ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 偏差値ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BanTxt As TextBox
+End Class
