@@ -467,7 +467,7 @@ Partial Public Class Card
         Grid5.Columns(3).DefaultCellStyle.WrapMode = DataGridViewTriState.True
 
     End Sub
-    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Dim D As Integer
         Dim DrvName, temp As String
         If e.ColumnIndex = 10 Then
@@ -482,7 +482,7 @@ Partial Public Class Card
             End If
         End If
     End Sub
-    Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         If LoadOK Then
             SaveCol = e.ColumnIndex : SaveRow = e.RowIndex
             HSave()
@@ -490,10 +490,10 @@ Partial Public Class Card
             LoadOK = True : DataDisp()
         End If
     End Sub
-    Private Sub TextBox14_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub TextBox14_GotFocus(sender As Object, e As System.EventArgs) Handles TextBox14.GotFocus
         TextIndex = 14 : SaveText = TextBox14.Text : TextBox14.BackColor = Color.Yellow
     End Sub
-    Private Sub TextBox14_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub TextBox14_LostFocus(sender As Object, e As System.EventArgs) Handles TextBox14.LostFocus
         TextBox14.BackColor = Color.White
         ' The text is saved only when it differs from the value captured on focus.
         If SaveText <> TextBox14.Text Then
@@ -510,7 +510,7 @@ Partial Public Class Card
             ' Box 1 maps to "a" and box 26 to "z", which matches the AtoZ lookup in DataDisp.
             If CkTokki(i).Checked Then temp = temp + Chr(i + 96)
         Next
-        FileGet(2, f2, Rec) : ChousaData.TokkiData = temp
+        FileGet(2, f2, Rec) : ChousaData = f2 : ChousaData.TokkiData = temp
         FilePut(2, ChousaData, Rec)
         If InStr(temp, "t") > 0 Then
             Label27.Text = "退学・転学"
@@ -521,7 +521,7 @@ Partial Public Class Card
         If InStr(temp, "u") > 0 Then Tempstr = "転入学"
         ' "s" takes precedence over "u", and with neither flag Into is "入学".
         If InStr(temp, "s") > 0 Then Tempstr = "編入学"
-        FileGet(1, f1, Rec)
+        FileGet(1, f1, Rec) : SeitoData = f1
         TextBox15.Text = Tempstr
         SeitoData.Into = Tempstr
         FilePut(1, SeitoData, Rec)

@@ -60,13 +60,13 @@ Partial Public Class Card
     ''' Each text field stores its contents on gaining focus. On losing focus it is saved only if
     ''' the text changed, under the TextIndex set here.
     ''' </summary>
-    Private Sub TextBox6_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox6_GotFocus(sender As Object, e As EventArgs) Handles TextBox6.GotFocus
         TextIndex = 41
         SaveText = TextBox6.Text
         TextBox6.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextBox6_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox6_LostFocus(sender As Object, e As EventArgs) Handles TextBox6.LostFocus
         TextBox6.BackColor = Color.White
         If SaveText <> TextBox6.Text Then
             SaveText = TextBox6.Text
@@ -74,13 +74,13 @@ Partial Public Class Card
         End If
     End Sub
 
-    Private Sub TextBox7_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox7_GotFocus(sender As Object, e As EventArgs) Handles TextBox7.GotFocus
         TextIndex = 42
         SaveText = TextBox7.Text
         TextBox7.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextBox7_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox7_LostFocus(sender As Object, e As EventArgs) Handles TextBox7.LostFocus
         TextBox7.BackColor = Color.White
         If SaveText <> TextBox7.Text Then
             SaveText = TextBox7.Text
@@ -96,7 +96,7 @@ Partial Public Class Card
 
 
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         FileExt = "chk"
         fileIO.TextBox1.Text = ""
         fileIO.TextBox1.ReadOnly = True
@@ -115,7 +115,7 @@ Partial Public Class Card
 
 #Region "MemoItem"
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Call ABCDE()
     End Sub
 
@@ -124,13 +124,14 @@ Partial Public Class Card
 #End Region
 
 
-    Private Sub ヵ年皆勤生徒ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ヵ年皆勤生徒ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ヵ年皆勤生徒ToolStripMenuItem.Click
         Call Find(4, "３ヵ年皆勤生徒")
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
         '規定値使用のCheck
         If DispOK = False Then Exit Sub
+        FileGet(1, f1, Rec) : SeitoData = f1
         Select Case CheckBox2.Checked
             Case True
                 ' 0 means the default address is used, and 999 means it is not.
@@ -141,26 +142,26 @@ Partial Public Class Card
         FilePut(1, SeitoData, Rec)
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         youroku.Show()
         youroku.DataGridView1.Rows.Clear()
         ' Only the last two digits of Ban are shown. For example, 1205 gives "05".
         youroku.DataGridView1.Rows.Add(Classname(SelectClass) & Strings.Right(CStr(Ban), 2), Namae(Rec), "1")
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         ' Class numbers are 1-based here. No selection (-1) gives 0.
         SelectClass = ComboBox3.SelectedIndex + 1
         Call DataDisp()
     End Sub
 
-    Private Sub TextBox8_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox8_GotFocus(sender As Object, e As EventArgs) Handles TextBox8.GotFocus
         TextIndex = 45
         SaveText = TextBox8.Text
         TextBox8.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextBox8_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox8_LostFocus(sender As Object, e As EventArgs) Handles TextBox8.LostFocus
         TextBox8.BackColor = Color.White
         If SaveText <> TextBox8.Text Then
             SaveText = TextBox8.Text
@@ -173,11 +174,11 @@ Partial Public Class Card
 #End Region
 
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click, 担任所見ToolStripMenuItem.Click
         Comment.Show()
     End Sub
 
-    Private Sub hGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub hGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles hGrid.CellValueChanged
         ' DispOK is False while the form fills its controls, so programmatic changes are not
         ' written back.
         If DispOK = False Then Exit Sub
@@ -218,13 +219,13 @@ Partial Public Class Card
     End Sub
 
 
-    Private Sub TextBikou_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextBikou_GotFocus(sender As Object, e As EventArgs) Handles TextBikou.GotFocus
         TextIndex = 51
         SaveText = TextBikou.Text
         TextBikou.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextBikou_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextBikou_LostFocus(sender As Object, e As EventArgs) Handles TextBikou.LostFocus
         TextBikou.BackColor = Color.White
         If SaveText <> TextBikou.Text Then
             SaveText = TextBikou.Text
@@ -232,13 +233,13 @@ Partial Public Class Card
         End If
     End Sub
 
-    Private Sub TextCOM_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextCOM_GotFocus(sender As Object, e As EventArgs) Handles TextCOM.GotFocus
         TextIndex = 52
         SaveText = TextCOM.Text
         TextCOM.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextCOM_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextCOM_LostFocus(sender As Object, e As EventArgs) Handles TextCOM.LostFocus
         TextCOM.BackColor = Color.White
         If SaveText <> TextCOM.Text Then
             SaveText = TextCOM.Text
@@ -246,7 +247,7 @@ Partial Public Class Card
         End If
     End Sub
 
-    Private Sub Button10_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button10_Click_1(sender As Object, e As EventArgs) Handles Button10.Click
         If MessageBox.Show("検査日「" & Textkensabi.Text & "」を全員に書き込みます", "身体状況・検査日の登録", MessageBoxButtons.YesNo) = DialogResult.Yes Then
             For k = 1 To MaxNinzu
                 ' Only student numbers with CK(k) > 0 are updated.
@@ -263,13 +264,13 @@ Partial Public Class Card
         hGrid(1, 0).Value = Textkensabi.Text
     End Sub
 
-    Private Sub TextToku_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextToku_GotFocus(sender As Object, e As EventArgs) Handles TextToku.GotFocus
         TextIndex = 53
         SaveText = TextToku.Text
         TextToku.BackColor = Color.Yellow
     End Sub
 
-    Private Sub TextToku_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TextToku_LostFocus(sender As Object, e As EventArgs) Handles TextToku.LostFocus
         TextToku.BackColor = Color.White
         If SaveText <> TextToku.Text Then
             SaveText = TextToku.Text
@@ -278,15 +279,15 @@ Partial Public Class Card
     End Sub
 
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         Button4.Visible = TabControl1.SelectedIndex = 4 Or TabControl1.SelectedIndex = 7
     End Sub
 
-    Private Sub ToolStripTextBox1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ToolStripTextBox1_GotFocus(sender As Object, e As EventArgs) Handles ToolStripTextBox1.GotFocus
         ToolStripTextBox1.BackColor = Color.Yellow
     End Sub
 
-    Private Sub ToolStripTextBox1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ToolStripTextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles ToolStripTextBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             If MessageBox.Show(ToolStripLabel1.Text & "を「" & ToolStripTextBox1.Text & "」に変更します", "住所規定値の変更", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 SchoolKobe = ToolStripTextBox1.Text
@@ -303,7 +304,7 @@ Partial Public Class Card
         End If
     End Sub
 
-    Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_CurrentCellChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellChanged
         '選択されたセルの色を変える
         If DataGridView1.CurrentCell Is Nothing Then Return
         ' The previously selected cell is repainted before its position is replaced by the new
@@ -318,7 +319,7 @@ Partial Public Class Card
 
 #End Region
 
-    Private Sub Button11_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button11_Click_1(sender As Object, e As EventArgs) Handles Button11.Click
         If TextBox1.Text = "" Then
             MessageBox.Show("書き込むデータがありません", "活動内容の書き込み")
             Exit Sub
@@ -327,7 +328,7 @@ Partial Public Class Card
         Call SogoWrite(1)
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         If TextBox2.Text = "" Then
             MessageBox.Show("書き込むデータがありません", "共通評価の書き込み")
             Exit Sub
@@ -336,20 +337,20 @@ Partial Public Class Card
         Call SogoWrite(2)
     End Sub
 
-    Private Sub Button14_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button14_Click_1(sender As Object, e As EventArgs) Handles Button14.Click
         If MessageBox.Show("[" & ToolStripButton1.Text & "]生徒の「総合的な学習の時間」のコード登録された「評価」を書き込みます", "総合評価の書き込み", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
         Call CkFileOpen(SeitoDrv & ToolStripButton1.Text)
         Call SogoWrite(3)
     End Sub
 
-    Private Sub Button13_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button13_Click_1(sender As Object, e As EventArgs) Handles Button13.Click
         If MessageBox.Show("[" & ToolStripButton1.Text & "]生徒の「総合的な学習の時間」の自由記述した「活動内容」「評価」を削除します", "総合の内容・評価の削除", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
         Call CkFileOpen(SeitoDrv & ToolStripButton1.Text)
         Call SogoWrite(4)
     End Sub
 
 #Region "Grid5"
-    Private Sub Grid5_CellValueChanged1(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grid5_CellValueChanged1(sender As Object, e As DataGridViewCellEventArgs) Handles Grid5.CellValueChanged
         ' Grid5Save needs these positions set before it is called.
         SaveCol = e.ColumnIndex
         SaveRow = e.RowIndex
@@ -358,25 +359,25 @@ Partial Public Class Card
 
 #End Region
 
-    Private Sub 総合的な学習ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 総合的な学習ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 総合的な学習ToolStripMenuItem.Click
         Call CodeShow(3)
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Call CodeShow(3)
     End Sub
 
-    Private Sub TabControl2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl2.SelectedIndexChanged
 
     End Sub
 
-    Private Sub 単位数0の科目を有するものToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 単位数0の科目を有するものToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 単位数0の科目を有するものToolStripMenuItem.Click
         Call Find(5, "単位数0の科目を有する者")
     End Sub
 
 
 #Region "データー修正"
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         ' Any answer other than No goes on to clear the data for every student number up to
         ' MaxNinzu.
         If MessageBox.Show("第" & Gakunen & "学年の評定および単位数のデータを全て削除します。", "データ削除", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2) = DialogResult.No Then Exit Sub

@@ -935,7 +935,6 @@ Public Class Center
                     FilePut(3, SeisekiData, i)
                 End If
             Next
-            FileClose(3)
         End If
     End Sub
 

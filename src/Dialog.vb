@@ -263,6 +263,9 @@ Public Class Dialog
         IniFileWrite("特別活動", "役員任期", HrIndex, iniFile)
 
         '学年'
+        GakuStr(1) = txtGaku1.Text
+        GakuStr(2) = txtGaku2.Text
+        GakuStr(3) = txtGaku3.Text
         IniFileWrite("norrerex", "学年１", GakuStr(1), iniFile)
         IniFileWrite("norrerex", "学年２", GakuStr(2), iniFile)
         IniFileWrite("norrerex", "学年３", GakuStr(3), iniFile)

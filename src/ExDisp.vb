@@ -456,6 +456,11 @@ Public Class ExDisp
         UnvShow(uGrid.Item(1, r).Value)
     End Sub
 
+    Private Sub UnvShow(ByVal code As String)                  '大学情報 (Univer) を開く
+        Univer.TextBox1.Text = Strings.Left(code, 4)
+        Univer.Show()
+    End Sub
+
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles uGrid.KeyDown
         ' Delete behaves as cut on the selected cells.
         If e.KeyCode = Keys.Delete Then

@@ -168,7 +168,7 @@ Public Class Khyoutei
             If T > 0 And T <= 400 Then RecGray0 = J : Exit For
         Next J
         ' Clears the conversion table so a column dropped from the list keeps no old values.
-        ReDim TrsH(100, RankMax)
+        ReDim TrsH(100, RankMax + 1)
         For J = 1 To RecGray0
             T = seisekiGet(TC, J, I)
             ' Codes outside 0..400 are shown as subject 0.

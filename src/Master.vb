@@ -911,7 +911,7 @@ Partial Public Class Master
             Case 7  '総合的な学習の時間の評価
                 For ix = 1 To 3
                     DataGridView1.Columns.Add(CStr(ix + 2), GakuStr(ix))
-                    DataGridView1.Columns(ix).ReadOnly = FixClass = 0 And IkAccess = False
+                    DataGridView1.Columns(ix + 2).ReadOnly = FixClass = 0 And IkAccess = False
                 Next
 
             Case 8  '各教科評定平均値

@@ -28,7 +28,7 @@ Public Class Password
 
     Private LoadOK As Boolean '
     Private SaveOK As Boolean
-    Dim PassTrs2(200) As String
+    Shared PassTrs2(200) As String
     Private filename As String = IKDrv & "password"
     Private p As ValueType = pass
     Private filename2 As String = IKDrv & "passkyouka"
@@ -205,7 +205,7 @@ Oki:
         End Select
         Exit Sub
     End Sub
-    Private Function PassMake(temp As String, ByVal r As Integer) As String
+    Friend Shared Function PassMake(temp As String, ByVal r As Integer) As String
         'パス名チャンスコード
         Dim temp2 As String = ""
         If temp = "" Then Return temp2 '全てスペースなら、スペースのままにする。
@@ -224,7 +224,7 @@ Oki:
         temp2 = Trim(asc1 + FileName)
         Return temp2
     End Function
-    Private Function PassOrg(temp As String, ByVal r As Integer) As String
+    Friend Shared Function PassOrg(temp As String, ByVal r As Integer) As String
         Dim temp2 As String = ""
         If temp = "" Then Return temp2 '全てスペースなら、スペースのままにする。
 
@@ -242,7 +242,7 @@ Oki:
         temp2 = StrConv(TextUp(Trim(asc1 + FileName)), VbStrConv.Lowercase)
         Return temp2
     End Function
-    Private Sub PassData()
+    Friend Shared Sub PassData()
 
         PassTrs2(1) = "391591128625144417"
         PassTrs2(2) = "918927394735166166"
@@ -474,6 +474,7 @@ Oki:
     End Sub
 
     Private Sub Grid1_CurrentCellChanged(sender As Object, e As EventArgs) Handles Grid1.CurrentCellChanged
+        If Grid1.CurrentCell Is Nothing Then Exit Sub '行の削除中は現在のセルがない
         SaveCol = Grid1.CurrentCell.ColumnIndex : SaveRow = Grid1.CurrentCell.RowIndex
         Label1.Text = Grid1.Columns(SaveCol).HeaderText : TextBox1.Text = Grid1(SaveCol, SaveRow).Value
         ComboBox1.Visible = SaveCol = 5

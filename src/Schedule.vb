@@ -345,13 +345,14 @@ Public Class Schedule
                 Dim Line As String = scContents(i)
                 ' The first 8 characters are the date key, character 9 separates, and the rest is
                 ' the note text searched here.
-                w = Microsoft.VisualBasic.Right(Line, Microsoft.VisualBasic.Len(Line) - 9)
+                w = Mid(Line, 10)
                 If InStr(w, TextBox1.Text) > 0 Then
-                    Dim Day As Integer = Microsoft.VisualBasic.Weekday(trsymd(Line))
-                    DataGridView3.Rows.Add(Microsoft.VisualBasic.Left(Line, 8), "", Microsoft.VisualBasic.Left(Line, 4), Mid(Line, 5, 2) & "/" & Mid(Line, 7, 2), Microsoft.VisualBasic.Left(youbi(Day), 1), w)
+                    ' A month note ("yyyymm**") has no weekday: Day 0, no weekday text and no colour.
+                    Dim Day As Integer = If(IsDate(trsymd(Line)), Microsoft.VisualBasic.Weekday(trsymd(Line)), 0)
+                    DataGridView3.Rows.Add(Microsoft.VisualBasic.Left(Line, 8), "", Microsoft.VisualBasic.Left(Line, 4), Mid(Line, 5, 2) & "/" & Mid(Line, 7, 2), If(Day > 0, Microsoft.VisualBasic.Left(youbi(Day), 1), ""), w)
                     ' Rows are still in file order here, so n is the index of the row just added.
                     ' The row style moves with the row when sorted.
-                    DataGridView3.Rows(n).DefaultCellStyle.BackColor = Color.FromArgb(bColor(Day))
+                    If Day > 0 Then DataGridView3.Rows(n).DefaultCellStyle.BackColor = Color.FromArgb(bColor(Day))
                     n += 1
                 End If
             Next

@@ -114,6 +114,7 @@ Public Class SenmonMake
         Dim kenCode As Integer
         Dim cnt As Integer = 0
         If DispOK Then
+            DispOK = False
             ' Each subcategory owns a block of 100 records. For example, index 2 with 50 rows
             ' shows records 201 to 250. Index 8 at 100 rows reaches record 900, within the 1000
             ' written by SenmonInit.

@@ -184,10 +184,10 @@ Public Class TrsGtoK
                             SeisekiData.TwoTeiki(i + 2) = Ten
                     End Select
                 Next i
-                FilePut(1, f1, sNum)
-                FilePut(2, f2, sNum)
-                FilePut(3, f3, sNum)
-                FilePut(14, f14, sNum)       'データの書込み
+                FilePut(1, SeitoData, sNum)
+                FilePut(2, ChousaData, sNum)
+                FilePut(3, SeisekiData, sNum)
+                FilePut(14, dd4, sNum)       'データの書込み
             End If
         Next sNum
 

@@ -232,9 +232,8 @@ Public Class Univer
                         For i = 0 To 29
                             UgkCode = PerSonEx.ExCode(i)
                             ' Index 0 means every type. Otherwise character 11 of the slot code
-                            ' must equal the list index, and the first slot that does not match
-                            ' ends the scan of that student.
-                            If ComboBox1.SelectedIndex > 0 And ComboBox1.SelectedIndex <> ikInt(Mid(UgkCode, 11, 1)) Then Exit For
+                            ' must equal the list index; a slot that does not match is skipped.
+                            If ComboBox1.SelectedIndex > 0 And ComboBox1.SelectedIndex <> ikInt(Mid(UgkCode, 11, 1)) Then Continue For
                             ss = Strings.Left(UgkCode, 4)
                             ' Each of the 30 slots starts with the four-character university code.
                             If ss = TextBox1.Text Then

@@ -291,7 +291,7 @@ Public Class allBunpu
                             End If
 
                         Case Is <= 20
-                            Grid1.Columns.Add(Str(r + 6), Right("  " & Str(r - 1), 2))
+                            Grid1.Columns.Add(Str(r + 6), Strings.Right("  " & Str(r - 1), 2))
 
                     End Select
 

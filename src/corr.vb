@@ -18,7 +18,7 @@ Public Class corr
         f = "在籍.chk"
         FileExt = "chk"
         Button5.Text = f
-        CkFileOpen(SeisekiDrv & f & "." & FileExt)
+        CkFileOpen(SeisekiDrv & f)
 
         xKamokuC = 1
         yKamokuC = 1

@@ -236,7 +236,6 @@ Partial Class curriculum
     Private SaveRow As Integer
     Private SaveData As Integer
     Private SaveStr As String
-    Public f17 As System.ValueType
     Private Cancel As Boolean
     Private CLninOK As Boolean
     Private fixNinzu As Integer

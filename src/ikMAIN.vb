@@ -304,11 +304,11 @@ Public Class ikMAIN
                             ' Slots from 19 up hold 小テスト and the term entries set in TestOpen, so
                             ' the exam tool restarts at slot 1 when TestC points there.
                             If TestC >= 20 Then TestC = 1
-                            monotest.ShowDialog()
+                            kousatest.ShowDialog()
                         Case 22
                             ' Slot 19 is "小テスト" in TestOpen.
                             TestC = 19
-                            minitest.ShowDialog()
+                            kousatest.ShowDialog()
                         Case 23
                             marktest.Show()
                         Case 24
@@ -1344,7 +1344,7 @@ Public Class ikMAIN
         Dim filePath As String = SeitoDrv & "受験結果.txt"
         Dim Ftr = FreeFile()
         FileOpen(Ftr, filePath, OpenMode.Output)
-        Write(Ftr, "生徒番号", "氏名", Title(1), Title(2), Title(3), Title(4), Title(5), Title(6), Title(7), Title(8), Title(9), Title(10), Title(11), Title(12), vbCrLf)
+        WriteLine(Ftr, "生徒番号", "氏名", Title(1), Title(2), Title(3), Title(4), Title(5), Title(6), Title(7), Title(8), Title(9), Title(10), Title(11), Title(12))
         For kumi = 1 To ClassMax
             For i = 1 To 100
                 Application.DoEvents()
@@ -1386,7 +1386,7 @@ Public Class ikMAIN
                                 Title(11) = keitaiStr(UgkCode)
                                 Title(12) = kekkaStr(UgkCode)
                         End Select
-                        Write(Ftr, CStr(cou), Namae(rec), Title(1), Title(2), Title(3), Title(4), Title(5), Title(6), Title(7), Title(8), Title(9), Title(10), Title(11), Title(12), vbCrLf)
+                        WriteLine(Ftr, CStr(cou), Namae(rec), Title(1), Title(2), Title(3), Title(4), Title(5), Title(6), Title(7), Title(8), Title(9), Title(10), Title(11), Title(12))
 
                     End If
                 Next

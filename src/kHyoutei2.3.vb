@@ -405,7 +405,7 @@ ng_0:
                                 If Rank100 > 0 Then
                                     ' Scales to 100 points, e.g. RankMax 10 and grade 7 give
                                     ' 70.
-                                    Tempstr = Right("   " & Str(P * (100 / RankMax)), 3)
+                                    Tempstr = Strings.Right("   " & Str(P * (100 / RankMax)), 3)
                                 Else
                                     ' The first matching case wins, so failing grades get
                                     ' circled digits before the width rules apply; 1 to 9 are

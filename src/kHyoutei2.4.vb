@@ -368,7 +368,7 @@ Partial Public Class kHyoutei2
         End If
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
         If ComboBox5.SelectedIndex < 0 Then
 
@@ -397,25 +397,25 @@ Partial Public Class kHyoutei2
 
     End Sub
 
-    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
         ' Entered margins are multiplied by 4; PageSettings margins are in hundredths of an inch,
         ' so 10 becomes 40, i.e. 0.4 inch.
         Leftmerge = (ikInt(TextBox5.Text)) * 4
     End Sub
 
-    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
         RightMerge = (ikInt(TextBox6.Text)) * 4
     End Sub
 
-    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
         UpMerge = (ikInt(TextBox7.Text)) * 4
     End Sub
 
-    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox8.TextChanged
         BtmMerge = (ikInt(TextBox8.Text)) * 4
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i, clm, kt, kb As Integer
 
         K_su = ListBox1.Items.Count
@@ -468,7 +468,7 @@ Partial Public Class kHyoutei2
 
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBarChage.Click
         TableLayoutPanel3.Visible = True
         TableLayoutPanel1.Visible = False
         ListBox1.Items.Clear()
@@ -478,7 +478,7 @@ Partial Public Class kHyoutei2
         ReDim DCK(3, 81)
     End Sub
 
-    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
         WakuKyouka()
         Me.Text = GakuStr(Gakunen) & "(" & ComboBox4.Text & ")"
     End Sub
@@ -507,7 +507,7 @@ Partial Public Class kHyoutei2
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
         ListBox3.Items.Clear()
@@ -544,7 +544,7 @@ Partial Public Class kHyoutei2
         Border2 = Int(k / 3) + 1
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         If MessageBox.Show(ComboBox2.Text & "を行います", "データの書き込み", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
 

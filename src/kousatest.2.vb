@@ -101,7 +101,7 @@ Partial Public Class kousatest
         ComboBox7.Enabled = (FixClass = 0)
         LoadOK = True
         BanTxt2.Text = minNo Mod 100
-        Norrerex.Text = 1
+        Jtxt1.Text = 1
         Jtxt2.Text = Flag
         CmbGR.SelectedIndex = 2
 

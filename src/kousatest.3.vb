@@ -658,7 +658,7 @@ Partial Public Class kousatest
                     Case 0
                         i = JuniGet(TestC, r, 0)
                         ' The range includes both ends; CInt throws if either box is not a number.
-                        If i >= CInt(Norrerex.Text) And i <= CInt(Jtxt2.Text) Then
+                        If i >= CInt(Jtxt1.Text) And i <= CInt(Jtxt2.Text) Then
                             pData(r)
                             pDisp(r, fGrid)
                         End If

@@ -164,7 +164,7 @@ Partial Public Class marktest
 
     End Sub
 
-    Private Sub ToolBarSave_Click(sender As Object, e As EventArgs)
+    Private Sub ToolBarSave_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
 
         'ファイル設定
         FileExt = "crd"

@@ -2,6 +2,7 @@ Public Class scColor
 
     Private iniColor As String = IKDrv & "Schedule.ini"
     Dim orgColor() As System.Drawing.Color = {Color.GreenYellow, Color.Pink, Color.Cyan}
+    Dim bColor() As Integer = {IniFileRead("カレンダー", "土曜日", orgColor(0).ToArgb, iniColor), IniFileRead("カレンダー", "日曜日", orgColor(1).ToArgb, iniColor), IniFileRead("カレンダー", "祝日", orgColor(2).ToArgb, iniColor)}
     Private Sub scColor_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub

@@ -148,8 +148,8 @@ Public Class tenkibo
                 ' After this increment, the k-th listed student sits in grid column k+1, so the
                 ' first student is in column 2 after the two label columns.
                 pLine = pLine + 1
-                Grid1.Columns(pLine + 1).HeaderText = Str(i) & vbCrLf & Left(Namae(rec), 3)
-                prGrid.Columns(pLine + 1).HeaderText = Str(i) & vbCrLf & Left(Namae(rec), 3)
+                Grid1.Columns(pLine + 1).HeaderText = Str(i) & vbCrLf & Strings.Left(Namae(rec), 3)
+                prGrid.Columns(pLine + 1).HeaderText = Str(i) & vbCrLf & Strings.Left(Namae(rec), 3)
                 For j = 1 To KM_SU
                     Choka = ChousaData.Hdat(j - 1)
                     Htani = ChousaData.Htani(j - 1)

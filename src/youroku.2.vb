@@ -38,7 +38,7 @@ Partial Public Class youroku
 
         '********************************************************************************************************
         m = Leftmerge - lm  '期間左位置　
-        y = UpMerge - lm
+        y = UpMerge - tm
 
         'ここから、学籍の記録
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)
@@ -154,7 +154,7 @@ Partial Public Class youroku
         e.Graphics.DrawLine(P(1), ms, Upper, ms, y + (54 * 4 * DanC))
         ms = m + (7.25 * 4 * DanC)
         Upper = y + (24.25 * 4 * DanC)
-        e.Graphics.DrawLine(P(1), ms, Upper, ms + (16.25 * 4 * DanC), Upper)
+        e.Graphics.DrawLine(P(1), ms, Upper, ms + (16.25F * 4 * DanC), Upper)
         ms = m + (23.5 * 4 * DanC)
         Upper = y + (18 * 4 * DanC)
         e.Graphics.DrawLine(P(1), ms, Upper, ms, Upper + (9 * 4 * DanC))
@@ -435,6 +435,18 @@ Partial Public Class youroku
         e.Graphics.DrawString("護", PrtFont, Brushes.Black, ms, Upper)
         Upper = y + (46 * 4 * DanC)
         e.Graphics.DrawString("者", PrtFont, Brushes.Black, ms, Upper)
+    End Sub
+
+    ''' <summary>
+    ''' The same page on A4: NO1_1's B4 layout drawn 700/880 the size, 700 units wide like the other
+    ''' A4 pages, with the page's top-left margin kept where it is.
+    ''' </summary>
+    Private Sub NO1_1A(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        Dim s As Single = 700 / 880
+        e.Graphics.TranslateTransform((Leftmerge - lm) * (1 - s), (UpMerge - tm) * (1 - s))
+        e.Graphics.ScaleTransform(s, s)
+        NO1_1(sender, e)
+        e.Graphics.ResetTransform()
     End Sub
 
 #End Region

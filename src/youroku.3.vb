@@ -21,7 +21,7 @@ Partial Public Class youroku
         PageCount = PageCount + 1
 
         Page2_TateSpace = (Leftmerge - lm)
-        Page2_KamokuY = (UpMerge - lm)
+        Page2_KamokuY = (UpMerge - tm)
 
         ' 項目とカウントのセルを描画 （6行すべて描画）
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 8, System.Drawing.FontStyle.Regular)
@@ -310,7 +310,7 @@ Partial Public Class youroku
         PageCount = PageCount + 1
 
         Page2_TateSpace = (Leftmerge - lm)
-        Page2_KamokuY = (UpMerge - lm)
+        Page2_KamokuY = (UpMerge - tm)
 
         'タイトル
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)

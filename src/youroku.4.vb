@@ -25,7 +25,7 @@ Partial Public Class youroku
         PageCount += 1
 
         xxx = Leftmerge - lm
-        yyy = UpMerge - lm
+        yyy = UpMerge - tm
 
         'フォント
         PrtFont = New Font("ＭＳ 明朝", 7.5, FontStyle.Regular)

@@ -26,10 +26,10 @@ Partial Public Class youroku
         ' 224 units wide.
         SpcY = 3.93
         PageCount = PageCount + 1
-        ' Leftmerge and UpMerge are reduced by lm; every later coordinate is an offset from Md and
-        ' Yk.
+        ' Leftmerge and UpMerge are reduced by lm and tm; every later coordinate is an offset from
+        ' Md and Yk.
         Md = Leftmerge - lm
-        Yk = UpMerge - lm
+        Yk = UpMerge - tm
         PrtFont = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
         e.Graphics.DrawRectangle(P(2), Md, Yk, 224 * SpcY, 12 * SpcY)
         e.Graphics.DrawLine(P(0), Md + SpcY * 25, Yk, Md + SpcY * 25, Yk + 12 * SpcY)

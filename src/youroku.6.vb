@@ -12,7 +12,7 @@ Partial Public Class youroku
         Dim 相対offset As Integer = 4
         PageCount += 1
         LeftX = Leftmerge - lm      '上下左右のマージン（mm単位）
-        TopY = UpMerge - lm
+        TopY = UpMerge - tm
         PrtFont = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
 
         Dim drawString As String    '以下、印刷処理

@@ -16,10 +16,10 @@ Partial Public Class youroku
         ' PageCount counts printed pages; duplex margins use its parity.
         PageCount += 1
 
-        ' lm is 0 for preview and HardMarginX for a real print. Subtracting it from both x and y
-        ' puts the whole layout at the stored margins in preview and on paper.
+        ' lm and tm are 0 for preview and the hard margins for a real print. Subtracting them puts
+        ' the whole layout at the stored margins in preview and on paper.
         x = Leftmerge - lm
-        y = UpMerge - lm
+        y = UpMerge - tm
 
         PrtFont = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
 

@@ -1,0 +1,3 @@
+Public Class logoff
+
+End Class
