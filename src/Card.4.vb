@@ -273,6 +273,8 @@ Partial Public Class Card
 
 #Region "ContextMenuStrip1 (DataGridView1)"
     Private Sub ContextMenuStrip1_Opened(sender As Object, e As EventArgs) Handles ContextMenuStrip1.Opened
+        ' A value being typed is saved first, so the menu works on the stored record.
+        DataGridView1.EndEdit()
         Dim c As DataGridViewCell = DataGridView1.CurrentCell
         Dim r As Integer = If(c Is Nothing, KM_SU, c.RowIndex)
         ToolStripMenuItem1.Enabled = r < KM_SU

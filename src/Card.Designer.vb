@@ -260,6 +260,8 @@ Partial Class Card
         CType(Me.Grid5, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.hGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ContextMenuStrip1.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
         Me.SuspendLayout()
         '
         'ToolStrip1
@@ -306,6 +308,7 @@ Partial Class Card
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripLabel1.Name = "ToolStripLabel1"
         Me.ToolStripLabel1.Text = "住所規定値"
+        Me.ToolStripTextBox1.AutoSize = False
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(160, 25)
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
@@ -486,7 +489,6 @@ Partial Class Card
         Me.GroupBox4.Controls.Add(Me.TextBox6)
         Me.GroupBox4.Controls.Add(Me.Label40)
         Me.GroupBox4.Controls.Add(Me.TextBox7)
-        Me.GroupBox4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(600, 50)
         Me.GroupBox4.Text = "通称名（特記事項 w）"
@@ -534,12 +536,19 @@ Partial Class Card
         Me.DataGridView1.Columns(2).ReadOnly = True
         Me.DataGridView1.Columns(2).Width = 170
         Me.DataGridView1.Columns(3).HeaderText = "1年評定"
+        Me.DataGridView1.Columns(3).Width = 60
         Me.DataGridView1.Columns(4).HeaderText = "単位"
+        Me.DataGridView1.Columns(4).Width = 40
         Me.DataGridView1.Columns(5).HeaderText = "2年評定"
+        Me.DataGridView1.Columns(5).Width = 60
         Me.DataGridView1.Columns(6).HeaderText = "単位"
+        Me.DataGridView1.Columns(6).Width = 40
         Me.DataGridView1.Columns(7).HeaderText = "3年評定"
+        Me.DataGridView1.Columns(7).Width = 60
         Me.DataGridView1.Columns(8).HeaderText = "単位"
+        Me.DataGridView1.Columns(8).Width = 40
         Me.DataGridView1.Columns(9).HeaderText = "計"
+        Me.DataGridView1.Columns(9).Width = 40
         Me.DataGridView1.Columns(9).ReadOnly = True
         Me.DataGridView1.Columns(10).HeaderText = "備考（ダブルクリックで登録）"
         Me.DataGridView1.Columns(10).ReadOnly = True
@@ -835,13 +844,13 @@ Partial Class Card
         Me.Label32.Text = "評価"
         Me.Label33.Name = "Label33"
         Me.Label33.Text = "共通内容"
-        Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextBox1.Multiline = True
+        Me.TextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextBox1.Name = "TextBox1"
         Me.Label34.Name = "Label34"
         Me.Label34.Text = "共通評価"
-        Me.TextBox2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextBox2.Multiline = True
+        Me.TextBox2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextBox2.Name = "TextBox2"
         Me.FlowLayoutPanel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label46, Me.Button11, Me.Button12, Me.Button14, Me.Button13})
         Me.FlowLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -895,10 +904,11 @@ Partial Class Card
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(400, 400)
         Me.GroupBox6.Text = "就職用　長所・推薦事由等"
-        Me.TextCOM.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextCOM.Multiline = True
         Me.TextCOM.Name = "TextCOM"
         Me.TextCOM.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TextCOM.Size = New System.Drawing.Size(390, 500)
+        Me.TextCOM.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox5.Controls.Add(Me.Label38)
         Me.GroupBox5.Controls.Add(Me.hGrid)
         Me.GroupBox5.Controls.Add(Me.Label45)
@@ -950,8 +960,8 @@ Partial Class Card
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(220, 340)
         Me.GroupBox7.Text = "特記事項"
-        Me.TextToku.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextToku.Multiline = True
+        Me.TextToku.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TextToku.Name = "TextToku"
         Me.Label35.AutoSize = True
         Me.Label35.Dock = System.Windows.Forms.DockStyle.Top
@@ -981,6 +991,10 @@ Partial Class Card
         CType(Me.Grid5, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.hGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.GroupBox6.ResumeLayout(False)
+        Me.GroupBox6.PerformLayout()
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

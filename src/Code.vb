@@ -41,10 +41,7 @@ Public Class Code
             Case 6
                 ' One phrase a line; line 1 is code 1.
                 ReDim a(100)
-                Dim s() As String = {}
-                If System.IO.File.Exists(IKDrv & TableFile(6)) Then
-                    s = Split(Strings.Replace(txtFileOpen(IKDrv & TableFile(6)), vbCr, ""), vbLf)
-                End If
+                Dim s() As String = Split(Strings.Replace(txtFileOpen(IKDrv & TableFile(6)), vbCr, ""), vbLf)
                 For i = 1 To Math.Min(100, s.Length) : a(i) = s(i - 1) : Next
             Case Else
                 a = KyoukaName

@@ -17,11 +17,13 @@ Public Class Hoken
         MasterOpen()
         For Each h As String In {"", "番号", "氏名", "検査日", "身長", "体重", "視力右", "視力左", "聴力右", "○", "聴力左", "○", "特記事項", "備考"}
             DataGridView1.Columns.Add(CStr(DataGridView1.Columns.Count), h)
+            DataGridView1.Columns(DataGridView1.Columns.Count - 1).Width = 70
         Next
         DataGridView1.Columns(0).Visible = False
         DataGridView1.Columns(1).ReadOnly = True
         DataGridView1.Columns(2).ReadOnly = True
         DataGridView1.Columns(1).Width = 40
+        DataGridView1.Columns(2).Width = 110
         DataGridView1.Columns(9).Width = 30
         DataGridView1.Columns(11).Width = 30
         DataGridView1.Columns(12).Width = 200

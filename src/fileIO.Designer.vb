@@ -36,7 +36,6 @@ Partial Class fileIO
         Me.ListBox1.Location = New System.Drawing.Point(12, 12)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Size = New System.Drawing.Size(280, 212)
-        Me.ListBox1.Sorted = True
         Me.ListBox1.TabIndex = 0
         '
         'Label1

@@ -12,15 +12,11 @@ Public Class fileIO
 
     Private Sub fileIO_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         IkFilename = ""
-        If System.IO.Directory.Exists(DataDrv) Then
-            For Each s As String In System.IO.Directory.GetFiles(DataDrv, "*." & FileExt)
-                ListBox1.Items.Add(System.IO.Path.GetFileNameWithoutExtension(s))
-            Next
-        End If
+        FileList(ListBox1, DataDrv, "*." & FileExt)
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
-        If ListBox1.SelectedIndex >= 0 Then TextBox1.Text = ListBox1.Text
+        If ListBox1.SelectedIndex >= 0 Then TextBox1.Text = System.IO.Path.GetFileNameWithoutExtension(ListBox1.Text)
     End Sub
 
     Private Sub ListBox1_DoubleClick(sender As Object, e As EventArgs) Handles ListBox1.DoubleClick

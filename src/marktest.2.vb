@@ -464,7 +464,7 @@ Partial Public Class marktest
             ComboBox8.Items.Add(i & "問")
         Next
 
-        ComboBox7.SelectedIndex = 1
+        ComboBox7.SelectedIndex = Math.Min(1, Exsu)
         ComboBox8.SelectedIndex = Exsu
 
         ' The header is saved before reloading, because CardGet rebuilds every grid from the new

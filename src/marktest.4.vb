@@ -13,10 +13,11 @@ Partial Public Class marktest
         FileClose(19)
         FileOpen(19, fn, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, 256)
 
+        ' Blank answers are spaces, as MarkSave writes them.
         MarkData = New mark
-        MarkData.ans = ""
-        MarkData.result = ""
-        MarkData.temp = ""
+        MarkData.ans = Space(100)
+        MarkData.result = Space(100)
+        MarkData.temp = Space(44)
         MarkData.markTen = -1
         MarkData.writeTen = -1
         MarkData.goukei = -1

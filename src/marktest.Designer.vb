@@ -384,8 +384,8 @@ Partial Class marktest
         Me.Grid0.AllowUserToAddRows = False
         Me.Grid0.AllowUserToDeleteRows = False
         Me.Grid0.AllowUserToResizeRows = False
-        Me.Grid0.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.Grid0.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.Grid0.ColumnHeadersHeight = 36
+        Me.Grid0.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.Grid0.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Grid0.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Grid0.Name = "Grid0"
@@ -473,8 +473,8 @@ Partial Class marktest
         Me.Grid1.AllowUserToAddRows = False
         Me.Grid1.AllowUserToDeleteRows = False
         Me.Grid1.AllowUserToResizeRows = False
-        Me.Grid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.Grid1.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.Grid1.ColumnHeadersHeight = 36
+        Me.Grid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.Grid1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Grid1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Grid1.Name = "Grid1"
@@ -536,8 +536,8 @@ Partial Class marktest
         Me.Grid2.AllowUserToAddRows = False
         Me.Grid2.AllowUserToDeleteRows = False
         Me.Grid2.AllowUserToResizeRows = False
-        Me.Grid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.Grid2.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.Grid2.ColumnHeadersHeight = 36
+        Me.Grid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.Grid2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Grid2.Name = "Grid2"
         Me.Grid2.ReadOnly = True
@@ -972,14 +972,14 @@ Partial Class marktest
         Me.FlowLayoutPanel9.Controls.Add(Me.ComboBox10)
         Me.FlowLayoutPanel9.Controls.Add(Me.BanTxt)
         Me.FlowLayoutPanel9.Controls.Add(Me.LinkLabel1)
-        Me.FlowLayoutPanel9.Controls.Add(Me.Label6)
         Me.FlowLayoutPanel9.Controls.Add(Me.CheckBox1)
         Me.FlowLayoutPanel9.Controls.Add(Me.ComboBox9)
         Me.FlowLayoutPanel9.Controls.Add(Me.GroupBox2)
+        Me.FlowLayoutPanel9.Controls.Add(Me.Label6)
         Me.FlowLayoutPanel9.Dock = System.Windows.Forms.DockStyle.Top
         Me.FlowLayoutPanel9.Margin = New System.Windows.Forms.Padding(0)
         Me.FlowLayoutPanel9.Name = "FlowLayoutPanel9"
-        Me.FlowLayoutPanel9.Size = New System.Drawing.Size(800, 50)
+        Me.FlowLayoutPanel9.Size = New System.Drawing.Size(800, 72)
         '
         'ComboBox10
         '
@@ -1034,9 +1034,9 @@ Partial Class marktest
         '
         'RadioButton1
         '
-        Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Location = New System.Drawing.Point(8, 17)
+        Me.RadioButton1.Size = New System.Drawing.Size(160, 20)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.TabStop = True
         Me.RadioButton1.Text = "表示中の生徒から"
@@ -1055,8 +1055,8 @@ Partial Class marktest
         Me.cGrid.AllowUserToAddRows = False
         Me.cGrid.AllowUserToDeleteRows = False
         Me.cGrid.AllowUserToResizeRows = False
-        Me.cGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.cGrid.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.cGrid.ColumnHeadersHeight = 36
+        Me.cGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.cGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me.cGrid.Name = "cGrid"
         Me.cGrid.ReadOnly = True

@@ -84,7 +84,7 @@ Public Class meibo
         Grid.Columns.Clear()
         For Each s As String In h
             Grid.Columns.Add(CStr(Grid.Columns.Count), s)
-            Grid.Columns(Grid.Columns.Count - 1).Width = If(s = "氏名" Or s = "名称", 120, 50)
+            Grid.Columns(Grid.Columns.Count - 1).Width = If(Array.IndexOf({"氏名", "名称", "部活動", "中学校", "学級役員"}, s) >= 0, 110, 50)
         Next
     End Sub
 

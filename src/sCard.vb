@@ -35,6 +35,7 @@ Public Class sCard
         For t = 20 To 22 - GakkiType
             ts.Add(t)
         Next
+        DataGridView1.ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.True
         DataGridView1.Columns.Add("0", "科目")
         DataGridView1.Columns(0).Frozen = True
         For Each t In ts
@@ -49,7 +50,7 @@ Public Class sCard
             If d.Count > 0 Then
                 Tc.Add(t) : Slots.Add(d)
                 DataGridView1.Columns.Add(CStr(t), Tname(t))
-                DataGridView1.Columns(Tc.Count).Width = 70
+                DataGridView1.Columns(Tc.Count).Width = 100
                 DataGridView1.Columns(Tc.Count).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             End If
         Next

@@ -69,15 +69,15 @@ Partial Public Class seitoList
                     '### 部活
                     Kar(2) = ""
                     Skip = ChousaData.Bukatudou(Gaku - 1)
-                    If Skip > 0 And Skip < CodeMax(1) Then
+                    If Skip > 0 And Skip <= CodeMax(1) Then
                         Kar(2) += BukatsuName(Skip) + "/"
                     End If
                     Skip = ChousaData.Bukatudou2(Gaku - 1)
-                    If Skip > 0 And Skip < CodeMax(1) Then
+                    If Skip > 0 And Skip <= CodeMax(1) Then
                         Kar(2) += BukatsuName(Skip) + "/"
                     End If
                     Skip = ChousaData.Bukatudou3(Gaku - 1)
-                    If Skip > 0 And Skip < CodeMax(1) Then
+                    If Skip > 0 And Skip <= CodeMax(1) Then
                         Kar(2) += BukatsuName(Skip) + "/"
                     End If
                     ' This drops the trailing separator, so "A/B/" becomes "A/B". An empty club
@@ -161,7 +161,7 @@ aa1_skip:
         ' Redimensioning clears every earlier mark before only the listed students are marked.
         ReDim FCK(500)
         For i = 1 To MaxP
-            Dim p As Integer = ikInt(fGrid.Item(1, i - 1).Value)
+            Dim p As Integer = trsClassOrg(fGrid.Item(1, i - 1).Value)
             Dim Rc1 As Integer = RecConv(p, Gaku - 1)
             FCK(Rc1) = 1
         Next
@@ -226,7 +226,7 @@ aa1_skip:
     End Sub
 
     '###-----　構成 個人
-    Private Sub Grid2_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grid2_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Grid2.CellValueChanged
         ' This only runs after loading and only for edits to column 1. It rebuilds all marks from
         ' every row.
         If loadOK AndAlso e.ColumnIndex = 1 Then
@@ -239,7 +239,7 @@ aa1_skip:
                 ' For example, 312 splits into class 3 and number 12.
                 Dim pn As Integer = ClassInt \ 100
                 Dim rc = ClassInt Mod 100
-                Dim CountConv As Integer = RecConv(ClassInt, Gakunen - 1)
+                Dim CountConv As Integer = RecConv(ClassInt, Gaku - 1)
                 ' An entry that does not resolve to a student has both cells blanked.
                 If CountConv <= 0 Then
                     Grid2(2, Pr - 1).Value = ""
@@ -265,7 +265,7 @@ aa1_skip:
 
     End Sub
 
-    Private Sub CmbHeight_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CmbHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbHeight.SelectedIndexChanged, CmbClass.SelectedIndexChanged, CmbKosuu.SelectedIndexChanged, CmbHaba.SelectedIndexChanged, CheckBox1.CheckedChanged
         ClassDisp()
         SelectDisp()
     End Sub

@@ -118,4 +118,269 @@ Partial Public Class seitoList
     Private ckDisp() As CheckBox
     '列見出し配列
     Private ckTitle() As String
+
+    Private Sub seitoList_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' 次に開くときは新しいフォームで、呼び出し元が用意した FCK と学年を読み直す
+        Me.Dispose()
+    End Sub
+
+    Private Sub seitoList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim i As Integer
+        f1 = SeitoData
+
+        '検索の表示項目　fGrid の列 i を ckDisp(i) で表示する
+        ReDim ckDisp(DispKoumokuSu)
+        For i = 3 To DispKoumokuSu
+            ckDisp(i) = New CheckBox With {.Text = fGrid.Columns(i).HeaderText, .Tag = i, .AutoSize = True, .Location = New Point(6, 46 + (i - 3) * 24)}
+            GroupBox2.Controls.Add(ckDisp(i))
+            AddHandler ckDisp(i).CheckedChanged, AddressOf ckDisp_CheckedChanged
+            fGrid.Columns(i).Visible = False
+        Next
+        For Each Box As ComboBox In {CmbChu, CmbBuka, CmbYaku, CmbYaku2, CmbAtoZ}
+            Box.Items.Add("全員")
+        Next
+        For i = 1 To CodeMax(2)
+            CmbChu.Items.Add(GetCodeStr(i, 2))
+        Next
+        For i = 1 To CodeMax(1)
+            CmbBuka.Items.Add(GetCodeStr(i, 1))
+        Next
+        For i = 1 To CodeMax(0)
+            CmbYaku.Items.Add(GetCodeStr(i, 0))
+            CmbYaku2.Items.Add(GetCodeStr(i, 0))
+        Next
+        CmbAtoZ.Items.Add("特記あり")
+        For i = 1 To 26
+            CmbAtoZ.Items.Add(Chr(96 + i))
+        Next
+        Button6_Click(Nothing, Nothing)
+
+        '生徒一覧は組ごとに　番号・氏名・印　の３列
+        Grid1.AllowUserToAddRows = False
+        Grid1.ReadOnly = True
+        Grid2.Columns.Add("NO", "NO")
+        Grid2.Columns.Add("Ban", "番号")
+        Grid2.Columns.Add("Namae", "氏名")
+        Grid2.Columns(0).ReadOnly = True
+        Grid2.Columns(2).ReadOnly = True
+        Grid3.AllowUserToAddRows = False
+        Grid3.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+
+        '名列表の列数・表題の幅・高さ
+        For i = 1 To 40
+            CmbKosuu.Items.Add(i & "列")
+        Next
+        For i = 2 To 12
+            CmbHaba.Items.Add(i * 5)
+        Next
+        For i = 1 To 10
+            CmbHeight.Items.Add(i * 20)
+        Next
+        CmbKosuu.SelectedIndex = 19
+        CmbHaba.SelectedIndex = 3
+        CmbHeight.SelectedIndex = 1
+        ClassBoxSet(CmbClass, 1, ClassMax)
+        If ClassMax > 0 Then CmbClass.SelectedIndex = 0
+
+        GakuBox(CmbGaku)
+        CmbGaku.SelectedIndex = Gakunen - 1
+    End Sub
+
+    Private Sub ckDisp_CheckedChanged(sender As Object, e As EventArgs)
+        fGrid.Columns(sender.Tag).Visible = sender.Checked
+    End Sub
+
+    Private Sub CmbGaku_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbGaku.SelectedIndexChanged
+        Gaku = CmbGaku.SelectedIndex + 1
+        findClear()
+        ClassDisp()
+        SelectDisp()
+    End Sub
+
+    '### 組ごとの生徒一覧 Grid1 と　CmbClass の組の名列表 Grid3
+    Private Sub ClassDisp()
+        Dim c, n, r, Rc1 As Integer
+        Dim Name As String
+        If Gaku = 0 Then Exit Sub
+        Grid1.Rows.Clear()
+        Grid1.Columns.Clear()
+        Grid3.Rows.Clear()
+        Grid3.Columns.Clear()
+        Grid3.Columns.Add("Ban", "番号")
+        Grid3.Columns.Add("Namae", "氏名")
+        For c = 1 To CmbKosuu.SelectedIndex + 1
+            Grid3.Columns.Add("K" & c, "")
+            Grid3.Columns(c + 1).Width = ikInt(CmbHaba.Text)
+        Next
+        Grid3.ColumnHeadersHeight = ikInt(CmbHeight.Text)
+
+        MaxLine = 0
+        For c = 1 To ClassMax
+            Grid1.Columns.Add("Ban" & c, ClassStr(c))
+            Grid1.Columns.Add("Namae" & c, "氏名")
+            Grid1.Columns.Add("Mark" & c, "")
+            Grid1.Columns(3 * c - 3).Width = 40
+            Grid1.Columns(3 * c - 1).Width = 24
+            r = 0
+            For n = 1 To 99
+                Rc1 = RecConv(c * 100 + n, Gaku - 1)
+                If Rc1 > 0 Then
+                    FileGet(1, f1, Rc1)
+                    SeitoData = f1
+                    Name = Namae(Rc1)
+                    '男子のマークは名前の前（markPos = "1"）か後ろ
+                    If CheckBox1.Checked And SeitoData.sex = 1 Then
+                        Name = If(markPos = "1", sexStr & Name, Name & sexStr)
+                    End If
+                    If r >= MaxLine Then
+                        Grid1.Rows.Add()
+                        MaxLine += 1
+                    End If
+                    Grid1(3 * c - 3, r).Value = n
+                    Grid1(3 * c - 2, r).Value = Name
+                    If c = CmbClass.SelectedIndex + 1 Then Grid3.Rows.Add(n, Name)
+                    r += 1
+                End If
+            Next
+        Next
+        MarkDisp()
+    End Sub
+
+    '### 選択した生徒（FCK）を番号順に　Grid2 は MaxNinzu 行
+    Private Sub SelectDisp()
+        Dim no, Rc1 As Integer
+        If Gaku = 0 Then Exit Sub
+        loadOK = False
+        Grid2.Rows.Clear()
+        For no = 101 To ClassMax * 100 + 99
+            Rc1 = RecConv(no, Gaku - 1)
+            If Rc1 > 0 AndAlso FCK(Rc1) > 0 Then
+                Grid2.Rows.Add(Grid2.Rows.Count + 1, trsStrClass(no), Namae(Rc1))
+            End If
+        Next
+        ToolStripStatusLabel2.Text = Grid2.Rows.Count
+        Do While Grid2.Rows.Count < MaxNinzu
+            Grid2.Rows.Add(Grid2.Rows.Count + 1, "", "")
+        Loop
+        loadOK = True
+    End Sub
+
+    '### Grid1 の印の列に選択した生徒の　○
+    Private Sub MarkDisp()
+        Dim c, r As Integer
+        For c = 1 To ClassMax
+            For r = 1 To MaxLine
+                Dim Rc1 As Integer = RecConv(c * 100 + ikInt(Grid1(3 * c - 3, r - 1).Value), Gaku - 1)
+                Grid1(3 * c - 1, r - 1).Value = If(Rc1 > 0 AndAlso FCK(Rc1) > 0, "○", "")
+            Next
+        Next
+    End Sub
+
+    '### 検索条件が変わったら前の検索結果を消す
+    Private Sub findClear()
+        fGrid.Rows.Clear()
+        Label1.Text = ""
+        Button5.Enabled = False
+    End Sub
+
+    '### 条件ｸﾘｱ
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        TxtKana.Text = ""
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        TextBox4.Text = ""
+        For Each Box As ComboBox In {cmbSex, CmbChu, CmbBuka, CmbYaku, CmbYaku2, CmbAtoZ}
+            Box.SelectedIndex = 0
+        Next
+        findClear()
+    End Sub
+
+    '### 全選択・男子・女子（sex 0 は全員）
+    Private Sub SexSelect(sex As Integer)
+        Dim no, Rc1 As Integer
+        ReDim FCK(500)
+        For no = 101 To ClassMax * 100 + 99
+            Rc1 = RecConv(no, Gaku - 1)
+            If Rc1 > 0 Then
+                FileGet(1, f1, Rc1)
+                SeitoData = f1
+                If sex = 0 Or SeitoData.sex = sex Then FCK(Rc1) = 1
+            End If
+        Next
+        SelectDisp()
+        MarkDisp()
+    End Sub
+
+    Private Sub 全選択ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全選択ToolStripMenuItem.Click
+        SexSelect(0)
+    End Sub
+
+    Private Sub 男子を選択ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 男子を選択ToolStripMenuItem.Click
+        SexSelect(1)
+    End Sub
+
+    Private Sub 女子を選択ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 女子を選択ToolStripMenuItem.Click
+        SexSelect(2)
+    End Sub
+
+    Private Sub 全解除ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全解除ToolStripMenuItem.Click
+        ReDim FCK(500)
+        SelectDisp()
+        MarkDisp()
+    End Sub
+
+    '### 番号の一覧（Excel の列など）を　選択した生徒一覧　の番号の列に貼り付けて選択
+    Private Sub Excelから貼り付けToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Excelから貼り付けToolStripMenuItem.Click
+        ReDim FCK(500)
+        SelectDisp()
+        TabControl1.SelectedTab = TabPage2
+        loadOK = False
+        Grid2.CurrentCell = Grid2(1, 0)
+        Paste2(Grid2)
+        loadOK = True
+        Grid2_CellValueChanged(Grid2, New DataGridViewCellEventArgs(1, 0))
+        SelectDisp()
+        MarkDisp()
+    End Sub
+
+    '### 処理チェッカー（.chk）を開く・追加して開く
+    Private Sub ToolBarOpen_Click(sender As Object, e As EventArgs) Handles ToolBarOpen.Click, ToolBarOpenAdd.Click
+        Dim ro As Integer
+        If ChkFile("開く", "処理チェッカーファイルを開く") = "" Then Exit Sub
+        CkFileOpen(DataDrv & IkFilename & ".chk")
+        If sender Is ToolBarOpen Then ReDim FCK(500)
+        For ro = 1 To MaxNinzu
+            If CK(ro) > 0 Then FCK(ro) = 1
+        Next
+        SelectDisp()
+        MarkDisp()
+    End Sub
+
+    '### マークした生徒を処理チェッカーとして保存（在籍.chk と同じ　レコードごとに１つの値）
+    Private Sub ToolBarSave_Click(sender As Object, e As EventArgs) Handles ToolBarSave.Click
+        Dim ro, fn As Integer
+        If ChkFile("保存", "処理チェッカーファイルの保存") = "" Then Exit Sub
+        fn = FreeFile()
+        FileOpen(fn, DataDrv & IkFilename & ".chk", OpenMode.Output)
+        For ro = 1 To MaxNinzu
+            Write(fn, FCK(ro))
+        Next
+        FileClose(fn)
+    End Sub
+
+    Private Function ChkFile(btn As String, title As String) As String
+        FileExt = "chk"
+        fileIO.TextBox1.Text = ""
+        fileIO.TextBox1.ReadOnly = (btn = "開く")
+        fileIO.Button1.Text = btn
+        fileIO.Text = title
+        fileIO.ShowDialog()
+        If IkFilename <> "" Then ToolStripStatusLabel1.Text = IkFilename & ".chk"
+        Return IkFilename
+    End Function
+
+    '### 生徒写真
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        frmPhoto.ShowDialog()
+    End Sub
 End Class

@@ -47,6 +47,11 @@ Public Class zaseki
             DataGridView1.Columns(i - 1).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         DataGridView1.Rows.Add(ComboBox3.SelectedIndex + 1)
+        Disp()
+    End Sub
+
+    Private Sub Disp()
+        DispOK = False
         For i As Integer = 0 To DataGridView1.Columns.Count - 1
             For j As Integer = 0 To DataGridView1.Rows.Count - 1
                 DataGridView1(i, j).Value = SeatStr(seki(i, j))
@@ -71,10 +76,15 @@ Public Class zaseki
         If s.Contains(" ") Then s = Strings.Left(s, s.IndexOf(" "))
         Dim no As Integer = trsClassOrg(s)
         If no > 0 And no < 100 Then no += (ComboBox1.SelectedIndex + 1) * 100
-        seki(e.ColumnIndex, e.RowIndex) = RecConv(no, Gakunen - 1)
-        DispOK = False
-        DataGridView1(e.ColumnIndex, e.RowIndex).Value = SeatStr(seki(e.ColumnIndex, e.RowIndex))
-        DispOK = True
+        Dim rec As Integer = RecConv(no, Gakunen - 1)
+        ' A student placed here leaves the seat held before.
+        For i As Integer = 0 To 10
+            For j As Integer = 0 To 29
+                If rec > 0 And seki(i, j) = rec Then seki(i, j) = 0
+            Next
+        Next
+        seki(e.ColumnIndex, e.RowIndex) = rec
+        Disp()
     End Sub
 
     ''' <summary>番号順: the class in number order, column by column from the front.</summary>
