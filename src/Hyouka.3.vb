@@ -499,10 +499,10 @@ Partial Public Class Hyouka
         TestC = TC
         Replace.ShowDialog()
         TestC = sv
-        ' When Flag is 1, the form is closed and shown again.
+        ' When Flag is 1, the subject slots were reordered, so the lists are read again.
         If Flag = 1 Then
-            Me.Close()
-            Me.Show()
+            WakuAllKamoku()
+            DispSet()
         End If
     End Sub
 

@@ -52,23 +52,21 @@ Partial Class TrsChk
         '
         'Label3
         '
-        Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.Color.White
         Me.Label3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label3.Location = New System.Drawing.Point(27, 52)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(45, 15)
+        Me.Label3.Size = New System.Drawing.Size(150, 18)
         Me.Label3.TabIndex = 2
         Me.Label3.Text = "Label3"
         '
         'Label4
         '
-        Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.White
         Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label4.Location = New System.Drawing.Point(203, 52)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(45, 15)
+        Me.Label4.Size = New System.Drawing.Size(150, 18)
         Me.Label4.TabIndex = 3
         Me.Label4.Text = "Label4"
         '

@@ -62,12 +62,11 @@ Partial Class TrsGtoG
         '
         'Label4
         '
-        Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.White
         Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label4.Location = New System.Drawing.Point(203, 52)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(45, 15)
+        Me.Label4.Size = New System.Drawing.Size(150, 18)
         Me.Label4.TabIndex = 3
         Me.Label4.Text = "Label4"
         '

@@ -11,7 +11,8 @@ Public Class UnvMake
     Private Sub UnvMake_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If UnvDrv = "" OrElse Not System.IO.Directory.Exists(UnvDrv) Then
             MessageBox.Show("大学マスターのフォルダをプロパティで指定して下さい", "大学マスター作成")
-            Close()
+            ' Closed once the dialog runs: closing inside Load would dispose it before ShowDialog shows it.
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         End If
         If Not System.IO.File.Exists(UnvDrv & "大学.DAT") Then System.IO.File.Create(UnvDrv & "大学.DAT").Close()

@@ -218,7 +218,7 @@ Partial Public Class kyoukaTest
 
 
     End Sub
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
 
         'クリア
         For i = 0 To ClassMax
@@ -248,7 +248,7 @@ Partial Public Class kyoukaTest
 
 
     End Sub
-    Private Sub Grid1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grid1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Grid1.CellValueChanged
 
         If loadOK = False OrElse DispOk = False Then
             Exit Sub
@@ -306,7 +306,7 @@ Partial Public Class kyoukaTest
 
     End Sub
 
-    Private Sub BaseFileList_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub BaseFileList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles BaseFileList.SelectedIndexChanged
 
         If BaseFileList.SelectedIndex < 0 Then
             Exit Sub
@@ -680,7 +680,7 @@ CDI:
 
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
 
         Button4.Enabled = Not (ComboBox2.SelectedIndex < 0)
         If ComboBox2.SelectedIndex < 0 Then
@@ -692,7 +692,7 @@ CDI:
 
     End Sub
 
-    Private Sub hGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub hGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles hGrid.CellValueChanged
 
         If DispOk = False OrElse e.ColumnIndex <> 2 Then
             Exit Sub

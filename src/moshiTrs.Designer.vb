@@ -98,7 +98,7 @@ Partial Class moshiTrs
         Me.Label2.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label2.Location = New System.Drawing.Point(12, 42)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(440, 12)
+        Me.Label2.Size = New System.Drawing.Size(516, 12)
         Me.Label2.TabIndex = 5
         Me.Label2.Text = "全国偏差値を入力・貼り付けするか、「番号,国語,数学,英語,社会,理科」の行のファイルを読み込みます"
         '
@@ -113,13 +113,11 @@ Partial Class moshiTrs
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column6, Me.Column7})
         Me.DataGridView1.ContextMenuStrip = Me.ContextMenuStrip1
-        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle1
         Me.DataGridView1.Location = New System.Drawing.Point(12, 62)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.RowTemplate.Height = 21
-        Me.DataGridView1.Size = New System.Drawing.Size(460, 420)
+        Me.DataGridView1.Size = New System.Drawing.Size(516, 420)
         Me.DataGridView1.TabIndex = 6
         '
         'Column1
@@ -140,6 +138,8 @@ Partial Class moshiTrs
         '
         'Column3
         '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.Column3.DefaultCellStyle = DataGridViewCellStyle1
         Me.Column3.HeaderText = "国語"
         Me.Column3.Name = "Column3"
         Me.Column3.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -147,6 +147,7 @@ Partial Class moshiTrs
         '
         'Column4
         '
+        Me.Column4.DefaultCellStyle = DataGridViewCellStyle1
         Me.Column4.HeaderText = "数学"
         Me.Column4.Name = "Column4"
         Me.Column4.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -154,6 +155,7 @@ Partial Class moshiTrs
         '
         'Column5
         '
+        Me.Column5.DefaultCellStyle = DataGridViewCellStyle1
         Me.Column5.HeaderText = "英語"
         Me.Column5.Name = "Column5"
         Me.Column5.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -161,6 +163,7 @@ Partial Class moshiTrs
         '
         'Column6
         '
+        Me.Column6.DefaultCellStyle = DataGridViewCellStyle1
         Me.Column6.HeaderText = "社会"
         Me.Column6.Name = "Column6"
         Me.Column6.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -168,6 +171,7 @@ Partial Class moshiTrs
         '
         'Column7
         '
+        Me.Column7.DefaultCellStyle = DataGridViewCellStyle1
         Me.Column7.HeaderText = "理科"
         Me.Column7.Name = "Column7"
         Me.Column7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -204,7 +208,7 @@ Partial Class moshiTrs
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.ClientSize = New System.Drawing.Size(484, 494)
+        Me.ClientSize = New System.Drawing.Size(540, 494)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Button3)

@@ -208,6 +208,7 @@ Partial Public Class seitoList
         Grid3.Columns.Clear()
         Grid3.Columns.Add("Ban", "番号")
         Grid3.Columns.Add("Namae", "氏名")
+        Grid3.Columns(0).Width = 40
         For c = 1 To CmbKosuu.SelectedIndex + 1
             Grid3.Columns.Add("K" & c, "")
             Grid3.Columns(c + 1).Width = ikInt(CmbHaba.Text)

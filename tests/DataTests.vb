@@ -15,8 +15,8 @@ Namespace Norrerex.Tests
         Public Sub StudentRecordWithJapaneseNameIsWrittenAndIndexed()
             SeitoDrv = NewFolder()
             ClassMax = 1 : Gakunen = 1
-            MasterOpen()
-            ' as makeFile.KanriMake: a cleared record, read back, filled in
+            ' file numbers belong to the assembly that opens them: the test writes NAME as makeFile does
+            FileOpen(1, SeitoDrv & "NAME", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(SeitoData))
             SeitoData = Nothing
             FilePut(1, SeitoData, 1)
             FileGet(1, f1, 1)
@@ -24,7 +24,7 @@ Namespace Norrerex.Tests
             SeitoData.Seito = "山田　太郎"
             SeitoData.GakuNo(0) = 112
             FilePut(1, SeitoData, 1)
-            FileClose()
+            FileClose(1)
             KanriTrs()
             GetRecord()
             Assert.Equal(1, MaxNinzu)
