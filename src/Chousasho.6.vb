@@ -145,11 +145,9 @@ Partial Public Class Chousasho
 
     ''' <summary>
     ''' A number typed in column 0 brings the student's name; a number with no record is cleared.
-    ''' Mono also raises this, with the cell still empty, when typing starts on the new row.
     ''' </summary>
     Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         If Not LoadOk Or e.ColumnIndex <> 0 Or e.RowIndex < 0 Then Exit Sub
-        If CStr(DataGridView1(0, e.RowIndex).Value) = "" Then Exit Sub
         LoadOk = False
         Rec = RecConv(trsClassOrg(DataGridView1(0, e.RowIndex).Value), Gakunen - 1)
         If Rec > 0 Then

@@ -36,6 +36,7 @@ Partial Public Class Hyouka
             ComboBox1.SelectedIndex = minNo \ 100 - 1
             BanTxt.Text = CStr(minNo Mod 100)
         End If
+        ComboBox3.SelectedIndex = 0
 
         GakkiList.Items.Clear()
         For g = 1 To 3 - GakkiType

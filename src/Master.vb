@@ -794,13 +794,13 @@ Partial Public Class Master
         Dim L As Integer
         KoumokuIndex = ComboBox3.SelectedIndex
         '項目表示設定
+        DataGridView1.AllowUserToAddRows = False
         DataGridView1.Columns.Clear()
 
         DataGridView1.Columns.Add("0", "REC")
         DataGridView1.Columns.Add("1", "番号")
         DataGridView1.Columns.Add("2", "氏名")
 
-        DataGridView1.AllowUserToAddRows = False
         DataGridView1.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         DataGridView1.ReadOnly = False
@@ -1490,7 +1490,7 @@ Partial Public Class Master
                     FileGet(14, f14, ro)
                     dd4 = CType(f14, ComDat4)
                 Catch ex As Exception
-
+                    dd4 = Nothing
                 End Try
                 Dim dt As DateTime
                 If Not DateTime.TryParse(NengouTrs2(SeitoData.birthDay), dt) Then
@@ -1515,7 +1515,7 @@ Partial Public Class Master
                 Try
                     FileGet(14, f14, ro)
                 Catch ex As Exception
-                    dd4.Birth = Nothing
+                    dd4 = Nothing
                     FilePut(14, dd4, ro)
                 End Try
 

@@ -247,10 +247,11 @@ Partial Public Module Module1
         <VBFixedArray(8)> Dim Gun() As Short
     End Structure
 
-    ''' <summary>curriculum #17: a student's new class and memo.</summary>
+    ''' <summary>curriculum #17: a student's new class and number, Fix = 1 when fixed beforehand (オプション), and memo.</summary>
     Public Structure ClassData
         Dim NewClass As Short
         Dim NewBan As Short
+        Dim Fix As Short
         <VBFixedString(40)> Dim Memo As String
     End Structure
 #End Region

@@ -196,7 +196,7 @@ Partial Class UnvMake
         Me.Column1.HeaderText = "学部ｺｰﾄﾞ"
         Me.Column1.Name = "Column1"
         Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Column1.Width = 40
+        Me.Column1.Width = 56
         '
         'Column2
         '
@@ -210,7 +210,7 @@ Partial Class UnvMake
         Me.Column3.HeaderText = "学科ｺｰﾄﾞ"
         Me.Column3.Name = "Column3"
         Me.Column3.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Column3.Width = 40
+        Me.Column3.Width = 56
         '
         'Column4
         '
@@ -224,7 +224,7 @@ Partial Class UnvMake
         Me.Column5.HeaderText = "日程ｺｰﾄﾞ"
         Me.Column5.Name = "Column5"
         Me.Column5.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Column5.Width = 40
+        Me.Column5.Width = 56
         '
         'Column6
         '
@@ -238,7 +238,7 @@ Partial Class UnvMake
         Me.Column7.HeaderText = "方式ｺｰﾄﾞ"
         Me.Column7.Name = "Column7"
         Me.Column7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Column7.Width = 40
+        Me.Column7.Width = 56
         '
         'Column8
         '
@@ -252,7 +252,7 @@ Partial Class UnvMake
         Me.Column9.HeaderText = "系統ｺｰﾄﾞ"
         Me.Column9.Name = "Column9"
         Me.Column9.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Column9.Width = 40
+        Me.Column9.Width = 56
         '
         'Column10
         '

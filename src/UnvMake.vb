@@ -108,8 +108,8 @@ Public Class UnvMake
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim i As Integer
         Dim code As Integer = ikInt(TextBox1.Text)
-        If code < 1 Or code > 9999 Or Len(TextBox1.Text) <> 4 Then
-            MessageBox.Show("大学コードは4桁の数字です", "大学マスター作成")
+        If code < 1000 Or code > 9999 Then
+            MessageBox.Show("大学コードは1000～9999の4桁の数字です", "大学マスター作成")
             Exit Sub
         End If
         Remove(code)

@@ -123,10 +123,10 @@ Public Class enquete
             Dim f() As String = Split(s, vbTab)
             If ikInt(f(0)) > 0 Then
                 ans(ikInt(f(0))) = f
-                m = Math.Max(m, UBound(f))
+                m = Math.Min(30, Math.Max(m, UBound(f)))
             End If
         Next
-        ComboBox1.SelectedIndex = Math.Min(30, m) - 1
+        ComboBox1.SelectedIndex = m - 1
         For Each r As DataGridViewRow In DataGridView1.Rows
             For q As Integer = 1 To m
                 r.Cells(Fixed + q - 1).Value = ""

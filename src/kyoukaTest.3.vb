@@ -78,7 +78,11 @@ Partial Public Class kyoukaTest
         WakuSet()
         DataLoad()
         For i = 1 To K_su
-            Grid1.Rows.Add(KamokuName(i), Nin(i), Format(Ave(i), "0.0"), Max(i), Min(i), Hai(i), WK(i) / 100)
+            If Nin(i) > 0 Then
+                Grid1.Rows.Add(KamokuName(i), Nin(i), Format(Ave(i), "0.0"), Max(i), Min(i), Hai(i), WK(i) / 100)
+            Else
+                Grid1.Rows.Add(KamokuName(i), 0, "", "", "", Hai(i), WK(i) / 100)
+            End If
         Next
         loadOK = True
         DataRead()

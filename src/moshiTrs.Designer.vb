@@ -100,7 +100,7 @@ Partial Class moshiTrs
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(516, 12)
         Me.Label2.TabIndex = 5
-        Me.Label2.Text = "全国偏差値を入力・貼り付けするか、「番号,国語,数学,英語,社会,理科」の行のファイルを読み込みます"
+        Me.Label2.Text = "全国偏差値の入力・貼り付け、またはファイル（行：番号,国語,数学,英語,社会,理科）の読込"
         '
         'DataGridView1
         '

@@ -7,7 +7,7 @@
 #
 #   stubs/markreader.sh [CARDS [PORT]]     CARDS: default stubs/cards.txt, PORT: default /tmp/ttyMARK
 #
-# NorreRex reads the port from its ini (norrerex.ini beside Norrerex.exe):
+# NorreRex reads the port from its ini (norrerex.ini beside Norrerex.exe, a Shift-JIS file):
 #   [マークカード]
 #   ポート=/tmp/ttyMARK
 #   速度=9600
