@@ -26,12 +26,19 @@ Namespace Norrerex.Tests
             Assert.Equal("青木　一郎", c.LinkLabel1.Text)
             c.BanTxt.Text = "2"
             Assert.Equal("井上　花子", c.LinkLabel1.Text)
+            ' 生徒マスター open beside it edits student 101's club meanwhile
+            Dim m As New Master
+            m.Show()
+            m.ComboBox3.SelectedIndex = 2
+            m.DataGridView1(3, 0).Value = "2"
             c.CkTokki(20).Checked = True     ' t: 退学・転学
+            m.Close()
             c.Close()
             Dim ch = School.Kanri & "ﾁﾖｳｻｼﾖ", nm = School.Kanri & "NAME"
             Assert.Equal("t", TextUp(School.Read(Of chousa)(ch, 2).TokkiData))
             Assert.Equal("", TextUp(School.Read(Of chousa)(ch, 1).TokkiData))
-            ' the student's record keeps its own name (issue 14: another record was written over it)
+            ' issue 14: the record last read elsewhere (101's) was written over the student's
+            Assert.Equal(0S, School.Read(Of chousa)(ch, 2).Bukatudou(0))
             Assert.Equal("井上　花子", TextUp(School.Read(Of seito)(nm, 2).Seito))
             Assert.Equal("入学", TextUp(School.Read(Of seito)(nm, 2).Into))
             Assert.Equal("青木　一郎", TextUp(School.Read(Of seito)(nm, 1).Seito))
