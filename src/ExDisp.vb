@@ -260,6 +260,7 @@ Public Class ExDisp
 
         If SaveCol = 0 Then Exit Sub
         If SaveCol > 7 Then Exit Sub
+        LoadOK = False
 
         FileGet(24, f24, Rec)
         PerSonEx = f24

@@ -1808,9 +1808,9 @@ Partial Class curriculum
         '
         'fixGrid
         '
-        Me.fixGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.fixGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.fixGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column32, Me.Column33, Me.Column34})
+        Me.fixGrid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.fixGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me.fixGrid.Location = New System.Drawing.Point(3, 57)
         Me.fixGrid.Name = "fixGrid"

@@ -120,14 +120,14 @@ Partial Public Class curriculum
         Return cldata.NewClass
     End Function
 
-    '現クラス c の生徒（番号順）、新クラス c の生徒（50音順、男女別では男子が先）
+    '現クラス c の生徒（番号順、氏名のないレコードは除く）、新クラス c の生徒（50音順、男女別では男子が先）
     Private Function Members(ByVal c As Integer, ByVal isNew As Boolean) As List(Of Integer)
         Dim L As New List(Of Integer)
         Dim r As Integer
         If Not isNew Then
             For b As Integer = 1 To 99
                 r = RecConv(c * 100 + b, Gakunen - 1)
-                If r > 0 And r <= 1000 Then L.Add(r)
+                If r > 0 AndAlso r <= 1000 AndAlso Namae(r) <> "" Then L.Add(r)
             Next
             Return L
         End If

@@ -233,12 +233,12 @@ Partial Public Class curriculum
             GridHead(ClassGrid, h)
             ClassGrid.Columns.RemoveAt(1)
             ClassGrid.Columns.Insert(1, New DataGridViewCheckBoxColumn With {.HeaderText = "対象"})
-            For c = 1 To ClassMax + 1
-                Dim x As Integer = If(c > ClassMax, 0, c)       '未定の行は最後から二つ目
+            For c = 1 To ClassMax + 2
+                Dim x As Integer = If(c <= ClassMax, c, If(c = ClassMax + 1, 0, ClassMax + 1))     '組、未定、計の行
                 Dim w As DataGridViewRow = ClassGrid.Rows(ClassGrid.Rows.Add())
-                w.Cells(0).Value = If(x = 0, "未定", ClassStr(x))
-                w.Cells(1).Value = x > 0 AndAlso ClTarget(x)
-                w.Cells(1).ReadOnly = x = 0
+                w.Cells(0).Value = If(x = 0, "未定", If(x > ClassMax, "計", ClassStr(x)))
+                w.Cells(1).Value = c <= ClassMax AndAlso ClTarget(x)
+                w.Cells(1).ReadOnly = c > ClassMax
                 For i As Integer = 1 To 4
                     w.Cells(i + 1).Value = n(x, i)
                 Next
@@ -247,8 +247,6 @@ Partial Public Class curriculum
                 Next
                 w.Cells(6 + MaxK(0)).Value = If(n(x, 0) > 0, Format(s(x) / n(x, 0) / 10, "0.00"), "")
             Next
-            r = ClassGrid.Rows.Add("計", False, n(ClassMax + 1, 1), n(ClassMax + 1, 2), n(ClassMax + 1, 3), n(ClassMax + 1, 4))
-            ClassGrid.Rows(r).Cells(1).ReadOnly = True
             For c = 0 To ClassGrid.Columns.Count - 1
                 ClassGrid.Columns(c).ReadOnly = c <> 1
             Next

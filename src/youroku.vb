@@ -330,6 +330,8 @@ Partial Public Class youroku
                 Card.BanTxt.Text = ginyou
                 HyouteiDisp()
                 TanninGet()
+                ' Mono shows a form of Opacity 0 over the preview, so Card is hidden once read.
+                Card.Hide()
 
                 FileGet(1, f1, Rec)
                 FileGet(2, f2, Rec)

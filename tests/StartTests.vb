@@ -1,128 +1,125 @@
-Namespace Norrerex.Tests
+''' <summary>ログイン, データファイル新規作成 / 修正 and パスワード.</summary>
+Public Class StartTests
+    Inherits ProgramTest
 
-    ''' <summary>ログイン, データファイル新規作成 / 修正 and パスワード.</summary>
-    Public Class StartTests
-        Inherits ProgramTest
+    Private Shared Function Login(user As String, pw As String, a As Answer) As LoginForm
+        Dim f As New LoginForm
+        f.Show()
+        IKDrv = School.Root : iniFile = School.Root & "norrerex.ini"
+        f.UsernameTextBox.Text = user
+        f.PasswordTextBox.Text = pw
+        f.OK.PerformClick()
+        Return f
+    End Function
 
-        Private Shared Function Login(user As String, pw As String, a As Answer) As LoginForm
-            Dim f As New LoginForm
+    Private Shared Function Main() As ikMAIN
+        Return Application.OpenForms.OfType(Of ikMAIN).FirstOrDefault
+    End Function
+
+    ''' <summary>ikMAIN's FormClosed ends the application, so the test disposes it instead.</summary>
+    Private Shared Sub CloseMain()
+        If Main() IsNot Nothing Then Main().Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SeededAccountLogsInAndAWrongPasswordIsRefused()
+        School.Use()
+        Using a As New Answer
+            Login("ik_admin", "0000000", a)
+            Assert.Contains("ユーザー名またはパスワードが違います。", a.Texts)
+            Assert.Null(Main())
+            Login("IK_Admin", "7931616", a)
+            Assert.NotNull(Main())
+            Assert.Equal("ik_admin", LoginUser)
+            Assert.True(IkAccess And PassOK)
+            CloseMain()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MakeFileBuildsTheManagementAndGradeFiles()
+        School.GradeTool()
+        ' 2 classes of 50 records; seats up to the enrolment of 30 have a number
+        Assert.Equal(100, MaxNinzu)
+        Assert.Equal(30, RecConv(130, 0))
+        Assert.Equal(0, RecConv(131, 0))
+        Assert.Equal(51, RecConv(201, 0))
+        Assert.Equal("上田　次郎", Namae(RecConv(103, 0)))
+        ' the grade file starts with every score unset and knows its 管理 folder
+        Assert.Equal(-1S, seisekiGet(1, 1, 1))
+        Assert.Equal(-1S, seisekiGet(19, 20, 700))
+        Assert.Equal("１学期中間考査", Tname(1))
+        Assert.Equal(5, Flag)
+    End Sub
+
+    <Fact>
+    Public Sub ModifyingTheManagementFileKeepsTheStudents()
+        School.Use()
+        Dim d = School.Root & "mod\"
+        School.MakeKanri(d, 50, 1)
+        Dim seting = d & "Seting"
+        Dim before = File.ReadAllBytes(d & "NAME").Length
+        ' データファイル修正 (Flag 2): the box 生徒データを初期化 starts off
+        SeitoDrv = d : ClassMax = 1 : kai1 = 50 : gaku1 = 1 : Flag = 2
+        Using a As New Answer
+            Dim f As New makeFile
             f.Show()
-            IKDrv = School.Root : iniFile = School.Root & "norrerex.ini"
-            f.UsernameTextBox.Text = user
-            f.PasswordTextBox.Text = pw
-            f.OK.PerformClick()
-            Return f
-        End Function
+            Assert.False(f.CheckBox2.Checked)
+            f.TextBox2.Text = "51"
+            f.ComboBox1.SelectedIndex = 2
+            f.Button2.PerformClick()
+            f.Close()
+        End Using
+        Assert.Equal(before, File.ReadAllBytes(d & "NAME").Length)
+        Dim k As New KanriFile, b As ValueType = k
+        FileOpen(90, seting, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(k))
+        FileGet(90, b, 1)
+        FileClose(90)
+        k = b
+        Assert.Equal(51S, k.kaisei)
+        Assert.Equal(3S, k.ClnSu)
+    End Sub
 
-        Private Shared Function Main() As ikMAIN
-            Return Application.OpenForms.OfType(Of ikMAIN).FirstOrDefault
-        End Function
+    <Fact>
+    Public Sub MakeFileRefusesAMissingEntryAndWritesNothing()
+        School.Use()
+        Dim d = School.Root & "none\"
+        SeitoDrv = "" : SeisekiDrv = "" : Flag = 1
+        Using a As New Answer
+            Dim f As New makeFile
+            f.Show()
+            f.TextBox1.Text = d
+            f.TextBox2.Text = "46"
+            f.ComboBox4.SelectedIndex = 1
+            f.txtInto.Text = "2024/4/8"
+            f.Button2.PerformClick()
+            Assert.Contains("卒業年度が未入力です", a.Texts)
+            f.Close()
+        End Using
+        Assert.False(Directory.Exists(d))
+    End Sub
 
-        ''' <summary>ikMAIN's FormClosed ends the application, so the test disposes it instead.</summary>
-        Private Shared Sub CloseMain()
-            If Main() IsNot Nothing Then Main().Dispose()
-        End Sub
+    <Fact>
+    Public Sub PasswordAddsAUserWhoLogsIntoTheSchool()
+        School.Use()
+        Using a As New Answer
+            Dim p As New Password
+            p.Show()
+            p.Grid1(1, 1).Value = "tanaka"
+            p.Grid1(2, 1).Value = "pw22"
+            p.Grid1(3, 1).Value = School.Grade
+            p.Grid1(4, 1).Value = School.Kanri
+            p.Grid1(0, 1).Value = "1"
+            p.Close()
+            Login("tanaka", "pw22", a)
+            Assert.Empty(a.Texts)
+            Assert.NotNull(Main())
+            Assert.Equal(School.Kanri, SeitoDrv)
+            Assert.True(IkAccess)
+            Assert.False(PassOK)
+            Assert.Equal(1, Gakunen)
+            CloseMain()
+        End Using
+    End Sub
 
-        <Fact>
-        Public Sub SeededAccountLogsInAndAWrongPasswordIsRefused()
-            School.Use()
-            Using a As New Answer
-                Login("ik_admin", "0000000", a)
-                Assert.Contains("ユーザー名またはパスワードが違います。", a.Texts)
-                Assert.Null(Main())
-                Login("IK_Admin", "7931616", a)
-                Assert.NotNull(Main())
-                Assert.Equal("ik_admin", LoginUser)
-                Assert.True(IkAccess And PassOK)
-                CloseMain()
-            End Using
-        End Sub
-
-        <Fact>
-        Public Sub MakeFileBuildsTheManagementAndGradeFiles()
-            School.GradeTool()
-            ' 2 classes of 50 records; seats up to the enrolment of 30 have a number
-            Assert.Equal(100, MaxNinzu)
-            Assert.Equal(30, RecConv(130, 0))
-            Assert.Equal(0, RecConv(131, 0))
-            Assert.Equal(51, RecConv(201, 0))
-            Assert.Equal("上田　次郎", Namae(RecConv(103, 0)))
-            ' the grade file starts with every score unset and knows its 管理 folder
-            Assert.Equal(-1S, seisekiGet(1, 1, 1))
-            Assert.Equal(-1S, seisekiGet(19, 20, 700))
-            Assert.Equal("１学期中間考査", Tname(1))
-            Assert.Equal(5, Flag)
-        End Sub
-
-        <Fact>
-        Public Sub ModifyingTheManagementFileKeepsTheStudents()
-            School.Use()
-            Dim d = School.Root & "mod\"
-            School.MakeKanri(d, 50, 1)
-            Dim seting = d & "Seting"
-            Dim before = File.ReadAllBytes(d & "NAME").Length
-            ' データファイル修正 (Flag 2): the box 生徒データを初期化 starts off
-            SeitoDrv = d : ClassMax = 1 : kai1 = 50 : gaku1 = 1 : Flag = 2
-            Using a As New Answer
-                Dim f As New makeFile
-                f.Show()
-                Assert.False(f.CheckBox2.Checked)
-                f.TextBox2.Text = "51"
-                f.ComboBox1.SelectedIndex = 2
-                f.Button2.PerformClick()
-                f.Close()
-            End Using
-            Assert.Equal(before, File.ReadAllBytes(d & "NAME").Length)
-            Dim k As New KanriFile, b As ValueType = k
-            FileOpen(90, seting, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(k))
-            FileGet(90, b, 1)
-            FileClose(90)
-            k = b
-            Assert.Equal(51S, k.kaisei)
-            Assert.Equal(3S, k.ClnSu)
-        End Sub
-
-        <Fact>
-        Public Sub MakeFileRefusesAMissingEntryAndWritesNothing()
-            School.Use()
-            Dim d = School.Root & "none\"
-            SeitoDrv = "" : SeisekiDrv = "" : Flag = 1
-            Using a As New Answer
-                Dim f As New makeFile
-                f.Show()
-                f.TextBox1.Text = d
-                f.TextBox2.Text = "46"
-                f.ComboBox4.SelectedIndex = 1
-                f.txtInto.Text = "2024/4/8"
-                f.Button2.PerformClick()
-                Assert.Contains("卒業年度が未入力です", a.Texts)
-                f.Close()
-            End Using
-            Assert.False(Directory.Exists(d))
-        End Sub
-
-        <Fact>
-        Public Sub PasswordAddsAUserWhoLogsIntoTheSchool()
-            School.Use()
-            Using a As New Answer
-                Dim p As New Password
-                p.Show()
-                p.Grid1(1, 1).Value = "tanaka"
-                p.Grid1(2, 1).Value = "pw22"
-                p.Grid1(3, 1).Value = School.Grade
-                p.Grid1(4, 1).Value = School.Kanri
-                p.Grid1(0, 1).Value = "1"
-                p.Close()
-                Login("tanaka", "pw22", a)
-                Assert.Empty(a.Texts)
-                Assert.NotNull(Main())
-                Assert.Equal(School.Kanri, SeitoDrv)
-                Assert.True(IkAccess)
-                Assert.False(PassOK)
-                Assert.Equal(1, Gakunen)
-                CloseMain()
-            End Using
-        End Sub
-
-    End Class
-End Namespace
+End Class

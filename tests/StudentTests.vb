@@ -1,110 +1,107 @@
-Namespace Norrerex.Tests
+''' <summary>生徒マスター, 生徒個人カード, 生徒一覧 (.chk), コード表 and the file chooser.</summary>
+Public Class StudentTests
+    Inherits ProgramTest
 
-    ''' <summary>生徒マスター, 生徒個人カード, 生徒一覧 (.chk), コード表 and the file chooser.</summary>
-    Public Class StudentTests
-        Inherits ProgramTest
+    <Fact>
+    Public Sub MasterSavesATypedNameAndEnrolsOnlyStudentsWithASex()
+        School.KanriTool()
+        Dim m As New Master
+        m.Show()
+        m.DataGridView1(2, 3).Value = "木村　四郎"    ' 104, no sex typed
+        m.Close()
+        Assert.Equal("木村　四郎", Namae(RecConv(104, 0)))
+        CkFileOpen(SeitoDrv & "在籍.chk")
+        Assert.Equal(0, CK(RecConv(104, 0)))
+        Assert.Equal(1, CK(RecConv(103, 0)))
+        Assert.Equal(5, Flag)
+    End Sub
 
-        <Fact>
-        Public Sub MasterSavesATypedNameAndEnrolsOnlyStudentsWithASex()
-            School.KanriTool()
-            Dim m As New Master
-            m.Show()
-            m.DataGridView1(2, 3).Value = "木村　四郎"    ' 104, no sex typed
-            m.Close()
-            Assert.Equal("木村　四郎", Namae(RecConv(104, 0)))
-            CkFileOpen(SeitoDrv & "在籍.chk")
-            Assert.Equal(0, CK(RecConv(104, 0)))
-            Assert.Equal(1, CK(RecConv(103, 0)))
-            Assert.Equal(5, Flag)
-        End Sub
+    <Fact>
+    Public Sub CardSavesATickedRemarkOnTheStudentShown()
+        School.KanriTool()
+        Dim c As New Card
+        c.Show()
+        Assert.Equal("青木　一郎", c.LinkLabel1.Text)
+        c.BanTxt.Text = "2"
+        Assert.Equal("井上　花子", c.LinkLabel1.Text)
+        ' 生徒マスター open beside it edits student 101's club meanwhile
+        Dim m As New Master
+        m.Show()
+        m.ComboBox3.SelectedIndex = 2
+        m.DataGridView1(3, 0).Value = "2"
+        c.CkTokki(20).Checked = True     ' t: 退学・転学
+        m.Close()
+        c.Close()
+        Dim ch = School.Kanri & "ﾁﾖｳｻｼﾖ", nm = School.Kanri & "NAME"
+        Assert.Equal("t", TextUp(School.Read(Of chousa)(ch, 2).TokkiData))
+        Assert.Equal("", TextUp(School.Read(Of chousa)(ch, 1).TokkiData))
+        ' issue 14: the record last read elsewhere (101's) was written over the student's
+        Assert.Equal(0S, School.Read(Of chousa)(ch, 2).Bukatudou(0))
+        Assert.Equal("井上　花子", TextUp(School.Read(Of seito)(nm, 2).Seito))
+        Assert.Equal("入学", TextUp(School.Read(Of seito)(nm, 2).Into))
+        Assert.Equal("青木　一郎", TextUp(School.Read(Of seito)(nm, 1).Seito))
+    End Sub
 
-        <Fact>
-        Public Sub CardSavesATickedRemarkOnTheStudentShown()
-            School.KanriTool()
-            Dim c As New Card
-            c.Show()
-            Assert.Equal("青木　一郎", c.LinkLabel1.Text)
-            c.BanTxt.Text = "2"
-            Assert.Equal("井上　花子", c.LinkLabel1.Text)
-            ' 生徒マスター open beside it edits student 101's club meanwhile
-            Dim m As New Master
-            m.Show()
-            m.ComboBox3.SelectedIndex = 2
-            m.DataGridView1(3, 0).Value = "2"
-            c.CkTokki(20).Checked = True     ' t: 退学・転学
-            m.Close()
-            c.Close()
-            Dim ch = School.Kanri & "ﾁﾖｳｻｼﾖ", nm = School.Kanri & "NAME"
-            Assert.Equal("t", TextUp(School.Read(Of chousa)(ch, 2).TokkiData))
-            Assert.Equal("", TextUp(School.Read(Of chousa)(ch, 1).TokkiData))
-            ' issue 14: the record last read elsewhere (101's) was written over the student's
-            Assert.Equal(0S, School.Read(Of chousa)(ch, 2).Bukatudou(0))
-            Assert.Equal("井上　花子", TextUp(School.Read(Of seito)(nm, 2).Seito))
-            Assert.Equal("入学", TextUp(School.Read(Of seito)(nm, 2).Into))
-            Assert.Equal("青木　一郎", TextUp(School.Read(Of seito)(nm, 1).Seito))
-        End Sub
+    ''' <summary>Answers fileIO with a file name, as the user types it and presses the button.</summary>
+    Friend Shared Sub PickFile(a As Answer, name As String)
+        a.OnDialog("fileIO") = Sub(f)
+                                   Dim io = CType(f, fileIO)
+                                   io.TextBox1.Text = name
+                                   io.Button1.PerformClick()
+                               End Sub
+    End Sub
 
-        ''' <summary>Answers fileIO with a file name, as the user types it and presses the button.</summary>
-        Friend Shared Sub PickFile(a As Answer, name As String)
-            a.OnDialog("fileIO") = Sub(f)
-                                       Dim io = CType(f, fileIO)
-                                       io.TextBox1.Text = name
-                                       io.Button1.PerformClick()
-                                   End Sub
-        End Sub
+    <Fact>
+    Public Sub SeitoListSavesMarksAsAChkFileAndReopensThem()
+        School.KanriTool()
+        FCK = New Byte(500) {}
+        Using a As New Answer
+            Dim s As New seitoList
+            s.Show()
+            s.女子を選択ToolStripMenuItem.PerformClick()
+            PickFile(a, "女子")
+            s.ToolBarSave.PerformClick()
+            s.全解除ToolStripMenuItem.PerformClick()
+            Assert.Equal("", CStr(s.Grid2(2, 0).Value))
+            PickFile(a, "女子")
+            s.ToolBarOpen.PerformClick()
+            Assert.Equal("井上　花子", CStr(s.Grid2(2, 0).Value))
+            Assert.Equal("小川　桃子", CStr(s.Grid2(2, 1).Value))
+            Assert.Equal("", CStr(s.Grid2(2, 2).Value))
+            s.Close()
+        End Using
+        Assert.True(File.Exists(School.Kanri & "女子.chk"))
+    End Sub
 
-        <Fact>
-        Public Sub SeitoListSavesMarksAsAChkFileAndReopensThem()
-            School.KanriTool()
-            FCK = New Byte(500) {}
-            Using a As New Answer
-                Dim s As New seitoList
-                s.Show()
-                s.女子を選択ToolStripMenuItem.PerformClick()
-                PickFile(a, "女子")
-                s.ToolBarSave.PerformClick()
-                s.全解除ToolStripMenuItem.PerformClick()
-                Assert.Equal("", CStr(s.Grid2(2, 0).Value))
-                PickFile(a, "女子")
-                s.ToolBarOpen.PerformClick()
-                Assert.Equal("井上　花子", CStr(s.Grid2(2, 0).Value))
-                Assert.Equal("小川　桃子", CStr(s.Grid2(2, 1).Value))
-                Assert.Equal("", CStr(s.Grid2(2, 2).Value))
-                s.Close()
-            End Using
-            Assert.True(File.Exists(School.Kanri & "女子.chk"))
-        End Sub
+    <Fact>
+    Public Sub FileIOListsTheFolderFilesOfTheExtensionAndCancelGivesNothing()
+        School.KanriTool()
+        FileExt = "chk"
+        Dim f As New fileIO
+        f.Show()
+        Assert.Contains("在籍.chk", f.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        Assert.DoesNotContain("NAME", f.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        f.ListBox1.SelectedIndex = f.ListBox1.Items.IndexOf("在籍.chk")
+        f.Button2.PerformClick()
+        Assert.Equal("", IkFilename)
+    End Sub
 
-        <Fact>
-        Public Sub FileIOListsTheFolderFilesOfTheExtensionAndCancelGivesNothing()
-            School.KanriTool()
-            FileExt = "chk"
-            Dim f As New fileIO
-            f.Show()
-            Assert.Contains("在籍.chk", f.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
-            Assert.DoesNotContain("NAME", f.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
-            f.ListBox1.SelectedIndex = f.ListBox1.Items.IndexOf("在籍.chk")
-            f.Button2.PerformClick()
-            Assert.Equal("", IkFilename)
-        End Sub
+    <Fact>
+    Public Sub ACodeTableClubNameIsWhatMasterShows()
+        School.KanriTool()
+        CodeFileOpen()
+        Flag = 1
+        Dim c As New Code
+        c.Show()
+        c.DataGridView1(1, 2).Value = "吹奏楽部"
+        c.Close()
+        Assert.Equal("吹奏楽部", GetCodeStr(3, 1))
+        Dim m As New Master
+        m.Show()
+        m.ComboBox3.SelectedIndex = 2
+        m.DataGridView1(3, 0).Value = "3"
+        Assert.Equal("吹奏楽部", CStr(m.DataGridView1(4, 0).Value))
+        m.Close()
+    End Sub
 
-        <Fact>
-        Public Sub ACodeTableClubNameIsWhatMasterShows()
-            School.KanriTool()
-            CodeFileOpen()
-            Flag = 1
-            Dim c As New Code
-            c.Show()
-            c.DataGridView1(1, 2).Value = "吹奏楽部"
-            c.Close()
-            Assert.Equal("吹奏楽部", GetCodeStr(3, 1))
-            Dim m As New Master
-            m.Show()
-            m.ComboBox3.SelectedIndex = 2
-            m.DataGridView1(3, 0).Value = "3"
-            Assert.Equal("吹奏楽部", CStr(m.DataGridView1(4, 0).Value))
-            m.Close()
-        End Sub
-
-    End Class
-End Namespace
+End Class
