@@ -535,6 +535,7 @@ Partial Public Class curriculum
         For g As Integer = 0 To 9
             pGrid(g, 0).Value = Mei(g, Code(g))
         Next
+        pGrid.AutoResizeColumns()
     End Sub
 
     Private Sub BanTxt_TextChanged(sender As Object, e As EventArgs) Handles BanTxt.TextChanged, ComboBox9.SelectedIndexChanged

@@ -30,10 +30,10 @@ Public Class GradeTests
         Assert.Equal("在籍.chk", CKF(6))     ' the default again, no stored checker
     End Sub
 
-    ''' <summary>Khyoutei on term 1 with 現代の国語 registered in its first slot through kSet.</summary>
-    Private Shared Function OpenKhyoutei(a As Answer) As Khyoutei
+    ''' <summary>Khyoutei on a term (0-based) with 現代の国語 registered in its first slot through kSet.</summary>
+    Private Shared Function OpenKhyoutei(a As Answer, term As Integer) As Khyoutei
         School.GradeTool()
-        Flag = 0
+        Flag = term
         Dim k As New Khyoutei
         k.Show()
         School.PickSubject(a, 1, "現代の国語")
@@ -45,7 +45,7 @@ Public Class GradeTests
     <Fact>
     Public Sub KhyouteiWritesGradeAndAbsencesToTheTerm()
         Using a As New Answer
-            Dim k = OpenKhyoutei(a)
+            Dim k = OpenKhyoutei(a, 0)
             Assert.Equal(1S, seisekiGet(20, 1, 665))
             Assert.Equal("青木　一郎", CStr(k.DataGridView1(2, 0).Value))
             k.DataGridView1(6, 0).Value = "3"
@@ -61,13 +61,13 @@ Public Class GradeTests
     <Fact>
     Public Sub KhyouteiRefusesAGradeOffTheScale()
         Using a As New Answer
-            Dim k = OpenKhyoutei(a)
+            Dim k = OpenKhyoutei(a, 1)
             k.DataGridView1(3, 2).Value = "8"
             k.DataGridView1(3, 2).Value = CStr(RankMax + 2)
             Assert.Contains("不適切な評価が入力されました！", a.Texts)
             k.Close()
         End Using
-        Assert.Equal(0S, seisekiGet(20, 1, 3))
+        Assert.Equal(0S, seisekiGet(21, 1, 3))
     End Sub
 
 End Class
