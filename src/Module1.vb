@@ -870,8 +870,10 @@ Partial Public Module Module1
                     UnvData = f21
                     If UnvData.Ucode <> c Then Exit For
                     If Uname = "" Then Uname = TextUp(UnvData.Uname)
+                    ' 推薦 codes leave 日程 and 方式 blank (ExDisp): they match any.
                     If UnvData.Gcode = Mid(code, 5, 2) And UnvData.Kcode = Mid(code, 7, 2) And
-                       UnvData.Daycode = Mid(code, 9, 1) And UnvData.ExtypeCode = Mid(code, 10, 1) Then
+                       (Trim(Mid(code, 9, 1)) = "" Or UnvData.Daycode = Mid(code, 9, 1)) And
+                       (Trim(Mid(code, 10, 1)) = "" Or UnvData.ExtypeCode = Mid(code, 10, 1)) Then
                         Uname = Strings.Left(TextUp(UnvData.Uname) & StrDup(7, w), 7) &
                                 Strings.Left(TextUp(UnvData.Gname) & StrDup(4, w), 4) &
                                 Strings.Left(TextUp(UnvData.Kname) & StrDup(6, w), 6)

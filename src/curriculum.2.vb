@@ -10,7 +10,7 @@ Partial Public Class curriculum
     Dim ClTarget(12) As Boolean     'クラス分けの対象クラス
 
     Private Sub curriculum_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim g, k, rec As Integer
+        Dim g, k As Integer
         FileClose(16, 17)
         FileOpen(16, SeitoDrv & "選択科目.DAT", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(kamoku))
         FileOpen(17, SeitoDrv & "新クラス.DAT", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, Len(cldata))
@@ -64,23 +64,14 @@ Partial Public Class curriculum
         meiboBack.Visible = False
         Label1.Text = ""
 
-        '生徒の組・性別・成績
-        For rec = 1 To Math.Min(UBound(Bangou), 1000)
-            If Bangou(rec) > 0 Then
-                FileGet(1, f1, rec)
-                SeitoData = f1
-                SeitoClass(rec) = Bangou(rec) \ 100
-                SeitoSex(rec) = SeitoData.sex
-            End If
-        Next
-        ScoreGet()
+        SeitoGet()
         LoadOK = True
         NextSeito(BanTxt, 1)
     End Sub
 
     Private Sub curriculum_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         FileClose(16, 17)
-        If photo.Visible Then photo.Close()
+        If CheckBox9.Checked Then photo.Close()
     End Sub
 
 #Region " レコード "
@@ -105,9 +96,9 @@ Partial Public Class curriculum
     End Sub
 
     '読み込んだ kamoku の群 g の科目番号（0 = 未選択）
-    Private Function Code(ByVal g As Integer) As Integer
-        Code = If(g = 0, kamoku.Ruikei, kamoku.Gun(g - 1))
-        If Code < 0 Or Code > 27 Then Code = 0
+    Private Function Choice(ByVal g As Integer) As Integer
+        Choice = If(g = 0, kamoku.Ruikei, kamoku.Gun(g - 1))
+        If Choice < 0 Or Choice > 27 Then Choice = 0
     End Function
 
     Private Function Mei(ByVal g As Integer, ByVal k As Integer) As String
@@ -162,6 +153,19 @@ Partial Public Class curriculum
         Return 0
     End Function
 
+    '生徒の組・性別・成績
+    Private Sub SeitoGet()
+        For r As Integer = 1 To Math.Min(UBound(Bangou), 1000)
+            SeitoClass(r) = Bangou(r) \ 100
+            If Bangou(r) > 0 Then
+                FileGet(1, f1, r)
+                SeitoData = f1
+                SeitoSex(r) = SeitoData.sex
+            End If
+        Next
+        ScoreGet()
+    End Sub
+
     Private Sub ScoreGet()
         Gaku = CmbGaku.SelectedIndex + 1
         For Each r As Integer In AllRecs()
@@ -187,17 +191,16 @@ Partial Public Class curriculum
             For k = 1 To 27
                 If Mei(g, k) <> "" Then MaxK(g) = k : KamokuHelp(g) &= " " & k & "." & Mei(g, k)
             Next
-            KKdisp(g) = MaxK(g) > 0
             For Each Grid As DataGridView In {ClGrid, FindGrid}
                 Grid.Columns(g + 3).HeaderText = head
                 Grid.Columns(g + 3).ToolTipText = KamokuHelp(g)
             Next
-            FindGrid.Columns(g + 3).Visible = KKdisp(g)
+            FindGrid.Columns(g + 3).Visible = MaxK(g) > 0
             pGrid.Columns(g).HeaderText = head
-            pGrid.Columns(g).Visible = KKdisp(g)
+            pGrid.Columns(g).Visible = MaxK(g) > 0
             For i As Integer = 0 To 1
                 ChkGR(i, g).Text = head
-                ChkGR(i, g).Enabled = KKdisp(g)
+                ChkGR(i, g).Enabled = MaxK(g) > 0
             Next
             sel = cmb(g).SelectedIndex
             cmb(g).Items.Clear()
@@ -245,7 +248,7 @@ Partial Public Class curriculum
     Private Sub ColumnSet()
         Dim c As Integer
         For c = 3 To 12
-            ClGrid.Columns(c).Visible = CheckBox2.Checked And KKdisp(c - 3)
+            ClGrid.Columns(c).Visible = CheckBox2.Checked And MaxK(c - 3) > 0
         Next
         For c = 13 To 15
             ClGrid.Columns(c).Visible = CheckBox3.Checked
@@ -295,7 +298,7 @@ Partial Public Class curriculum
         w.Cells(1).Value = Namae(r)
         w.Cells(2).Value = GetSex(SeitoData.sex, 1)
         For g = 0 To 9
-            w.Cells(g + 3).Value = Mei(g, Code(g))
+            w.Cells(g + 3).Value = Mei(g, Choice(g))
         Next
         If Grid Is ClGrid Then
             FileGet(2, f2, r)
@@ -543,7 +546,9 @@ Partial Public Class curriculum
             Case 5 : BunpuDisp()
             Case 6 : FixDisp()
             Case 7 : KakuninShow()
-            Case 8 : LblGaku.Text = "現在の学年：" & GakuStr(Gakunen)
+            Case 8
+                LblGaku.Text = "現在の学年：" & GakuStr(Gakunen)
+                ComboBox5.SelectedIndex = Gakunen - 1
         End Select
     End Sub
 End Class

@@ -32,7 +32,7 @@ Partial Public Class curriculum
             c = If(isNew, NewClassOf(r), SeitoClass(r))
             GetKamoku(r)
             For g As Integer = 0 To 9
-                k = g * 31 + Code(g)
+                k = g * 31 + Choice(g)
                 Cdata(c, k) += 1
                 Cdata(ClassMax + 1, k) += 1
             Next
@@ -45,7 +45,7 @@ Partial Public Class curriculum
         Count(isNew)
         GridHead(Grid, ClassHeads("群,科目", isNew))
         For g = 0 To 9
-            If ChkGR(x, g).Checked And KKdisp(g) Then
+            If ChkGR(x, g).Checked And MaxK(g) > 0 Then
                 For k = 0 To MaxK(g)
                     Dim w As DataGridViewRow = Grid.Rows(Grid.Rows.Add())
                     Dim cd(9) As Integer
@@ -70,7 +70,7 @@ Partial Public Class curriculum
             GetKamoku(r)
             key = ""
             For g As Integer = 0 To 9
-                key &= If(ChkGR(0, g).Checked And KKdisp(g), Format(Code(g), "00"), "--")
+                key &= If(ChkGR(0, g).Checked And MaxK(g) > 0, Format(Choice(g), "00"), "--")
             Next
             If Not pat.ContainsKey(key) Then pat(key) = New Integer(ClassMax + 1) {}
             pat(key)(SeitoClass(r)) += 1
@@ -128,7 +128,7 @@ Partial Public Class curriculum
                 k = FindBox(g).SelectedIndex
                 If k > 0 Then
                     any = True
-                    If CheckBox1.Checked Then hit = hit Or Code(g) = k Else hit = hit And Code(g) = k
+                    If CheckBox1.Checked Then hit = hit Or Choice(g) = k Else hit = hit And Choice(g) = k
                 End If
             Next
             If Not any Then hit = True
@@ -302,7 +302,7 @@ Partial Public Class curriculum
                 If size(c) <= minS + ComboBox6.SelectedIndex Then
                     v = sx(c, SeitoSex(r) Mod 3)
                     For g As Integer = 0 To 9
-                        If ChkGR(1, g).Checked Then v += Cdata(c, g * 31 + Code(g))
+                        If ChkGR(1, g).Checked Then v += Cdata(c, g * 31 + Choice(g))
                     Next
                     If v < bestV Or (v = bestV AndAlso size(c) < size(best)) Then best = c : bestV = v
                 End If
@@ -314,7 +314,7 @@ Partial Public Class curriculum
             size(best) += 1
             sx(best, SeitoSex(r) Mod 3) += 1
             For g As Integer = 0 To 9
-                Cdata(best, g * 31 + Code(g)) += 1
+                Cdata(best, g * 31 + Choice(g)) += 1
             Next
             i += 1
             Bar1.Value = i * 100 \ cand.Count
@@ -385,6 +385,7 @@ Partial Public Class curriculum
             If cnt(c) > 0 Then seisekiGrid(c + 1, 11).Value = Format(s(c) / cnt(c) / 10, "0.00")
         Next
         If mx = 0 Then Label7.Text &= "（成績がありません）"
+        seisekiGrid.AutoResizeColumns()
     End Sub
 
     Private Sub seisekiGrid_DoubleClick(sender As Object, e As EventArgs) Handles seisekiGrid.DoubleClick
@@ -414,7 +415,7 @@ Partial Public Class curriculum
                 GetKamoku(r)
                 key(r) = CStr(SeitoSex(r))
                 For g As Integer = 0 To 9
-                    If ChkGR(1, g).Checked Then key(r) &= "," & Code(g)
+                    If ChkGR(1, g).Checked Then key(r) &= "," & Choice(g)
                 Next
             End If
         Next
@@ -533,7 +534,7 @@ Partial Public Class curriculum
         GetKamoku(r)
         pGrid.Rows.Add()
         For g As Integer = 0 To 9
-            pGrid(g, 0).Value = Mei(g, Code(g))
+            pGrid(g, 0).Value = Mei(g, Choice(g))
         Next
         pGrid.AutoResizeColumns()
     End Sub
@@ -566,9 +567,7 @@ Partial Public Class curriculum
         FileClose(fn)
         Gakunen = g
         GetRecord()
-        For r As Integer = 1 To Math.Min(UBound(Bangou), 1000)
-            SeitoClass(r) = Bangou(r) \ 100
-        Next
+        SeitoGet()
         LblGaku.Text = "現在の学年：" & GakuStr(Gakunen)
     End Sub
 #End Region

@@ -1,0 +1,263 @@
+''' <summary>
+''' What ikMAIN itself does at login that some tools rest on (the 換算 table, the cohort tables),
+''' run through its own private methods as School.GradeTool runs TestOpen; and the forms a tool
+''' opens through a default instance.
+''' </summary>
+Friend Module MainWindow
+    Public Sub Run(name As String, ParamArray args() As Object)
+        Using m As New ikMAIN
+            GetType(ikMAIN).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, args)
+        End Using
+    End Sub
+
+    Public Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).Single
+    End Function
+
+    ''' <summary>A name of the code table (Flag 0 役員, 1 部活動, 2 中学校) typed in コード表.</summary>
+    Public Sub CodeName(table As Integer, c As Integer, name As String)
+        CodeFileOpen()
+        Flag = table
+        Dim f As New Code
+        f.Show()
+        f.DataGridView1(1, c - 1).Value = name
+        f.Close()
+    End Sub
+End Module
+
+''' <summary>The tools of the 管理ファイル that ikMAIN opens after KanriTool's dispatch.</summary>
+Public Class KanriToolTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub ZasekiSavesASeatingPlanThatFrmPhotoSeats()
+        School.KanriTool()
+        Using a As New Answer
+            Dim z As New zaseki
+            z.Show()
+            z.Button1.PerformClick()                ' 番号順: 6 columns of 7 seats, column by column
+            Assert.Equal("101 青木　一郎", CStr(z.DataGridView1(0, 0).Value))
+            Assert.Equal("102 井上　花子", CStr(z.DataGridView1(0, 1).Value))
+            StudentTests.PickFile(a, "一組")
+            z.Button3.PerformClick()
+            z.Close()
+        End Using
+        Dim p As New frmPhoto
+        p.Show()
+        p.CmbSelect.SelectedIndex = 2
+        p.classBox.SelectedIndex = p.classBox.Items.IndexOf("一組.zsk")
+        ' the file keeps the seats column by column; the photos run row by row from the front
+        Assert.Equal("101青木　一郎", p.lblname(1).Text)
+        Assert.Equal("108", p.lblname(2).Text)
+        Assert.Equal("102井上　花子", p.lblname(7).Text)
+        p.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FrmPhotoShowsTheClassWithTheStudentsPhoto()
+        School.KanriTool()
+        photoDrv = School.Root & "photo\"
+        Directory.CreateDirectory(photoDrv)
+        Using b As New Drawing.Bitmap(120, 160)
+            b.Save(photoDrv & "450102.jpg", Drawing.Imaging.ImageFormat.Jpeg)   ' ID of 102 from makeFile
+        End Using
+        Dim p As New frmPhoto
+        p.Show()
+        Assert.Equal("102井上　花子", p.lblname(2).Text)
+        Assert.NotNull(p.lblphoto(2).Image)
+        Assert.Null(p.lblphoto(1).Image)
+        ' 処理チェッカー: the students of 在籍.chk
+        p.CmbSelect.SelectedIndex = 1
+        p.classBox.SelectedIndex = p.classBox.Items.IndexOf("在籍.chk")
+        Assert.Equal("201江川　三郎", p.lblname(4).Text)
+        p.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SeitoPrintListsTheTickedFieldsOfAClass()
+        School.KanriTool()
+        Dim s As New SeitoPrint
+        s.Show()
+        s.ComboBox1.SelectedIndex = 1
+        s.CheckedListBox1.SetItemChecked(1, True)   ' 性別
+        s.Button1.PerformClick()
+        Assert.Equal({"番号", "氏名", "性別", "〒", "住所", "住所2", "電話番号"},
+                     s.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText).ToArray)
+        Assert.Equal("小川　桃子", CStr(s.DataGridView1(1, 1).Value))
+        Assert.Equal("女", CStr(s.DataGridView1(2, 1).Value))
+        s.Close()
+    End Sub
+
+    ''' <summary>Club 5 named in コード表, 102 put in it through 生徒マスター, the cohort tables read as at login.</summary>
+    Private Shared Function OpenMeiboOnClubs() As meibo
+        School.KanriTool()
+        CodeName(1, 5, "囲碁部")
+        CodeName(1, 6, "将棋部")
+        Dim m As New Master
+        m.Show()
+        m.ComboBox3.SelectedIndex = 2
+        m.DataGridView1(3, 1).Value = "5"
+        m.Close()
+        startKaisei = 45
+        MainWindow.Run("GetGakuDrv", 45)
+        Dim f As New meibo
+        f.Show()
+        f.ComboBox1.SelectedIndex = 2
+        Return f
+    End Function
+
+    Private Shared Function ClubRow(f As meibo, c As Integer) As Integer
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) ikInt(r.Cells(0).Value) = c).Index
+    End Function
+
+    <Fact>
+    Public Sub MeiboCountsAClubAndListsItsMembers()
+        Dim f = OpenMeiboOnClubs()
+        Dim r = ClubRow(f, 5)
+        Assert.Equal("囲碁部", CStr(f.DataGridView1(1, r).Value))
+        Assert.Equal(1, f.DataGridView1(2, r).Value)          ' 1年
+        f.DataGridView1.CurrentCell = f.DataGridView1(0, r)
+        f.DataGridView1.Rows(r).Cells(0).Selected = True
+        GetType(meibo).GetMethod("DataGridView1_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(f, {f.DataGridView1, New DataGridViewCellEventArgs(0, r)})
+        Assert.Equal(1, f.DataGridView2.Rows.Count)
+        Assert.Equal("井上　花子", CStr(f.DataGridView2(2, 0).Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AddSeitoPutsAStudentOfAnotherClassInTheClub()
+        Dim f = OpenMeiboOnClubs()
+        f.DataGridView1.CurrentCell = f.DataGridView1(0, ClubRow(f, 6))
+        Using a As New Answer
+            a.OnDialog("AddSeito") = Sub(d)
+                                         Dim s = CType(d, AddSeito)
+                                         s.DataGridView1(0, 0).Value = "1"
+                                         s.DataGridView1(1, 0).Value = "2"
+                                         s.DataGridView1(2, 0).Value = "2"
+                                         Assert.Equal("小川　桃子", CStr(s.DataGridView1(3, 0).Value))
+                                         s.Button1.PerformClick()
+                                     End Sub
+            f.Button1.PerformClick()
+            Assert.Contains("『小川　桃子』を 【将棋部】に追加登録します。", a.Texts)
+        End Using
+        Assert.Equal("小川　桃子", CStr(f.DataGridView2(2, 0).Value))
+        f.Close()
+        Assert.Equal(6S, School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 52).Bukatudou(0))
+    End Sub
+
+    <Fact>
+    Public Sub HokenSavesAnEditedHealthRecord()
+        School.KanriTool()
+        Dim h As New Hoken
+        h.Show()
+        h.ComboBox1.SelectedIndex = 1
+        Assert.Equal("江川　三郎", CStr(h.DataGridView1(2, 0).Value))
+        h.DataGridView1(4, 0).Value = "171.5"
+        h.DataGridView1(9, 0).Value = "○"
+        h.Close()
+        Dim r = School.Read(Of HelthData)(School.Kanri & "ﾎｹﾝ.DAT", 51)
+        Assert.Equal("171.5", TextUp(r.pHeight))
+        Assert.Equal(2S, r.HearingRight0)
+        Assert.Equal("", TextUp(r.pWeight))
+    End Sub
+
+    <Fact>
+    Public Sub ShoumeiListsTheClassWithTheDatesOfTheCertificate()
+        ' the certificate itself is a printed page (no printer here): its data
+        School.KanriTool()
+        Dim s As New shoumei
+        s.Show()
+        s.ComboBox1.SelectedIndex = 1
+        Assert.Equal(201, ikInt(s.DataGridView1(0, 0).Value))
+        Assert.Equal("江川　三郎", CStr(s.DataGridView1(2, 0).Value))
+        Assert.Equal("令和6年4月8日", CStr(s.DataGridView1(5, 0).Value))
+        Assert.Equal("令和9年3月1日 卒業見込", CStr(s.DataGridView1(6, 0).Value))
+        s.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GradPaperListsGraduatesInGraduateNumberOrder()
+        School.KanriTool()
+        Dim m As New Master
+        m.Show()
+        m.ComboBox3.SelectedIndex = 4
+        m.DataGridView1(8, 0).Value = "12"          ' 101
+        m.ComboBox2.SelectedIndex = 2
+        m.DataGridView1(8, 0).Value = "11"          ' 201
+        m.Close()
+        Dim g As New GradPaper
+        g.Show()
+        Assert.Equal("卒業生 2 名", g.Label1.Text)
+        Assert.Equal("江川　三郎", CStr(g.DataGridView1(2, 0).Value))
+        Assert.Equal("青木　一郎", CStr(g.DataGridView1(2, 1).Value))
+        g.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FrmSogoWritesTheChosenSentenceNumber()
+        School.KanriTool()
+        SogoOpen()
+        Flag = 3
+        Dim c As New Code
+        c.Show()
+        c.DataGridView1(1, 1).Value = "課題を設定し探究した"
+        c.Close()
+        Dim f As New frmsogo
+        f.Show()
+        Assert.Equal("青木　一郎", CStr(f.DataGridView1(2, 0).Value))
+        f.DataGridView1(3, 0).Value = "1"
+        Assert.Equal("課題を設定し探究した", CStr(f.DataGridView1(4, 0).Value))
+        f.Close()
+        Assert.Equal(1S, School.Read(Of seito)(School.Kanri & "NAME", 1).sogo(0))
+    End Sub
+
+    <Fact>
+    Public Sub TenkiboShowsTheGradesAndCreditsTransferred()
+        School.GradeTool()
+        GradeToolTests.Term(22, 81, 1, 3, 6003)     ' 現代の国語, 103: 6 of 10
+        MainWindow.Run("GetdefaultTrs")
+        School.KanriTool()
+        Dim t As New tenkibo
+        t.Show()
+        Using a As New Answer
+            a.OnDialog("TrsHyoutei") = Sub(f) CType(f, TrsHyoutei).Button1.PerformClick()
+            t.評定単位数の転送ToolStripMenuItem.PerformClick()
+        End Using
+        ' students in columns 2, 3, 4 …; subjects in rows, then 総合, 小計, 留学, 合計
+        Assert.Equal("現代の国語", CStr(t.Grid1(1, 0).Value))
+        Assert.Equal("３ (2)", CStr(t.Grid1(4, 0).Value))
+        Assert.Equal(2, ikInt(t.Grid1(4, KM_SU + 3).Value))
+        t.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CommentFromTheCardSavesTheRemarkOfTheYear()
+        School.KanriTool()
+        Dim c = Global.Norrerex.My.MyProject.Forms.Card
+        c.Show()
+        c.ToolStripButton3.PerformClick()             ' 担任所見
+        Dim m = Opened(Of Comment)()
+        Assert.Equal("青木　一郎", CStr(m.DataGridView1(2, 0).Value))
+        m.DataGridView1(5, 0).Value = "学習に熱心に取り組んだ"
+        m.Close()
+        c.Close()
+        Assert.Equal("学習に熱心に取り組んだ", TextUp(School.Read(Of Shoken)(School.Kanri & "所見1.DAT", 1).study))
+    End Sub
+
+    <Fact>
+    Public Sub MasterView7IsReadOnlyOnItsOwnColumnsForAUserWithoutRights()
+        School.KanriTool()
+        IkAccess = False
+        Dim m As New Master
+        m.Show()
+        m.ComboBox3.SelectedIndex = 7               ' 総合的な学習の時間の評価
+        ' issue 14: the rule landed on columns 1–3 (番号, 氏名, 1年) instead of 3–5
+        For Each c In {3, 4, 5}
+            Assert.True(m.DataGridView1.Columns(c).ReadOnly, "column " & c)
+        Next
+        Assert.False(m.DataGridView1.Columns(2).ReadOnly)
+        m.Close()
+    End Sub
+
+End Class
