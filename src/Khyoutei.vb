@@ -193,6 +193,11 @@ Public Class Khyoutei
 
             Next ss
         Next
+        ' The first page is selected and focus taken off the pages first: under Mono, Clear fails
+        ' when the focused control is on a removed page, and Case 0 of SelectedIndexChanged
+        ' focuses Grid0 when Clear changes the selected page.
+        TabControl1.SelectedIndex = 0
+        Me.ActiveControl = TabControl1
         With TabControl1
             .TabPages.Clear()
             .TabPages.Add(TabPage1)
@@ -1002,7 +1007,8 @@ Public Class Khyoutei
         DataLoad()
         ToolKamoku.SelectedIndex = 0
         Label12.Text = ""
-        SplashScreen1.Close()
+        ' Dispose, not Close: Mono ignores Close of another form while this modal form is active.
+        SplashScreen1.Dispose()
     End Sub
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click

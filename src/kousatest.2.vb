@@ -66,9 +66,9 @@ Partial Public Class kousatest
 
         TestDispTool(kousaList)
 
-        ' An out-of-range test number falls back to test 1.
+        ' An out-of-range test number falls back to test 1; 14 to 19 are mapped to list positions below.
         If TestC < 1 Then TestC = 1
-        If TestC > kousaList.Items.Count Then TestC = 1
+        If TestC > kousaList.Items.Count And TestC < 14 Or TestC > 19 Then TestC = 1
         For aKc = 1 To MaxNinzu
             cck(aKc) = CK(aKc)
         Next

@@ -168,7 +168,8 @@ Partial Public Class kousatest
                 End Select
             Next
         Next
-        SplashScreen1.Close()
+        ' Dispose, not Close: Mono ignores Close of another form while this modal form is active.
+        SplashScreen1.Dispose()
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarAllBunpu.Click

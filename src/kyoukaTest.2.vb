@@ -467,7 +467,8 @@ Partial Public Class kyoukaTest
                 SD(k) = CSng(Math.Sqrt((SD(k) / Nin(k)) - Ave(k) * Ave(k)))
             End If
         Next
-        SplashScreen1.Close()
+        ' Dispose, not Close: Mono ignores Close of another form while this modal form is active.
+        SplashScreen1.Dispose()
 
     End Sub
     Private Sub DataRead()
@@ -582,7 +583,8 @@ Partial Public Class kyoukaTest
 
         hGrid(5, RankMax + 2).Value = "平均得点の平均＝" & Format(SStotal / ssNin, "0.0") & "%"
 
-        SplashScreen1.Close()
+        ' Dispose, not Close: Mono ignores Close of another form while this modal form is active.
+        SplashScreen1.Dispose()
 
 
     End Sub

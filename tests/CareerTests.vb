@@ -56,6 +56,14 @@ Public Class CareerTests
         Careers.Use()
         ' a code below 1234 goes before it: each university's records stay together in code order
         Careers.Register(1000, "南北大学", "03", "理学部", "01", "数学科")
+        Using a As New Answer
+            Dim u As New UnvMake
+            u.Show()
+            u.TextBox1.Text = "999"
+            u.Button1.PerformClick()
+            Assert.Contains("大学コードは1000～9999の4桁の数字です", a.Texts)
+            u.Close()
+        End Using
         UnvOpen()
         UindexGet()
         UcodeToUname("100003011111")
@@ -82,7 +90,7 @@ Public Class CareerTests
         Assert.Equal("公募", CStr(x.uGrid(11, 3).Value))
         Assert.Equal("○", CStr(x.uGrid(12, 3).Value))
         x.Close()
-        Assert.Equal("123401021121", School.Read(Of ExData)(School.Kanri & "ExData.DAT", 51).ExCode(3))
+        Assert.Equal("123401021121", MainWindow.Saved(Of ExData)(School.Kanri & "ExData.DAT", 51).ExCode(3))
     End Sub
 
     <Fact>
@@ -97,7 +105,7 @@ Public Class CareerTests
             m.Button2.PerformClick()
             m.Close()
         End Using
-        Dim s = School.Read(Of Seiseki)(School.Kanri & "FILE", 2)
+        Dim s = MainWindow.Saved(Of Seiseki)(School.Kanri & "FILE", 2)
         Assert.Equal(58S, s.SinkenMoshi(7))         ' (2 - 1) * 5 + 3 - 1
         Assert.Equal(0S, s.SinkenMoshi(2))
     End Sub
@@ -148,22 +156,29 @@ Public Class CareerTests
         Dim s As New SenmonMake
         s.Show()
         s.DataGridView1(1, 0).Value = "北高看護専門学校"      ' A001, no 県コード
+        s.DataGridView1(2, 1).Value = "13"                    ' A002 東京都
+        s.DataGridView1(2, 2).Value = "99"                    ' A003: no such 県, kept blank
+        Assert.Equal("東京都", CStr(s.DataGridView1(3, 1).Value))
+        Assert.Equal("", CStr(s.DataGridView1(2, 2).Value))
         Dim before = File.ReadAllBytes(UnvDrv & "専門.DAT")
         ' issue 14: showing a list rewrote every shown record, a blank 県コード as "0"
         s.ListBox1.SelectedIndex = 1
         s.ComboBox1.SelectedIndex = 1
         s.ComboBox1.SelectedIndex = 0
-        Assert.Equal("北高看護専門学校", CStr(s.DataGridView1(1, 0).Value))
+        Assert.Equal("北高看護専門学校", TextUp(CStr(s.DataGridView1(1, 0).Value)))
         s.Close()
         Assert.Equal(before, File.ReadAllBytes(UnvDrv & "専門.DAT"))
         UnvOpen()
         UcodeToUname("A001")
         Assert.Equal("北高看護専門学校", Uname)
+        Dim ken(3) As String, g As ValueType = New SenmonGakko
         FileOpen(90, UnvDrv & "専門.DAT", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 256)
-        Dim g As ValueType = New SenmonGakko
-        FileGet(90, g, 1)
+        For r = 1 To 3
+            FileGet(90, g, r)
+            ken(r) = TextUp(CType(g, SenmonGakko).Bunrui(0).KenCode)
+        Next
         FileClose(90)
-        Assert.Equal("", TextUp(CType(g, SenmonGakko).Bunrui(0).KenCode))
+        Assert.Equal({"", "13", ""}, ken.Skip(1))
     End Sub
 
     <Fact>
@@ -172,13 +187,13 @@ Public Class CareerTests
         Using New Answer
             MainWindow.Run("SinroWrite")
         End Using
-        Dim ch = School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 1)
-        Assert.Equal("1", ch.sinrosaki0)
+        Dim ch = MainWindow.Saved(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 1)
+        Assert.Equal("1", TextUp(ch.sinrosaki0))
         Assert.Equal("東西大学", TextUp(ch.sinrosaki1))
         Assert.Equal("文学部", TextUp(ch.sinrosaki2))
         Assert.Equal("日本文学科", TextUp(ch.sinrosaki3))
         Assert.Equal("1", ch.sinroBunrui)
-        Assert.Equal("", TextUp(School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 2).sinrosaki1))
+        Assert.Equal("", TextUp(MainWindow.Saved(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 2).sinrosaki1))
     End Sub
 
     <Fact>
@@ -187,7 +202,8 @@ Public Class CareerTests
         Using New Answer
             MainWindow.Run("KekkaTxt")
         End Using
-        Dim lines = Split(txtFileOpen(School.Kanri & "受験結果.txt").TrimEnd(vbCr, vbLf), vbCrLf)
+        ' WriteLine writes the text in the runtime's encoding (UTF-8 under LANG=ja_JP.UTF-8)
+        Dim lines = File.ReadAllLines(School.Kanri & "受験結果.txt")
         ' issue 14: Write(…, vbCrLf) ended each line with a comma and a quoted line break
         Assert.Equal("""生徒番号"",""氏名"",""大学"",""学部"",""学科"",""日程"",""方式"",""形態"",""合否"",""名称"",""日程"",""方式"",""形態"",""合否""", lines(0))
         Assert.Equal("""101"",""青木　一郎"",""1234"",""01"",""02"",""1"",""1"",""1"",""3"",""東西大学　　　文学部　日本文学科　"",""前期"",""一般"",""一般"",""◎""", lines(1))

@@ -70,4 +70,160 @@ Public Class GradeTests
         Assert.Equal(0S, seisekiGet(21, 1, 3))
     End Sub
 
+    <Fact>
+    Public Sub KousatestShowsTotalsAndWritesRanksWithTiesSharingARank()
+        School.GradeTool()
+        School.Scores(1, 1, 1, 1, 80, 2, 90, 3, 60, 51, 85, 52, 40)
+        School.Scores(1, 2, 61, 1, 70, 2, 90, 3, 60, 51, 65, 52, 50)
+        TestC = 1
+        Using a As New Answer
+            Dim k As New kousatest
+            k.Show()
+            Assert.Equal("青木　一郎", CStr(k.DataGridView1(1, 0).Value))
+            Assert.Equal("150", Trim(CStr(k.DataGridView1(4, 0).Value)))
+            k.合計ToolStripMenuItem.PerformClick()
+            k.Close()
+        End Using
+        ' totals 180, 150, 150, 120, 90
+        Assert.Equal({1S, 2S, 2S, 4S, 5S}, {JuniGet(1, 2, 0), JuniGet(1, 1, 0), JuniGet(1, 51, 0), JuniGet(1, 3, 0), JuniGet(1, 52, 0)})
+        Assert.Equal(5S, JuniGet(1, 1, 1))
+    End Sub
+
+    <Fact>
+    Public Sub HyoukaListsTheTermsSubjectFindsTheStudentOverTheLimitAndShowsHisReport()
+        School.GradeTool()
+        School.Scores(22, 1, 1, 51, 3025, 52, 8000)
+        Hflag = 0
+        Dim h As New Hyouka
+        h.Show()
+        h.GakkiList.SelectedIndex = 2
+        Assert.Equal("現代の国語", CStr(h.kGrid(1, 2).Value))
+        Assert.Equal("○", CStr(h.kGrid(1, 3).Value))
+        ' 10 weeks of a 2-credit subject: more than 20 / 4 absences is over (欠時処理 1/4)
+        h.wGrid(3, 0).Value = "10"
+        h.fComb.SelectedIndex = 2
+        School.Click(h.Button1)
+        Assert.Equal({201}, h.ListBox1.Items.Cast(Of Object).Select(Function(x) CInt(x)).ToArray)
+        ' a double click on the student found shows his 通知票
+        School.Raise(h.fGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 1))
+        Assert.Same(h.TabPage1, h.TabControl1.SelectedTab)
+        Assert.Equal("江川　三郎", h.LinkLabel1.Text)
+        Assert.Equal("3", CStr(h.sGrid(9, 0).Value))
+        Assert.Equal("25", CStr(h.sGrid(10, 0).Value))
+        h.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KyoukaTestRanksTwoTestsAndTransfersTheRanksToATermKeepingAbsences()
+        School.GradeTool()
+        School.Scores(2, 1, 2, 1, 95, 2, 70, 3, 50, 51, 30, 52, 80)
+        School.Scores(3, 1, 2, 1, 90, 2, 60, 3, 55, 51, 20, 52, 75)
+        School.Scores(22, 2, 2, 1, 5)
+        Using a As New Answer
+            Dim k As New kyoukaTest
+            k.Show()
+            k.ComboBox1.SelectedIndex = 0
+            Assert.Equal("言語文化", CStr(k.kGrid(1, 1).Value))
+            School.Raise(k.kGrid, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+            School.Raise(k.kGrid, "OnCellClick", New DataGridViewCellEventArgs(1, 2))
+            School.Click(k.Button2)
+            k.ComboBox2.SelectedIndex = 5
+            k.CmbGakki.SelectedIndex = 2
+            Assert.Equal("02 言語文化", k.Listkamoku.Text)
+            School.Click(k.Button4)
+            k.Close()
+        End Using
+        Dim rank = Function(r As Integer) seisekiGet(22, 2, r) \ 1000
+        Assert.Equal(5S, seisekiGet(22, 2, 1) Mod 1000)
+        Assert.All({1, 2, 3, 51, 52}, Sub(r) Assert.InRange(rank(r), 1, RankMax))
+        ' totals 185, 155, 130, 105, 50: a higher total never gets a lower rank
+        Dim ranks = {1, 52, 2, 3, 51}.Select(rank).ToArray
+        Assert.Equal(ranks.OrderByDescending(Function(x) x), ranks)
+        Assert.True(ranks(0) > ranks(4))
+    End Sub
+
+    <Fact>
+    Public Sub MarktestGradesTheAnswersAndTransfersTheTotalsToATest()
+        School.GradeTool()
+        Using a As New Answer
+            Dim m As New marktest
+            m.Show()
+            StudentTests.PickFile(a, "小テスト1")
+            m.ToolBarNew.PerformClick()
+            m.ComboBox1.SelectedIndex = 3
+            For q = 1 To 3
+                m.Grid0(5 + q, 0).Value = "5"            ' 配点カード
+                m.Grid0(5 + q, 1).Value = CStr(q)        ' 正解カード
+                m.Grid1(5 + q, 1).Value = CStr(q)        ' 井上: all right
+            Next
+            m.Grid1(6, 0).Value = "1" : m.Grid1(7, 0).Value = "2" : m.Grid1(8, 0).Value = "4"
+            School.Click(m.Button1)
+            Assert.Equal("10", CStr(m.Grid1(5, 0).Value))
+            Assert.Equal("15", CStr(m.Grid1(5, 1).Value))
+            m.ComboBox6.SelectedIndex = 3                 ' ２学期期末考査
+            m.KListBox.SelectedIndex = 0
+            School.PickSubject(a, 1, "現代の国語", 15)
+            School.Click(m.Button16)
+            m.KListBox.SelectedIndex = 0
+            School.Click(m.Button6)
+            m.Close()
+        End Using
+        Assert.True(File.Exists(School.Grade & "小テスト1.crd"))
+        Assert.Equal(1S, seisekiGet(4, 1, 670))
+        Assert.Equal({10S, 15S, -1S}, {seisekiGet(4, 1, 1), seisekiGet(4, 1, 2), seisekiGet(4, 1, 3)})
+        Assert.Equal(150S, seisekiGet(4, 1, 668))
+    End Sub
+
+    <Fact>
+    Public Sub CorrCountsTheEnrolledStudentsOfTwoSubjectsByDefault()
+        School.GradeTool()
+        School.Scores(5, 1, 1, 1, 80, 2, 60, 3, 40, 51, 20, 52, 100)
+        School.Scores(5, 2, 61, 1, 70, 2, 50, 3, 30, 51, 10, 52, 90)
+        Dim c As New corr
+        c.Show()
+        c.xKousa.SelectedIndex = 4
+        c.yKousa.SelectedIndex = 4
+        c.yKamoku.SelectedIndex = 1
+        ' issue 14: 在籍.chk.chk was opened, so no student was counted
+        c.Button1.PerformClick()
+        Assert.Equal("人数＝5", c.Label4.Text)
+        Assert.Equal("相関係数＝1.000", c.Label3.Text)
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrsGtoKSavesTheTermAverageAndFullAttendanceIntoTheManagementFile()
+        School.GradeTool()
+        ' 110 has two grades in term 1 and no absence anywhere
+        SeisekiWrite(20, 60, 10, 7000)
+        SeisekiWrite(20, 61, 10, 9000)
+        Using a As New Answer
+            Dim t As New TrsGtoK
+            t.Show()
+            t.CheckBox1.Checked = True
+            t.Button1.PerformClick()
+        End Using
+        ' issue 14: the records were written back as they had been read
+        Assert.Equal(80S, School.Read(Of Seiseki)(School.Kanri & "FILE", 10).OneTeiki(5))
+        Assert.Equal("1", School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 10).kaikin(0))
+        Assert.StartsWith("皆勤", School.Read(Of ComDat4)(School.Kanri & "ｺﾒﾝﾄ4.DAT", 10).Bikou_AB(0))
+    End Sub
+
+    <Fact>
+    Public Sub KHyoutei2ListsAClassAndSavesAnEditedGradeKeepingTheAbsences()
+        School.GradeTool()
+        School.Scores(22, 1, 1, 1, 7003, 2, 6000)
+        Dim k As New kHyoutei2
+        k.Show()
+        k.ComboBox4.SelectedIndex = 0
+        Assert.Equal("現代の国語", CStr(k.kGrid(1, 2).Value))
+        School.Raise(k.kGrid, "OnCellContentClick", New DataGridViewCellEventArgs(1, 2))
+        k.Button4.PerformClick()
+        Assert.Equal("青木　一郎", CStr(k.DataGridView1(1, 0).Value))
+        Assert.Equal("7", CStr(k.DataGridView1(2, 0).Value))
+        k.DataGridView1(2, 0).Value = "9"
+        k.Close()
+        Assert.Equal(9003S, seisekiGet(22, 1, 1))
+    End Sub
+
 End Class

@@ -43,7 +43,7 @@ Public Class GradeToolTests
                 t.Button1.PerformClick()
             End Using
         Next
-        Dim ch = School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 3)
+        Dim ch = MainWindow.Saved(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 3)
         Assert.Equal(300S, ch.Hdat(0))           ' 1年 is the hundreds: 6 of 10 is 3
         Assert.Equal(200S, ch.Htani(0))
     End Sub
@@ -158,13 +158,14 @@ Public Class GradeToolTests
         Hflag = 0
         Dim h = Global.Norrerex.My.MyProject.Forms.Hyouka
         h.Show()
-        h.Button14.PerformClick()               ' 所見一覧
+        h.TabControl1.SelectedTab = h.TabPage1     ' 通知票
+        h.Button14.PerformClick()                   ' 所見一覧
         Dim c = MainWindow.Opened(Of HRcomment)()
         Assert.Equal("青木　一郎", CStr(c.DataGridView1(2, 0).Value))
         c.DataGridView1(4, 0).Value = "よく頑張りました"     ' ２学期所見
         c.Close()
         h.Close()
-        Assert.Equal("よく頑張りました", TextUp(School.Read(Of HRShoken)(School.Grade & "担任所見.DAT", 1).HR(1)))
+        Assert.Equal("よく頑張りました", TextUp(MainWindow.Saved(Of HRShoken)(School.Grade & "担任所見.DAT", 1).HR(1)))
     End Sub
 
     <Fact>
@@ -172,6 +173,8 @@ Public Class GradeToolTests
         ' without a reader on the port: the card file opens, the port's failure is told
         School.GradeTool()
         CardFileName = School.Grade & "読取.crd"
+        File.WriteAllBytes(CardFileName, New Byte(670 * 256 - 1) {})     ' as marktest makes it: 670 blank records
+        IniFileWrite("マークカード", "ポート", School.Root & "ttyNONE", iniFile)
         Dim f As New frmSerial
         Using a As New Answer
             f.Show()
@@ -181,30 +184,7 @@ Public Class GradeToolTests
         Assert.Equal(2, frmSerial.CardPut(fno, "102,3142"))
         Assert.Equal(0, frmSerial.CardPut(fno, "199,1111"))    ' no student
         f.Close()
-        Assert.StartsWith("3142 ", School.Read(Of marktest.mark)(CardFileName, 2).ans)
-    End Sub
-
-    <Fact>
-    Public Sub EnqueteSavesAnswersAndCountsThemByClassAndSex()
-        School.KanriTool()
-        Using a As New Answer
-            Dim q As New enquete
-            q.Show()
-            q.ComboBox1.SelectedIndex = 1           ' 2 questions
-            Dim row201 = q.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "201").Index
-            q.DataGridView1(4, 0).Value = "1"
-            q.DataGridView1(5, 0).Value = "はい"
-            q.DataGridView1(4, 1).Value = "2"
-            q.DataGridView1(4, row201).Value = "1"
-            StudentTests.PickFile(a, "進路希望")
-            q.Button2.PerformClick()
-            q.TabControl1.SelectedIndex = 1         ' 集計
-            Assert.Equal({"問1", "1", "1", "1", "2", "0", "2", "66.7"},
-                         q.DataGridView2.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray)
-            q.Close()
-        End Using
-        Assert.Equal("1" & vbTab & "1" & vbTab & "はい" & vbCrLf & "2" & vbTab & "2" & vbTab & vbCrLf & "51" & vbTab & "1" & vbTab & vbCrLf,
-                     txtFileOpen(School.Kanri & "進路希望.enq"))
+        Assert.StartsWith("3142 ", MainWindow.Saved(Of marktest.mark)(CardFileName, 2).ans)
     End Sub
 
 End Class

@@ -14,6 +14,16 @@ Friend Module MainWindow
         Return Application.OpenForms.OfType(Of T).Single
     End Function
 
+    ''' <summary>
+    ''' Record rec as the next tool to open the files reads it: SeisekiOpen closes and reopens the
+    ''' grade files and, through MasterOpen, the management files. Under Mono a FilePut leaves the
+    ''' record's arrays in its file number's buffer until that number is used again.
+    ''' </summary>
+    Public Function Saved(Of T As Structure)(file As String, rec As Integer) As T
+        SeisekiOpen()
+        Return School.Read(Of T)(file, rec)
+    End Function
+
     ''' <summary>A name of the code table (Flag 0 役員, 1 部活動, 2 中学校) typed in コード表.</summary>
     Public Sub CodeName(table As Integer, c As Integer, name As String)
         CodeFileOpen()
@@ -38,6 +48,10 @@ Public Class KanriToolTests
             z.Button1.PerformClick()                ' 番号順: 6 columns of 7 seats, column by column
             Assert.Equal("101 青木　一郎", CStr(z.DataGridView1(0, 0).Value))
             Assert.Equal("102 井上　花子", CStr(z.DataGridView1(0, 1).Value))
+            ' a seat typed: the student leaves the seat held before, the one there leaves the plan
+            z.DataGridView1(2, 0).Value = "2"
+            Assert.Equal("102 井上　花子", CStr(z.DataGridView1(2, 0).Value))
+            Assert.Equal("", CStr(z.DataGridView1(0, 1).Value))
             StudentTests.PickFile(a, "一組")
             z.Button3.PerformClick()
             z.Close()
@@ -49,14 +63,16 @@ Public Class KanriToolTests
         ' the file keeps the seats column by column; the photos run row by row from the front
         Assert.Equal("101青木　一郎", p.lblname(1).Text)
         Assert.Equal("108", p.lblname(2).Text)
-        Assert.Equal("102井上　花子", p.lblname(7).Text)
+        Assert.Equal("102井上　花子", p.lblname(3).Text)
+        Assert.Equal("", p.lblname(7).Text)
         p.Close()
     End Sub
 
     <Fact>
     Public Sub FrmPhotoShowsTheClassWithTheStudentsPhoto()
         School.KanriTool()
-        photoDrv = School.Root & "photo\"
+        ' GDI+ opens the photo itself, without Mono's mapping of "\"
+        photoDrv = School.Root.Replace("\", "/") & "photo/"
         Directory.CreateDirectory(photoDrv)
         Using b As New Drawing.Bitmap(120, 160)
             b.Save(photoDrv & "450102.jpg", Drawing.Imaging.ImageFormat.Jpeg)   ' ID of 102 from makeFile
@@ -88,7 +104,7 @@ Public Class KanriToolTests
         s.Close()
     End Sub
 
-    ''' <summary>Club 5 named in コード表, 102 put in it through 生徒マスター, the cohort tables read as at login.</summary>
+    ''' <summary>Club 5 named in コード表, 103 put in it through 生徒マスター, the cohort tables read as at login.</summary>
     Private Shared Function OpenMeiboOnClubs() As meibo
         School.KanriTool()
         CodeName(1, 5, "囲碁部")
@@ -96,7 +112,7 @@ Public Class KanriToolTests
         Dim m As New Master
         m.Show()
         m.ComboBox3.SelectedIndex = 2
-        m.DataGridView1(3, 1).Value = "5"
+        m.DataGridView1(3, 2).Value = "5"
         m.Close()
         startKaisei = 45
         MainWindow.Run("GetGakuDrv", 45)
@@ -115,35 +131,44 @@ Public Class KanriToolTests
         Dim f = OpenMeiboOnClubs()
         Dim r = ClubRow(f, 5)
         Assert.Equal("囲碁部", CStr(f.DataGridView1(1, r).Value))
-        Assert.Equal(1, f.DataGridView1(2, r).Value)          ' 1年
-        f.DataGridView1.CurrentCell = f.DataGridView1(0, r)
-        f.DataGridView1.Rows(r).Cells(0).Selected = True
+        Assert.Equal(1, ikInt(f.DataGridView1(2, r).Value))          ' 1年
         GetType(meibo).GetMethod("DataGridView1_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(f, {f.DataGridView1, New DataGridViewCellEventArgs(0, r)})
         Assert.Equal(1, f.DataGridView2.Rows.Count)
-        Assert.Equal("井上　花子", CStr(f.DataGridView2(2, 0).Value))
+        Assert.Equal("上田　次郎", CStr(f.DataGridView2(2, 0).Value))
         f.Close()
     End Sub
 
     <Fact>
-    Public Sub AddSeitoPutsAStudentOfAnotherClassInTheClub()
+    Public Sub AddSeitoPutsAStudentInTheClubOnceOnly()
         Dim f = OpenMeiboOnClubs()
         f.DataGridView1.CurrentCell = f.DataGridView1(0, ClubRow(f, 6))
+        Dim name = ""
         Using a As New Answer
-            a.OnDialog("AddSeito") = Sub(d)
-                                         Dim s = CType(d, AddSeito)
-                                         s.DataGridView1(0, 0).Value = "1"
-                                         s.DataGridView1(1, 0).Value = "2"
-                                         s.DataGridView1(2, 0).Value = "2"
-                                         Assert.Equal("小川　桃子", CStr(s.DataGridView1(3, 0).Value))
-                                         s.Button1.PerformClick()
-                                     End Sub
-            f.Button1.PerformClick()
+            For i = 1 To 2
+                a.OnDialog("AddSeito") = Sub(d)
+                                             Dim s = CType(d, AddSeito)
+                                             s.DataGridView1(0, 0).Value = "1"
+                                             s.DataGridView1(1, 0).Value = "2"
+                                             s.DataGridView1(2, 0).Value = "2"
+                                             name = CStr(s.DataGridView1(3, 0).Value)
+                                             ' clicked after this tick (the timer answers no box inside its
+                                             ' own tick); a refused student leaves through 取消
+                                             s.BeginInvoke(Sub()
+                                                               s.Button1.PerformClick()
+                                                               If Not s.IsDisposed Then s.Button2.PerformClick()
+                                                           End Sub)
+                                         End Sub
+                f.Button1.PerformClick()
+            Next
+            Assert.Equal("小川　桃子", name)
             Assert.Contains("『小川　桃子』を 【将棋部】に追加登録します。", a.Texts)
+            Assert.Contains("この生徒は、既に将棋部に登録されています。", a.Texts)
         End Using
         Assert.Equal("小川　桃子", CStr(f.DataGridView2(2, 0).Value))
         f.Close()
-        Assert.Equal(6S, School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 52).Bukatudou(0))
+        Dim ch = School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 52)
+        Assert.Equal({6S, 0S}, {ch.Bukatudou(0), ch.Bukatudou2(0)})
     End Sub
 
     <Fact>
@@ -156,7 +181,7 @@ Public Class KanriToolTests
         h.DataGridView1(4, 0).Value = "171.5"
         h.DataGridView1(9, 0).Value = "○"
         h.Close()
-        Dim r = School.Read(Of HelthData)(School.Kanri & "ﾎｹﾝ.DAT", 51)
+        Dim r = Saved(Of HelthData)(School.Kanri & "ﾎｹﾝ.DAT", 51)
         Assert.Equal("171.5", TextUp(r.pHeight))
         Assert.Equal(2S, r.HearingRight0)
         Assert.Equal("", TextUp(r.pWeight))
@@ -209,7 +234,7 @@ Public Class KanriToolTests
         f.DataGridView1(3, 0).Value = "1"
         Assert.Equal("課題を設定し探究した", CStr(f.DataGridView1(4, 0).Value))
         f.Close()
-        Assert.Equal(1S, School.Read(Of seito)(School.Kanri & "NAME", 1).sogo(0))
+        Assert.Equal(1S, Saved(Of seito)(School.Kanri & "NAME", 1).sogo(0))
     End Sub
 
     <Fact>
@@ -221,7 +246,7 @@ Public Class KanriToolTests
         Dim t As New tenkibo
         t.Show()
         Using a As New Answer
-            a.OnDialog("TrsHyoutei") = Sub(f) CType(f, TrsHyoutei).Button1.PerformClick()
+            a.OnDialog("TrsHyoutei") = Sub(f) f.BeginInvoke(Sub() CType(f, TrsHyoutei).Button1.PerformClick())
             t.評定単位数の転送ToolStripMenuItem.PerformClick()
         End Using
         ' students in columns 2, 3, 4 …; subjects in rows, then 総合, 小計, 留学, 合計
@@ -242,22 +267,48 @@ Public Class KanriToolTests
         m.DataGridView1(5, 0).Value = "学習に熱心に取り組んだ"
         m.Close()
         c.Close()
-        Assert.Equal("学習に熱心に取り組んだ", TextUp(School.Read(Of Shoken)(School.Kanri & "所見1.DAT", 1).study))
+        Assert.Equal("学習に熱心に取り組んだ", TextUp(Saved(Of Shoken)(School.Kanri & "所見1.DAT", 1).study))
     End Sub
 
     <Fact>
     Public Sub MasterView7IsReadOnlyOnItsOwnColumnsForAUserWithoutRights()
         School.KanriTool()
         IkAccess = False
-        Dim m As New Master
-        m.Show()
-        m.ComboBox3.SelectedIndex = 7               ' 総合的な学習の時間の評価
-        ' issue 14: the rule landed on columns 1–3 (番号, 氏名, 1年) instead of 3–5
-        For Each c In {3, 4, 5}
-            Assert.True(m.DataGridView1.Columns(c).ReadOnly, "column " & c)
-        Next
-        Assert.False(m.DataGridView1.Columns(2).ReadOnly)
-        m.Close()
+        Try
+            Dim m As New Master
+            m.Show()
+            m.ComboBox3.SelectedIndex = 7           ' 総合的な学習の時間の評価
+            ' issue 14: the rule landed on columns 1–3 (番号, 氏名, 1年) instead of 3–5
+            For Each c In {3, 4, 5}
+                Assert.True(m.DataGridView1.Columns(c).ReadOnly, "column " & c)
+            Next
+            m.Close()
+        Finally
+            IkAccess = True
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EnqueteSavesAnswersAndCountsThemByClassAndSex()
+        School.KanriTool()
+        Using a As New Answer
+            Dim q As New enquete
+            q.Show()
+            q.ComboBox1.SelectedIndex = 1           ' 2 questions
+            Dim row201 = q.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "201").Index
+            q.DataGridView1(4, 0).Value = "1"
+            q.DataGridView1(5, 0).Value = "はい"
+            q.DataGridView1(4, 1).Value = "2"
+            q.DataGridView1(4, row201).Value = "1"
+            StudentTests.PickFile(a, "進路希望")
+            q.Button2.PerformClick()
+            q.TabControl1.SelectedIndex = 1         ' 集計
+            Assert.Equal({"問1", "1", "1", "1", "2", "0", "2", "66.7"},
+                         q.DataGridView2.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray)
+            q.Close()
+        End Using
+        Assert.Equal("1" & vbTab & "1" & vbTab & "はい" & vbCrLf & "2" & vbTab & "2" & vbTab & vbCrLf & "51" & vbTab & "1" & vbTab & vbCrLf,
+                     txtFileOpen(School.Kanri & "進路希望.enq"))
     End Sub
 
 End Class

@@ -21,6 +21,10 @@ Friend Module School
         KyoukaStr = "" : kyc = 0 : FixClass = 0 : IkAccess = True : FixClassOnly = False : SelectOnly = False
         kai1 = 45 : kai2 = 45 : gaku1 = 1 : gaku2 = 1 : Gakunen = 1 : ClassMax = 2
         KanriTrs() : ChousaTrs() : GetRecord()
+        ' the rest of ikMAIN_Load: the 換算 and 週数 tables and the code tables
+        MainWindow.Run("GetdefaultTrs")
+        MainWindow.Run("GetdefaultWeeks")
+        CodeFileOpen()
     End Sub
 
     ''' <summary>ikMAIN's dispatch for a 管理ファイル tool (LL 11–15, 30–33, 38–41, …).</summary>
@@ -37,7 +41,7 @@ Friend Module School
         DataDrv = SeisekiDrv
         SeisekiOpen()
         KamokuDataOpen()
-        GetType(ikMAIN).GetMethod("TestOpen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New ikMAIN, Nothing)
+        MainWindow.Run("TestOpen")
         CkFileOpen(SeisekiDrv & "在籍.chk")
     End Sub
 
@@ -73,16 +77,50 @@ Friend Module School
         Next
         m.Close()
         MakeGrade(Kanri, Grade, 45, 2, 1)
-        ' 科目の作成: 現代の国語 (code 1, 2 単位) and 数学Ⅰ (code 61, 3 単位)
+        ' 科目の作成: 現代の国語 and 言語文化 (codes 1, 2; 2 単位) and 数学Ⅰ (code 61, 3 単位)
         GradeTool()
         Dim k As New Kcode
         k.Show()
         k.Grid1(1, 0).Value = "現代の国語"
         k.Grid1(3, 0).Value = "２"
+        k.Grid1(1, 1).Value = "言語文化"
+        k.Grid1(3, 1).Value = "2"
         k.ToolComboBox1.SelectedIndex = 3
         k.Grid1(1, 0).Value = "数学Ⅰ"
         k.Grid1(3, 0).Value = "3"
         k.Close()
+    End Sub
+
+    ''' <summary>Clicks a button as a user does: the tab pages that hold it are brought to the front first.</summary>
+    Public Sub Click(b As Button)
+        Dim p As Control = b.Parent
+        Do While p IsNot Nothing
+            If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        Loop
+        b.PerformClick()
+    End Sub
+
+    ''' <summary>A user's action that has no public trigger (a cell content click, a double click): the control's On… method.</summary>
+    Public Sub Raise(control As Object, method As String, e As EventArgs)
+        control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
+                                  Nothing, {e.GetType}, Nothing).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>
+    ''' A subject in a slot of a test (code at 670, full marks ×10 at 668) or of a term (code at
+    ''' 665), and the scores of records, written with SeisekiWrite as the entry tools write them.
+    ''' </summary>
+    Public Sub Scores(t As Integer, slot As Integer, code As Integer, ParamArray recValue() As Integer)
+        If t < 20 Then
+            SeisekiWrite(t, slot, 670, code)
+            SeisekiWrite(t, slot, 668, 1000)
+        Else
+            SeisekiWrite(t, slot, 665, code)
+        End If
+        For i = 0 To recValue.Length - 1 Step 2
+            SeisekiWrite(t, slot, recValue(i), recValue(i + 1))
+        Next
     End Sub
 
     ''' <summary>Answers kSet (the subject chooser) with a subject and, for a test, its full mark.</summary>

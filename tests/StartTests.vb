@@ -100,6 +100,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub EkamokuSavesAnEnglishNameOnYesAndDropsItOnNo()
+        School.Use()
+        Using a As New Answer
+            Dim k As New ekamoku
+            k.Show()
+            k.Grid1(1, 0).Value = "Japanese"
+            k.ToolStripComboBox1.SelectedIndex = 1      ' the prompt is answered Yes
+            a.Reply = DialogResult.No
+            k.Grid1(1, 0).Value = "Modern Japanese"
+            k.Close()
+            Assert.Equal(2, a.Texts.Count)
+        End Using
+        ChoKamokuOpen()
+        Assert.Equal("Japanese", eKyoukaName(1))
+        Assert.Equal("", eChousaKamoku(1))
+    End Sub
+
+    <Fact>
     Public Sub PasswordAddsAUserWhoLogsIntoTheSchool()
         School.Use()
         Using a As New Answer

@@ -1,0 +1,52 @@
+''' <summary>センター試験処理 and 大学情報 (issue 14 in both).</summary>
+Public Class CenterUniverTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub CenterTransfersTheJapaneseTotalAndLeavesFileOpenForTheOtherTools()
+        School.KanriTool()
+        Using a As New Answer
+            Dim c As New Center
+            c.Show()
+            c.BanTxt.Text = "2"
+            Assert.Equal("井上　花子", c.LinkLabel1.Text)
+            c.RadioButton1.Checked = True                  ' 文系
+            c.DataGridView1(2, 3).Value = "90"             ' 現代文
+            c.DataGridView1(2, 4).Value = "40"             ' 古文
+            c.DataGridView1(2, 5).Value = "30"             ' 漢文
+            c.ToolStripButton1.PerformClick()
+            c.Close()
+        End Using
+        ' issue 14: 転送 closed FILE (#3), which the tools open beside it go on reading
+        TSdataGet(2)
+        Assert.Equal(80.0F, TsData(1, 10))        ' 国語 160 of 200
+        Assert.Equal(80.0F, TsData(6, 10))
+    End Sub
+
+    <Fact>
+    Public Sub UniverListsAnApplicationThatFollowsOneOfAnotherForm()
+        Careers.Use()
+        ' 103 applies to 東西大学 特別 first, then 公募; the rows are cleared again at the end,
+        ' as the other career tests count every application
+        Careers.Apply(103, 0, "123401021131")
+        Careers.Apply(103, 1, "123401021121")
+        Try
+            Dim u As New Univer
+            u.Show()
+            u.TextBox1.Text = "1234"
+            Assert.Equal("東西大学", u.TextBox2.Text)
+            u.ComboBox1.SelectedIndex = 2                  ' 公募推薦入試
+            ' issue 14: the scan of a student stopped at his first application of another 形態
+            Dim rows = u.DataGridView2.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(7).Value) = "上田　次郎").ToList
+            Assert.Single(rows)
+            Assert.Equal("公募", CStr(rows(0).Cells(8).Value))
+            u.Close()
+        Finally
+            Using New Answer
+                Careers.Apply(103, 0, Space(12))
+                Careers.Apply(103, 1, Space(12))
+            End Using
+        End Try
+    End Sub
+
+End Class
