@@ -19,8 +19,8 @@ Public Class Univer
                 Dim r As Integer = 1, i As Integer
                 DataGridView1.Rows.Clear()
                 ' Records of one university must be contiguous in file 21. The scan stops at the
-                ' first record with another Ucode, or after 1001 records.
-                For i = Urec To Urec + 1000
+                ' first record with another Ucode, after 1001 records, or at the end of the file.
+                For i = Urec To Math.Min(Urec + 1000, LOF(21) \ Len(UnvData))
                     FileGet(21, f21, i)                             '大学開催学科の読込み
                     UnvData = f21                                   '大学開催学科のRECに移す
                     If UnvData.Ucode <> Ucode Then Exit For         '検索の最後

@@ -160,14 +160,14 @@ Public Class CareerTests
         s.DataGridView1(2, 2).Value = "99"                    ' A003: no such 県, kept blank
         Assert.Equal("東京都", CStr(s.DataGridView1(3, 1).Value))
         Assert.Equal("", CStr(s.DataGridView1(2, 2).Value))
+        s.ListBox1.SelectedIndex = 1
         Dim before = File.ReadAllBytes(UnvDrv & "専門.DAT")
         ' issue 14: showing a list rewrote every shown record, a blank 県コード as "0"
-        s.ListBox1.SelectedIndex = 1
         s.ComboBox1.SelectedIndex = 1
         s.ComboBox1.SelectedIndex = 0
         Assert.Equal("北高看護専門学校", TextUp(CStr(s.DataGridView1(1, 0).Value)))
-        s.Close()
         Assert.Equal(before, File.ReadAllBytes(UnvDrv & "専門.DAT"))
+        s.Close()
         UnvOpen()
         UcodeToUname("A001")
         Assert.Equal("北高看護専門学校", Uname)

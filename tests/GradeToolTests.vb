@@ -34,7 +34,6 @@ Public Class GradeToolTests
     Public Sub TrsHyouteiPutsTheYearsGradeAndCreditsIntoTheCard()
         School.GradeTool()
         Term(22, 81, 1, 3, 6003)                ' 現代の国語 (2 単位), 103: 6 of 10
-        MainWindow.Run("GetdefaultTrs")
         ' run twice: the year's digit is replaced, not added to
         For i = 1 To 2
             Using a As New Answer

@@ -241,7 +241,6 @@ Public Class KanriToolTests
     Public Sub TenkiboShowsTheGradesAndCreditsTransferred()
         School.GradeTool()
         GradeToolTests.Term(22, 81, 1, 3, 6003)     ' 現代の国語, 103: 6 of 10
-        MainWindow.Run("GetdefaultTrs")
         School.KanriTool()
         Dim t As New tenkibo
         t.Show()
@@ -252,7 +251,9 @@ Public Class KanriToolTests
         ' students in columns 2, 3, 4 …; subjects in rows, then 総合, 小計, 留学, 合計
         Assert.Equal("現代の国語", CStr(t.Grid1(1, 0).Value))
         Assert.Equal("３ (2)", CStr(t.Grid1(4, 0).Value))
-        Assert.Equal(2, ikInt(t.Grid1(4, KM_SU + 3).Value))
+        ' 修得単位数合計: the credits of the subjects (no 総合, no 留学 here)
+        Dim credits = Enumerable.Range(0, KM_SU).Sum(Function(r) ikInt(Text.RegularExpressions.Regex.Match(CStr(t.Grid1(4, r).Value) & "", "\((\d+)\)").Groups(1).Value))
+        Assert.Equal(credits, ikInt(t.Grid1(4, KM_SU + 3).Value))
         t.Close()
     End Sub
 

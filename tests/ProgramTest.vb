@@ -22,7 +22,8 @@ Public MustInherit Class ProgramTest
     Public Sub Dispose() Implements IDisposable.Dispose
         Using New Answer
             For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
-                f.Close()
+                ' ikMAIN's FormClosed ends the application
+                If TypeOf f Is ikMAIN Then f.Dispose() Else f.Close()
             Next
         End Using
         If Errors.Count > 0 Then

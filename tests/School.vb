@@ -45,8 +45,10 @@ Friend Module School
         CkFileOpen(SeisekiDrv & "在籍.chk")
     End Sub
 
-    ''' <summary>Record rec of a random file, read with the test's own file number.</summary>
+    ''' <summary>Record rec of a random file as saved, read with the test's own file number.</summary>
     Public Function Read(Of T As Structure)(file As String, rec As Integer) As T
+        ' reopening the program's files writes out what its file numbers still buffer
+        SeisekiOpen()
         Dim r As New T, b As ValueType = r
         Dim n = FreeFile()
         FileOpen(n, file, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(r))

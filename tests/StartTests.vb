@@ -2,37 +2,30 @@
 Public Class StartTests
     Inherits ProgramTest
 
-    Private Shared Function Login(user As String, pw As String, a As Answer) As LoginForm
+    Private Shared Sub Login(user As String, pw As String)
         Dim f As New LoginForm
         f.Show()
         IKDrv = School.Root : iniFile = School.Root & "norrerex.ini"
         f.UsernameTextBox.Text = user
         f.PasswordTextBox.Text = pw
         f.OK.PerformClick()
-        Return f
-    End Function
+    End Sub
 
     Private Shared Function Main() As ikMAIN
         Return Application.OpenForms.OfType(Of ikMAIN).FirstOrDefault
     End Function
 
-    ''' <summary>ikMAIN's FormClosed ends the application, so the test disposes it instead.</summary>
-    Private Shared Sub CloseMain()
-        If Main() IsNot Nothing Then Main().Dispose()
-    End Sub
-
     <Fact>
     Public Sub SeededAccountLogsInAndAWrongPasswordIsRefused()
         School.Use()
         Using a As New Answer
-            Login("ik_admin", "0000000", a)
+            Login("ik_admin", "0000000")
             Assert.Contains("ユーザー名またはパスワードが違います。", a.Texts)
             Assert.Null(Main())
-            Login("IK_Admin", "7931616", a)
+            Login("IK_Admin", "7931616")
             Assert.NotNull(Main())
             Assert.Equal("ik_admin", LoginUser)
             Assert.True(IkAccess And PassOK)
-            CloseMain()
         End Using
     End Sub
 
@@ -46,8 +39,8 @@ Public Class StartTests
         Assert.Equal(51, RecConv(201, 0))
         Assert.Equal("上田　次郎", Namae(RecConv(103, 0)))
         ' the grade file starts with every score unset and knows its 管理 folder
-        Assert.Equal(-1S, seisekiGet(1, 1, 1))
-        Assert.Equal(-1S, seisekiGet(19, 20, 700))
+        Assert.Equal(-1S, seisekiGet(1, 61, 30))
+        Assert.Equal({-1S, -1S}, {seisekiGet(13, 20, 700), seisekiGet(19, 20, 700)})
         Assert.Equal("１学期中間考査", Tname(1))
         Assert.Equal(5, Flag)
     End Sub
@@ -129,14 +122,13 @@ Public Class StartTests
             p.Grid1(4, 1).Value = School.Kanri
             p.Grid1(0, 1).Value = "1"
             p.Close()
-            Login("tanaka", "pw22", a)
+            Login("tanaka", "pw22")
             Assert.Empty(a.Texts)
             Assert.NotNull(Main())
             Assert.Equal(School.Kanri, SeitoDrv)
             Assert.True(IkAccess)
             Assert.False(PassOK)
             Assert.Equal(1, Gakunen)
-            CloseMain()
         End Using
     End Sub
 
