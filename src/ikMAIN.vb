@@ -1367,7 +1367,7 @@ Public Class ikMAIN
                         UHousiki = ""
                         ' A new array for each code, so columns 8–12 stay empty for codes whose
                         ' first character is not in the list below.
-                        Title = New String(12) {}
+                        Title = Enumerable.Repeat("", 13).ToArray()
                         ' The code layout matches the header: characters 1–4 are 大学, 5–6 学部, 7–8
                         ' 学科, then one character each for 日程, 方式, 形態 and 合否.
                         Title(1) = Mid(UgkCode, 1, 4)

@@ -39,7 +39,7 @@ Public Class StartTests
         Assert.Equal(51, RecConv(201, 0))
         Assert.Equal("上田　次郎", Namae(RecConv(103, 0)))
         ' the grade file starts with every score unset and knows its 管理 folder
-        Assert.Equal(-1S, seisekiGet(1, 61, 30))
+        Assert.Equal(-1S, seisekiGet(3, 61, 30))
         Assert.Equal({-1S, -1S}, {seisekiGet(13, 20, 700), seisekiGet(19, 20, 700)})
         Assert.Equal("１学期中間考査", Tname(1))
         Assert.Equal(5, Flag)
