@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 卒業生台帳: the students of the grade who hold a 卒業生番号 (ChousaData.GradNo, given by
 ''' Master's 卒業生番号), in number order, with what the register keeps of them from NAME (#1),

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 保健処理: the health record Helth (#44 ﾎｹﾝ.DAT) of each student of a class, the fields Card
 ''' and Chousasho show, edited in a grid (each edit writes the record) and printed per class.

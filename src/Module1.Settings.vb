@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Ini files, the settings the program starts with, the user's rights, conversions of values to
 ''' text, and the program's text files.

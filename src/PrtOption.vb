@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 印刷の指示。呼び出し元が PrintDocument1 と CL(0) を決めてから ShowDialog し、prtOK が True なら印刷する。
 ''' CL(0) = 0 は表示中の内容、1 は印刷するクラスを CL(1～ClassMax) に、2 は印刷する生徒を FCK に選ぶ

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 項目別印刷 / 住所録等の作成: the master fields ticked in CheckedListBox1, a row per student of
 ''' the class, printed per class. Reads the open management files #1 NAME, #2 ﾁﾖｳｻｼﾖ, #14 ｺﾒﾝﾄ4.DAT.

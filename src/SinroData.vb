@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 受験結果のまとめ: counts of the grade's 受験校 codes (ExData.DAT #24) by 合否 (the code's 12th
 ''' character), in rows by 形態 (11th character, ComboBox1 0) or by university / school (the

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 出願台帳: every 受験校 code of the grade's students (ExData.DAT #24, 30 slots each) with its
 ''' names from the university master (UcodeToUname), 形態 and 合否, sorted per university

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 入力データチェック: the grade's 受験校 codes (ExData.DAT #24) that the masters do not hold: a
 ''' university code not in 大学.DAT (#21), a 学部・学科 (with 日程・方式 when entered) it does not

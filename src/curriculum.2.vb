@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 選択科目・クラス分け：選択科目の表、クラス別一覧、印刷。
 ''' 生徒ごとの類型・選択群 A～I は #16（選択科目.DAT、sentakukamoku）、新クラスは #17（新クラス.DAT、ClassData）に、

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' アンケート処理: the answers of the grade's students (NAME #1) to up to 30 questions, typed or
 ''' pasted into the 回答 grid, counted per answer by class and sex on the 集計 tab, printed and

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 名簿・集計表 / 生徒一覧・集計・名簿 over the three cohorts of pDrive(1..3). ComboBox1: 0 生徒一覧
 ''' (DataGridView1 counts per class), 1 学級役員, 2 部活動, 3 中学校 (DataGridView1 counts per code of

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 成績カード / 成績推移カード: one student's scores in every test of the year and the term
 ''' grades, a row per subject and a column per test or term, from the open grade files. The

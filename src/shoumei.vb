@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 各種証明書: 在学証明書, 卒業見込証明書 and 卒業証明書, in Japanese or English (CheckBox1), one page
 ''' per student, from NAME (#1: Seito, sex, IntoDate, GradDate), ｺﾒﾝﾄ4.DAT (#14: Birth, roma) and the

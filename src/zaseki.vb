@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' 座席表: a class's seating plan, made, saved as a .zsk file in DataDrv and printed. The file is
 ''' the one frmPhoto reads: the integers class, 0, 0, columns, rows, 0, 0, the three strings
