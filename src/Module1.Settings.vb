@@ -443,10 +443,7 @@ Partial Module Module1
     End Sub
 
     Public Sub ToolGakuSet(ByVal Box As ToolStripComboBox)
-        Box.Items.Clear()
-        For i = 1 To 3
-            Box.Items.Add(GakuStr(i))
-        Next
+        GakuBox(Box.ComboBox)
     End Sub
 #End Region
 

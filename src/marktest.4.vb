@@ -442,20 +442,14 @@ Partial Public Class marktest
     End Sub
 
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
-        Dim p, r As Integer
+        Dim r As Integer
         Dim ss As String
         ListBox3.Items.Clear()
         ListBox4.Items.Clear()
         For Each line As String In TextBox3.Lines
             ss = Trim(line)
-            p = InStr(ss, ",")
-            r = 0
-            If p > 1 Then r = RecConv(ikInt(Strings.Left(ss, p - 1)), Gakunen - 1)
+            r = frmSerial.CardPut(19, ss)
             If r > 0 Then
-                FileGet(19, f19, r)
-                MarkData = f19
-                MarkData.ans = Mid(ss, p + 1)
-                FilePut(19, MarkData, r)
                 ListBox3.Items.Add(trsStrClass(Bangou(r)) & " " & Namae(r))
             ElseIf ss <> "" Then
                 ListBox4.Items.Add(ss)
