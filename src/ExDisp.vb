@@ -356,9 +356,9 @@ Public Class ExDisp
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim c As Integer = CmbNin.SelectedIndex + 1
-        ' Page count is Int(prCount / c) + 1. For example, 5 students at 2 per page gives 3 pages:
-        ' two full pages, then the last page prints only while Flag <= prCount.
-        Dim PCn As Integer = Int(prCount / c) + 1
+        ' Page count is prCount / c rounded up, at least 1. For example, 5 students at 2 per page
+        ' gives 3 pages: two full pages, then the last page prints only while Flag <= prCount.
+        Dim PCn As Integer = Fix((prCount - 1) / c) + 1
         Dim YP As Integer = UpMerge - tm
         Dim rBan As Integer
         Dim bStr As String
@@ -458,8 +458,8 @@ Public Class ExDisp
     End Sub
 
     Private Sub UnvShow(ByVal code As String)                  '大学情報 (Univer) を開く
-        Univer.TextBox1.Text = Strings.Left(code, 4)
         Univer.Show()
+        Univer.TextBox1.Text = Strings.Left(code, 4)
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles uGrid.KeyDown

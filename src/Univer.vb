@@ -5,8 +5,8 @@ Public Class Univer
         ' Nothing happens until Load has set LoadOK, and that includes the call made inside Load
         ' itself.
         If LoadOK Then
-            ' A code whose Val is zero, such as empty or non-numeric text, shows nothing.
-            If Val(c) <> 0 Then
+            ' Empty or non-numeric text, or a code whose Val is zero, shows nothing.
+            If IsNumeric(c) AndAlso Val(c) <> 0 Then
                 Ucode = CInt(c)
                 UdataSerch()
                 ' When no record is found, record 1 is shown with Ucode 1005. Rows are listed only

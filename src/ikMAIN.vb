@@ -811,9 +811,9 @@ Public Class ikMAIN
         temp1 = SeitoDrv.LastIndexOf("回生")
         If temp1 < 0 Then Exit Sub
         temp = Strings.Left(SeitoDrv, temp1)
-        temp1 = temp.LastIndexOf("\")
+        temp1 = temp.LastIndexOfAny({"\"c, "/"c})
         If temp1 < 0 Then Exit Sub
-        temp = Strings.Left(temp, temp1) & "\"
+        temp = Strings.Left(temp, temp1 + 1)
 
         For kumi = 1 To 3
             ' Str adds a leading space to positive numbers, hence Trim. A folder with full-width

@@ -49,4 +49,42 @@ Public Class CenterUniverTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub UniverFromExDispShowsTheUniversityAndIgnoresACodeWithLetters()
+        Careers.Use()
+        Dim x As New ExDisp
+        x.Show()
+        x.ComboBox1.SelectedIndex = 0
+        x.BanTxt.Text = "1"
+        x.uGrid.CurrentCell = x.uGrid(1, 0)
+        x.ToolBarUnvInfo.PerformClick()
+        ' issue 20: the code was set before Show, while Load still skipped the display
+        Dim u = MainWindow.Opened(Of Univer)()
+        Assert.Equal("東西大学", u.TextBox2.Text)
+        u.TextBox1.Text = "10a1"                          ' threw InvalidCastException
+        Assert.Equal("東西大学", u.TextBox2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExDispPrintsFourStudentsTwoAPageOnTwoPages()
+        Careers.Use()
+        Dim x As New ExDisp
+        x.Show()
+        x.CmbNin.SelectedIndex = 1                        ' 2 per page
+        prCount = 4 : Flag = 0 : PageCount = 0
+        For i = 1 To 4
+            prSeitoStr(i) = CStr({101, 102, 201, 202}(i - 1))
+        Next
+        Dim pages = 0, e As Drawing.Printing.PrintPageEventArgs
+        Using b As New Drawing.Bitmap(800, 1100), g = Drawing.Graphics.FromImage(b)
+            Do
+                e = New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(40, 40, 720, 1020), New Drawing.Rectangle(0, 0, 800, 1100), Nothing)
+                GetType(ExDisp).GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(x, {x.PrintDocument1, e})
+                pages += 1
+            Loop While e.HasMorePages
+        End Using
+        ' issue 20: a count that divides by the number per page gave a blank page more
+        Assert.Equal(2, pages)
+    End Sub
+
 End Class

@@ -140,6 +140,19 @@ Public Class KanriToolTests
     End Sub
 
     <Fact>
+    Public Sub TheCohortsAreFoundBesideAManagementFolderWrittenWithSlashes()
+        School.KanriTool()
+        SeitoDrv = School.Kanri.Replace("\", "/")
+        Try
+            MainWindow.Run("GetGakuDrv", 45)
+        Finally
+            SeitoDrv = School.Kanri
+        End Try
+        ' issue 20: a Linux path has no "\" to cut at, and meibo and seitoList found nobody
+        Assert.Equal("青木　一郎", pName(101, 0))
+    End Sub
+
+    <Fact>
     Public Sub AddSeitoPutsAStudentInTheClubOnceOnly()
         Dim f = OpenMeiboOnClubs()
         f.DataGridView1.CurrentCell = f.DataGridView1(0, ClubRow(f, 6))
