@@ -116,7 +116,6 @@ Partial Public Class kousatest
             SelectClass = FixClass
         End If
         DispCL(SelectClass).Checked = True
-        ToolBarJun.Visible = (FixClass = 0)
         ToolBarReplace.Visible = (FixClass = 0)
         ComboBox9.SelectedIndex = KohyoPrtSize
         SplashScreen1.Close()
@@ -208,7 +207,7 @@ Partial Public Class kousatest
         AveGrid.Rows.Add("", "学年平均")
 
         ' ListGrid gets a row only when at least one subject exists.
-        If K_SU > 0 Then ListGrid.Rows.Add("", "")
+        If K_SU > 0 Then ListGrid.Rows.Add("")
 
         DataGridView1.Columns.Add("sum", "合計")
         DataGridView1.Columns.Add("ave", "平均")

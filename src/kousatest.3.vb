@@ -355,6 +355,7 @@ Partial Public Class kousatest
     Private Sub kousaList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles kousaList.SelectedIndexChanged
         SelectClass = -1
         TestC = TcodeGet(kousaList.SelectedIndex + 1)
+        ToolBarJun.Visible = (FixClass = 0 And TJuniCode(TestC) > 0)
         kListDisp()
         ReadData()
 

@@ -90,6 +90,27 @@ Public Class GradeTests
     End Sub
 
     <Fact>
+    Public Sub KousatestShowsATestOfOneSubject()
+        School.GradeTool()
+        School.Scores(6, 1, 1, 1, 75)
+        TestC = 6
+        Dim k As New kousatest
+        k.Show()
+        Assert.Equal("75", Trim(CStr(k.DataGridView1(3, 0).Value)))
+        k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KousatestOffersNoRanksForTheShortTest()
+        School.GradeTool()
+        TestC = 19
+        Dim k As New kousatest
+        k.Show()
+        Assert.False(k.ToolBarJun.Visible)
+        k.Close()
+    End Sub
+
+    <Fact>
     Public Sub HyoukaListsTheTermsSubjectFindsTheStudentOverTheLimitAndShowsHisReport()
         School.GradeTool()
         School.Scores(22, 1, 1, 51, 3025, 52, 8000)
