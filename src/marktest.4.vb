@@ -506,6 +506,7 @@ Partial Public Class marktest
     End Function
 
     Private Sub ToolBarCopy_Click(sender As Object, e As EventArgs) Handles ToolBarCopy.Click
+        TitleStr = MarkFileTitle & "(" & TabControl1.SelectedTab.Text & ")"
         CopySheet(TabGrid())
     End Sub
 

@@ -196,6 +196,22 @@ Public Class GradeTests
     End Sub
 
     <Fact>
+    Public Sub MarktestCopiesATableUnderItsOwnTitle()
+        School.GradeTool()
+        TitleStr = "mt1(個人票)"
+        Using a As New Answer
+            Dim m As New marktest
+            m.Show()
+            StudentTests.PickFile(a, "mt2")
+            m.ToolBarNew.PerformClick()
+            m.TabControl1.SelectedIndex = 1
+            m.ToolBarCopy.PerformClick()
+            m.Close()
+        End Using
+        Assert.StartsWith("mt2(マーク入力)" & vbCrLf, Clipboard.GetText)
+    End Sub
+
+    <Fact>
     Public Sub CorrCountsTheEnrolledStudentsOfTwoSubjectsByDefault()
         School.GradeTool()
         School.Scores(5, 1, 1, 1, 80, 2, 60, 3, 40, 51, 20, 52, 100)
