@@ -132,9 +132,11 @@ Partial Module Module1
 
     Private Sub PasteAt(ByVal Grid As DataGridView, ByVal c0 As Integer, ByVal r As Integer)
         If Not Clipboard.ContainsText Then Exit Sub
+        Grid.EndEdit()
         For Each L As String In Split(Clipboard.GetText.Replace(vbCrLf, vbLf).TrimEnd(ControlChars.Lf), vbLf)
             Do While r < Grid.Rows.Count AndAlso Not Grid.Rows(r).Visible : r += 1 : Loop
-            If r >= Grid.Rows.Count OrElse Grid.Rows(r).IsNewRow Then Exit For
+            If r >= Grid.Rows.Count Then Exit For
+            If Grid.Rows(r).IsNewRow Then Grid.Rows.Add()
             Dim c As Integer = c0
             For Each v As String In Split(L, vbTab)
                 Do While c < Grid.Columns.Count AndAlso Not Grid.Columns(c).Visible : c += 1 : Loop

@@ -76,6 +76,25 @@ Public Class CareerTests
     End Sub
 
     <Fact>
+    Public Sub UnvMakePastesIntoANewUniversityAndOverACellBeingEdited()
+        Careers.Use()
+        Dim u As New UnvMake, g = u.DataGridView1
+        u.Show()
+        u.TextBox1.Text = "5678"
+        g.CurrentCell = g(0, 0)
+        Clipboard.SetText("01" & vbTab & "法学部" & vbCrLf & "02" & vbTab & "経済学部" & vbCrLf)
+        u.貼り付けToolStripMenuItem.PerformClick()
+        Assert.Equal({"01", "02"}, {CStr(g(0, 0).Value), CStr(g(0, 1).Value)})
+        g.CurrentCell = g(1, 0)
+        g.BeginEdit(True)
+        Clipboard.SetText("文学部")
+        u.貼り付けToolStripMenuItem.PerformClick()
+        g.EndEdit()
+        Assert.Equal("文学部", CStr(g(1, 0).Value))
+        u.Close()
+    End Sub
+
+    <Fact>
     Public Sub ExDispSavesATypedCodeAndNamesIt()
         Careers.Use()
         Dim x As New ExDisp
