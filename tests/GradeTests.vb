@@ -90,6 +90,27 @@ Public Class GradeTests
     End Sub
 
     <Fact>
+    Public Sub KousatestShowsATestOfOneSubject()
+        School.GradeTool()
+        School.Scores(6, 1, 1, 1, 75)
+        TestC = 6
+        Dim k As New kousatest
+        k.Show()
+        Assert.Equal("75", Trim(CStr(k.DataGridView1(3, 0).Value)))
+        k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KousatestOffersNoRanksForTheShortTest()
+        School.GradeTool()
+        TestC = 19
+        Dim k As New kousatest
+        k.Show()
+        Assert.False(k.ToolBarJun.Visible)
+        k.Close()
+    End Sub
+
+    <Fact>
     Public Sub HyoukaListsTheTermsSubjectFindsTheStudentOverTheLimitAndShowsHisReport()
         School.GradeTool()
         School.Scores(22, 1, 1, 51, 3025, 52, 8000)
@@ -172,6 +193,22 @@ Public Class GradeTests
         Assert.Equal(1S, seisekiGet(4, 1, 670))
         Assert.Equal({10S, 15S, -1S}, {seisekiGet(4, 1, 1), seisekiGet(4, 1, 2), seisekiGet(4, 1, 3)})
         Assert.Equal(150S, seisekiGet(4, 1, 668))
+    End Sub
+
+    <Fact>
+    Public Sub MarktestCopiesATableUnderItsOwnTitle()
+        School.GradeTool()
+        TitleStr = "mt1(個人票)"
+        Using a As New Answer
+            Dim m As New marktest
+            m.Show()
+            StudentTests.PickFile(a, "mt2")
+            m.ToolBarNew.PerformClick()
+            m.TabControl1.SelectedIndex = 1
+            m.ToolBarCopy.PerformClick()
+            m.Close()
+        End Using
+        Assert.StartsWith("mt2(マーク入力)" & vbCrLf, Clipboard.GetText)
     End Sub
 
     <Fact>
