@@ -79,6 +79,7 @@ Partial Public Class Hyouka
             TabControl1.TabPages.Remove(TabPage5)
             TabControl1.TabPages.Remove(TabPage4)
             TabControl1.TabPages.Remove(TabPage3)
+            ToolFind.Visible = False
         End If
 
         ToolRank.SelectedIndex = If(RankType = 1, 1, 0)
@@ -166,7 +167,7 @@ Partial Public Class Hyouka
 
     Private Sub wGrid_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles wGrid.CellValueChanged
         If Not LoadOK Or e.RowIndex < 0 Or e.ColumnIndex < 1 Then Exit Sub
-        ' 授業週数は読むだけ（週数.Dat）。ほかは学期の合計として保存
+        ' 授業週数は 週数の登録（Button13）で 週数.Dat に。ほかは学期の合計として保存
         If e.RowIndex >= 1 Then SeisekiWrite(19 + e.ColumnIndex, 82 + e.RowIndex, 663, ikInt(wGrid(e.ColumnIndex, e.RowIndex).Value))
         abDataGet()
     End Sub
@@ -208,7 +209,62 @@ Partial Public Class Hyouka
         allBunpu.Show()
     End Sub
 
-    Private Sub ToolBarPrint_Click(sender As Object, e As EventArgs) Handles ToolBarPrint.Click
+    Private Sub ToolBarBunpu_Click(sender As Object, e As EventArgs) Handles ToolBarBunpu.Click
+        Dim r As Integer
+        DataRead()
+        ' 生徒の評価平均値 sAve を 10 倍して分布をとる
+        Haiten = 10 * If(RankType = 1, 5, RankMax)
+        DataType = 1
+        For r = 1 To MaxNinzu
+            Tokuten(r) = If(sAve(r) >= 0, CInt(sAve(r) * 10), -1)
+        Next
+        TitleStr = Me.Text & "/" & GakkiList.Text & "/" & ToolRank.Text & "の評価平均値(×10)"
+        bunpu.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        sCard.Show()
+        sCard.ComboBox1.SelectedIndex = ComboBox1.SelectedIndex
+        sCard.BanTxt.Text = BanTxt.Text
+    End Sub
+
+    Private Sub ToolFind_Click(sender As Object, e As EventArgs) Handles ToolFind.Click
+        ' 検索の規則 0「不認定科目を有する生徒」、過年度の不認定科目の列も表示
+        fComb.SelectedIndex = 0
+        Ck1.Checked = True
+        TabControl1.SelectedTab = TabPage4
+        FindIT()
+    End Sub
+
+    ''' <summary>&lt;&lt; / &gt;&gt;：組の中で前・次の番号の生徒（minNo～maxNo）</summary>
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click, Button4.Click
+        Dim no As Integer = (ComboBox1.SelectedIndex + 1) * 100 + ikInt(BanTxt.Text)
+        Do
+            no += If(sender Is Button3, -1, 1)
+            If no Mod 100 = 0 Or no < minNo Or no > maxNo Then Exit Sub
+        Loop Until RecConv(no, Gakunen - 1) > 0
+        BanTxt.Text = CStr(no Mod 100)
+    End Sub
+
+    ''' <summary>授業週数の行を weeks(Gakunen, 学期) とし、プロパティ（Dialog.writeWeeks）と同じ形で 週数.Dat に書く</summary>
+    Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
+        Dim g, gs, fn As Integer
+        For gs = 1 To 3 - GakkiType
+            weeks(Gakunen, gs) = ikInt(wGrid(gs, 0).Value)
+        Next
+        weeks(Gakunen, 0) = weeks(Gakunen, 1) + weeks(Gakunen, 2) + weeks(Gakunen, 3)
+        TotalWeek = weeks(Gakunen, 0)
+        fn = FreeFile()
+        FileOpen(fn, IKDrv & "週数.Dat", OpenMode.Output)
+        For g = 1 To 3
+            For gs = 1 To 3 - GakkiType
+                Write(fn, weeks(g, gs))
+            Next
+        Next
+        FileClose(fn)
+    End Sub
+
+    Private Sub ToolBarPrint_Click(sender As Object, e As EventArgs) Handles ToolBarPrint.Click, ToolStripButton2.Click
         Dim c, r As Integer
         PageCount = 0
         PrintPropIndex = 0
@@ -488,6 +544,8 @@ Partial Public Class Hyouka
         Dim sum(3), cnt(3) As Integer
         Dim a(10) As Integer
         T_Rec = RecConv((ComboBox1.SelectedIndex + 1) * 100 + ikInt(BanTxt.Text), Gakunen - 1)
+        Button3.Enabled = T_Rec > 0
+        Button4.Enabled = T_Rec > 0
         If TabControl1.SelectedTab Is TabPage1 Then
             ToolBarPrint.Enabled = T_Rec > 0
             ToolStripButton2.Enabled = ToolBarPrint.Enabled

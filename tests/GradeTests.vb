@@ -114,6 +114,38 @@ Public Class GradeTests
     End Sub
 
     <Fact>
+    Public Sub HyoukaRegistersTheWeeksAsTheNextStartReadsThem()
+        School.GradeTool()
+        Dim h As New Hyouka
+        h.Show()
+        h.wGrid(1, 0).Value = "12"
+        h.wGrid(3, 0).Value = "10"
+        School.Click(h.Button13)
+        h.Close()
+        ReDim weeks(3, 3)
+        MainWindow.Run("GetdefaultWeeks")
+        IO.File.Delete(IKDrv & "週数.Dat")
+        Assert.Equal({22, 12, 0, 10}, {weeks(1, 0), weeks(1, 1), weeks(1, 2), weeks(1, 3)})
+    End Sub
+
+    <Fact>
+    Public Sub HyoukaStepsToThePreviousAndNextStudentOfTheClass()
+        School.GradeTool()
+        Dim h As New Hyouka
+        h.Show()
+        h.TabControl1.SelectedTab = h.TabPage1
+        h.ComboBox1.SelectedIndex = 0
+        h.BanTxt.Text = "2"
+        School.Click(h.Button4)
+        Assert.Equal("上田　次郎", h.LinkLabel1.Text)
+        School.Click(h.Button3)
+        School.Click(h.Button3)
+        School.Click(h.Button3)     ' 101 is the class's first: it stays
+        Assert.Equal("青木　一郎", h.LinkLabel1.Text)
+        h.Close()
+    End Sub
+
+    <Fact>
     Public Sub KyoukaTestRanksTwoTestsAndTransfersTheRanksToATermKeepingAbsences()
         School.GradeTool()
         School.Scores(2, 1, 2, 1, 95, 2, 70, 3, 50, 51, 30, 52, 80)
