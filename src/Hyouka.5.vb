@@ -265,6 +265,7 @@ Partial Public Class Hyouka
     End Sub
 
     Private Sub ToolBarPrint_Click(sender As Object, e As EventArgs) Handles ToolBarPrint.Click, ToolStripButton2.Click
+        ' 印刷プレビューも同じ道：PrtOption の「プレビュー」で、印刷するページを表示する
         Dim c, r As Integer
         PageCount = 0
         PrintPropIndex = 0
