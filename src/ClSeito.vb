@@ -37,7 +37,7 @@ End Class
 Partial Module Module1
     ''' <summary>
     ''' Opens the class list at (x, y) for the tool callerId (1 Hyouka 通知票, 2 Card, 3 kousatest
-    ''' 個人票, 6 marktest, 9 kousatest 得点確認票, 11 ExDisp, 12 Center): the class of the tool's
+    ''' 個人票, 6 marktest, 9 kousatest 得点確認票, 11 ExDisp, 12 Center, 26 kyoukaTest 成績個人票): the class of the tool's
     ''' class box, ban the seat shown.
     ''' </summary>
     Public Sub ClassSeito(ByVal ban As String, ByVal callerId As Integer, ByVal x As Integer, ByVal y As Integer)
@@ -51,6 +51,7 @@ Partial Module Module1
             Case 9 : cb = kousatest.ComboBox7 : tb = kousatest.BanTxt2
             Case 11 : cb = ExDisp.ComboBox1 : tb = ExDisp.BanTxt
             Case 12 : cb = Center.ComboBox2 : tb = Center.BanTxt
+            Case 26 : cb = kyoukaTest.ComboBox4 : tb = kyoukaTest.BanTxt
             Case Else : Exit Sub
         End Select
         ClSeito.ListDisp(cb, tb, g, ban)

@@ -287,14 +287,14 @@ Partial Module Module1
         Return r
     End Function
 
-    ' Gprint のグラフ：行 0～Flag-1 の科目（列 0 科目名 1 得点 2 得点％ 3 偏差値 6 平均 7 最高 8 最低 10 配点）
+    ' Gprint のグラフ：行 0～Flag-1 の科目（列 0 科目名 1 得点 2 得点％ 3 偏差値 6 平均 7 最高 8 最低、最後の列 配点）
     Private Sub GraphPrt(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
         Dim n As Integer = Math.Min(Flag, Grid.Rows.Count)
         Dim f As New Font(PrtFont.Name, NewSize * 0.8F)
         h = Math.Min(h, w / 2) - f.GetHeight(g)
         If n < 1 Or h < 60 Then Exit Sub
         Dim Num = Function(c As Integer, r As Integer) CSng(ikDbl(CStr(Grid(c, r).Value)))
-        Dim Pc = Function(c As Integer, r As Integer) If(Num(10, r) > 0, Num(c, r) / Num(10, r) * 100, 0)
+        Dim Pc = Function(c As Integer, r As Integer) If(Num(Grid.Columns.Count - 1, r) > 0, Num(c, r) / Num(Grid.Columns.Count - 1, r) * 100, 0)
         Dim sf As New StringFormat With {.Alignment = StringAlignment.Center}
         If Gprint = 2 Then
             ' レーダーチャート：偏差値 20～80、細線は 50

@@ -298,7 +298,7 @@ Partial Public Class kyoukaTest
 
         Dim files As String() = Directory.GetFiles(dp, "*.ptn")
         For Each sfile As String In files
-            i = sfile.LastIndexOf("\")
+            i = sfile.LastIndexOfAny({"\"c, "/"c})
             s = Microsoft.VisualBasic.Right(sfile, sfile.Length - i - 1)
             BaseFileList.Items.Add(s)
         Next

@@ -119,6 +119,7 @@ Partial Public Class kyoukaTest
 
         DataGridView1.Columns.Clear()
         AveGrid.Columns.Clear()
+        fGrid.Columns.Clear()
         DataGridView1.Columns.Add("0", "番号")
         DataGridView1.Columns.Add("1", "生徒氏名")
         For i = 1 To K_su
@@ -131,6 +132,7 @@ Partial Public Class kyoukaTest
             DataGridView1.Columns(c).SortMode = DataGridViewColumnSortMode.NotSortable
             DataGridView1.Columns(c).Width = If(c = 1, 115, If(c = 0, 50, 60))
             If c > 1 Then DataGridView1.Columns(c).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            fGrid.Columns.Add(CStr(c), DataGridView1.Columns(c).HeaderText)
             AveGrid.Columns.Add(CStr(c), "")
             AveGrid.Columns(c).Width = DataGridView1.Columns(c).Width
             AveGrid.Columns(c).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -144,7 +146,7 @@ Partial Public Class kyoukaTest
     Private Sub pDisp(r As Integer, G As DataGridView)
         Dim i, n As Integer
         Dim s As Single = 0
-        If SelectClass > 0 Then
+        If SelectClass > 0 And G Is DataGridView1 Then
             n = G.Rows.Add(Bangou(r) Mod 100, Namae(r))
         Else
             n = G.Rows.Add(trsStrClass(Bangou(r)), Namae(r))

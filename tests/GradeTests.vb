@@ -142,6 +142,73 @@ Public Class GradeTests
         Assert.True(ranks(0) > ranks(4))
     End Sub
 
+    ''' <summary>kyoukaTest on 言語文化 of tests 2 and 3 (井上 absent from test 3), ranked at the sixth target average.</summary>
+    Private Shared Function OpenKyoukaTest() As kyoukaTest
+        School.GradeTool()
+        School.Scores(2, 1, 2, 1, 95, 2, 70, 3, 50, 51, 30, 52, 80)
+        School.Scores(3, 1, 2, 1, 90, 2, -2, 3, 55, 51, 20, 52, 75)
+        Dim k As New kyoukaTest
+        k.Show()
+        k.ComboBox1.SelectedIndex = 0
+        School.Raise(k.kGrid, "OnCellClick", New DataGridViewCellEventArgs(1, 1))
+        School.Raise(k.kGrid, "OnCellClick", New DataGridViewCellEventArgs(1, 2))
+        School.Click(k.Button2)
+        k.ComboBox2.SelectedIndex = 5
+        Return k
+    End Function
+
+    <Fact>
+    Public Sub KyoukaTestSavesItsCriteriaWhichTheListOffersAndReadsBack()
+        Using a As New Answer
+            Dim k = OpenKyoukaTest()
+            Dim avg = k.ComboBox2.Text
+            k.hGrid(2, 1).Value = "77"
+            a.OnDialog("fileIO") = Sub(f)
+                                       CType(f, fileIO).TextBox1.Text = "基準"
+                                       CType(f, fileIO).Button1.PerformClick()
+                                   End Sub
+            k.ToolBarSave.PerformClick()
+            Assert.True(File.Exists(School.Grade & "基準.ptn"))
+            k.ComboBox2.SelectedIndex = 0
+            k.BaseFileList.SelectedIndex = k.BaseFileList.Items.IndexOf("基準.ptn")
+            Assert.Equal(avg, k.ComboBox2.Text)
+            Assert.Equal("77", CStr(k.hGrid(2, 1).Value))
+            k.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KyoukaTestFindsStudentsByAveragePercentAndByAbsence()
+        Dim k = OpenKyoukaTest()
+        Dim names = Function() k.fGrid.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(1).Value)).ToArray
+        k.TabControl1.SelectedTab = k.TabPage5
+        k.CmbFind.SelectedIndex = 0
+        k.Jtxt1.Text = "70"
+        k.Jtxt2.Text = "92.5"
+        k.Button5.PerformClick()
+        ' averages 92.5, 70 (test 2 alone), 52.5, 25, 77.5
+        Assert.Equal({"青木　一郎", "井上　花子", "小川　桃子"}, names())
+        k.CmbFind.SelectedIndex = 2
+        k.Button5.PerformClick()
+        Assert.Equal({"井上　花子"}, names())
+        k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KyoukaTestShowsThePersonalSheetAndStepsToTheNextStudent()
+        Dim k = OpenKyoukaTest()
+        k.TabControl1.SelectedTab = k.TabPage3
+        k.ComboBox4.SelectedIndex = 0
+        k.BanTxt.Text = "2"
+        Assert.Equal("井上　花子", k.LinkLabel1.Text)
+        ' 70 of 95, 80, 70, 50, 30 in test 2; absent from test 3
+        Assert.Equal({"70", "3", "欠席"}, {CStr(k.sGrid(1, 0).Value), CStr(k.sGrid(4, 0).Value), CStr(k.sGrid(1, 1).Value)})
+        k.UP.PerformClick()
+        Assert.Equal("上田　次郎", k.LinkLabel1.Text)
+        Assert.Equal("総合成績", CStr(k.sGrid(0, 2).Value))
+        k.Close()
+    End Sub
+
     <Fact>
     Public Sub MarktestGradesTheAnswersAndTransfersTheTotalsToATest()
         School.GradeTool()
