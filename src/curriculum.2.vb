@@ -320,7 +320,7 @@ Partial Public Class curriculum
         LoadOK = True
     End Sub
 
-    '選択（科目番号か科目名）・新クラス・特記事項の入力を書き込む
+    '選択（科目番号か科目名）・固定・新クラス・特記事項の入力を書き込む
     Private Sub ChoiceSave(ByVal Grid As DataGridView, ByVal c As Integer, ByVal row As Integer)
         Dim r As Integer = Grid.Rows(row).Tag
         Dim s As String = Trim(CStr(Grid(c, row).Value) & "")
@@ -338,6 +338,11 @@ Partial Public Class curriculum
                 If g = 0 Then kamoku.Ruikei = k Else kamoku.Gun(g - 1) = k
                 FilePut(16, kamoku, r)
                 Grid(c, row).Value = Mei(g, k)
+            Case 17
+                GetClass(r)
+                cldata.Fix = If(s <> "" And cldata.NewClass > 0, 1, 0)
+                FilePut(17, cldata, r)
+                Grid(c, row).Value = If(cldata.Fix = 1, "固", "")
             Case 18
                 GetClass(r)
                 k = ikInt(s)

@@ -39,7 +39,7 @@ Partial Public Class curriculum
         Next
     End Sub
 
-    '科目別集計表：ChkGR(x, g) の群の科目ごとに、行の Tag は検索条件（群ごとの科目番号）
+    '科目別集計表：ChkGR(x, g) の群の科目ごとに、行の Tag は検索条件（群ごとの科目番号、-1 は未選択）
     Private Sub SumDisp(ByVal Grid As DataGridView, ByVal x As Integer, ByVal isNew As Boolean)
         Dim g, k, c As Integer
         Count(isNew)
@@ -49,7 +49,7 @@ Partial Public Class curriculum
                 For k = 0 To MaxK(g)
                     Dim w As DataGridViewRow = Grid.Rows(Grid.Rows.Add())
                     Dim cd(9) As Integer
-                    cd(g) = k
+                    cd(g) = If(k = 0, -1, k)
                     w.Tag = cd
                     w.Cells(0).Value = KGrid.Columns(g + 1).HeaderText
                     w.Cells(1).Value = If(k = 0, "（未選択）", Mei(g, k))
@@ -83,6 +83,7 @@ Partial Public Class curriculum
                 If Mid(key, g * 2 + 1, 2) <> "--" Then
                     cd(g) = ikInt(Mid(key, g * 2 + 1, 2))
                     s &= If(s = "", "", "・") & If(cd(g) = 0, "なし", Mei(g, cd(g)))
+                    If cd(g) = 0 Then cd(g) = -1
                 End If
             Next
             Dim w As DataGridViewRow = sumGrid.Rows(sumGrid.Rows.Add())
@@ -116,7 +117,7 @@ Partial Public Class curriculum
         Return {CmbRuikei, CmbA, CmbB, CmbC, CmbD, CmbE, CmbF, CmbG, CmbH, CmbI}(g)
     End Function
 
-    '条件（性別と、群ごとの科目：AND か OR）に合う生徒。unset では新クラス未決定の生徒
+    '条件（性別と、群ごとの科目：AND か OR、空欄は未選択）に合う生徒。unset では新クラス未決定の生徒
     Private Sub FindDisp(ByVal unset As Boolean)
         Dim hit, any As Boolean
         Dim k As Integer
@@ -126,8 +127,9 @@ Partial Public Class curriculum
             hit = Not CheckBox1.Checked : any = False
             For g As Integer = 0 To 9
                 k = FindBox(g).SelectedIndex
-                If k > 0 Then
+                If k <> 0 Then
                     any = True
+                    k = Math.Max(k, 0)
                     If CheckBox1.Checked Then hit = hit Or Choice(g) = k Else hit = hit And Choice(g) = k
                 End If
             Next
@@ -173,7 +175,7 @@ Partial Public Class curriculum
             cldata.NewClass = ComboBox7.SelectedIndex + 1
             cldata.NewBan = 0
             cldata.Fix = 1
-            FilePut(17, cldata, w.Tag)
+            FilePut(17, cldata, CInt(w.Tag))
         Next
     End Sub
 
