@@ -249,7 +249,7 @@ Public Class Center
                     Not (ComboBox1.SelectedIndex = 2 And BunRi <> 2) AndAlso            '理系のみ表示
                     Not (ComboBox1.SelectedIndex = 3 And CenterData.Ten(32) < 0) AndAlso
                     Not (ComboBox1.SelectedIndex = 4 And CenterData.Ten(33) < 0) Then
-                    DataGridView3.Rows.Add(reck + 1)
+                    DataGridView3.Rows.Add(CObj(reck + 1))
                     DataGridView3.Item(1, reck).Value = trsStrClass(i)
                     DataGridView3.Item(2, reck).Value = Namae(Rec2)
                     DataGridView3.Item(3, reck).Value = Kata(BunRi)

@@ -24,6 +24,24 @@ Public Class CenterUniverTests
     End Sub
 
     <Fact>
+    Public Sub CenterListsEachStudentWithATrackOnceNumbered()
+        School.KanriTool()
+        Dim c As New Center
+        c.Show()
+        For Each b In {"1", "3"}
+            c.BanTxt.Text = b
+            c.RadioButton2.Checked = True                  ' 理系
+        Next
+        c.TabControl1.SelectedIndex = 1
+        DispCL(1).Checked = True
+        ' issue 20: Rows.Add(n) added n blank rows with no number
+        Dim rows = c.DataGridView3.Rows.Cast(Of DataGridViewRow).Where(Function(w) Not w.IsNewRow).ToList
+        Assert.Equal("青木　一郎", CStr(rows.Single(Function(w) CStr(w.Cells(1).Value) = "101").Cells(2).Value))
+        Assert.All(rows, Sub(w) Assert.Equal(w.Index + 1, w.Cells(0).Value))
+        c.Close()
+    End Sub
+
+    <Fact>
     Public Sub UniverListsAnApplicationThatFollowsOneOfAnotherForm()
         Careers.Use()
         ' 103 applies to 東西大学 特別 first, then 公募; the rows are cleared again at the end,
