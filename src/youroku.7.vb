@@ -272,9 +272,8 @@ Partial Public Class youroku
         yStartIdx = ComboBox1.SelectedIndex
 
         For i = 1 To 3
-            ' The three year rows take the selected item and the two after it. Selecting one of
-            ' the last two items makes Items.Item go out of range.
-            yGrid.Item(0, i - 1).Value = wareki & ComboBox1.Items.Item(yStartIdx + i - 1).ToString & "年度"
+            ' The three year rows take the selected year and the two after it, written as the items are.
+            yGrid.Item(0, i - 1).Value = wareki & If(yStartIdx + i = 1, "元", Microsoft.VisualBasic.Right(Str(yStartIdx + i), 2)) & "年度"
         Next
 
     End Sub
