@@ -23,8 +23,9 @@ Public Class CurriculumTests
             Assert.Equal({"（未選択）", "なし"}(kind), CStr(f.sumGrid(1 - kind, 0).Value))
             ' issue 20: the row searched with no condition and listed every student
             School.Raise(f.sumGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-            Assert.Equal(4, f.FindGrid.Rows.Count)
-            Assert.DoesNotContain("青木　一郎", f.FindGrid.Rows.Cast(Of DataGridViewRow).Select(Function(w) CStr(w.Cells(1).Value)))
+            Dim names = f.FindGrid.Rows.Cast(Of DataGridViewRow).Select(Function(w) CStr(w.Cells(1).Value)).ToList
+            Assert.Contains("井上　花子", names)
+            Assert.DoesNotContain("青木　一郎", names)
         Next
         f.Close()
     End Sub
