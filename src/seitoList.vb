@@ -184,6 +184,30 @@ Partial Public Class seitoList
 
         GakuBox(CmbGaku)
         CmbGaku.SelectedIndex = Gakunen - 1
+
+        '担任一覧は組ごとに各学年の担任（TanninOpen が読んだ Tannin）
+        Grid4.AllowUserToAddRows = False
+        Grid4.Columns.Add("Kumi", "組")
+        Grid4.Columns(0).ReadOnly = True
+        For i = 1 To 3
+            Grid4.Columns.Add("T" & i, GakuStr(i))
+        Next
+        For i = 1 To ClassMax
+            Grid4.Rows.Add(ClassStr(i), Tannin(0, i), Tannin(1, i), Tannin(2, i))
+        Next
+        '連絡票の行（行の挿入・削除で増減）
+        Grid5.Rows.Add(10)
+    End Sub
+
+    '### 担任の保存　kanri.ini の [担任] "学年-組"（TanninOpen が読む形）
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim g, c As Integer
+        For c = 1 To ClassMax
+            For g = 1 To 3
+                IniFileWrite("担任", g & "-" & c, Grid4(g, c - 1).Value, SeitoDrv & "kanri.ini")
+            Next
+        Next
+        TanninOpen(SeitoDrv, ClassMax)
     End Sub
 
     Private Sub ckDisp_CheckedChanged(sender As Object, e As EventArgs)
@@ -369,16 +393,130 @@ Partial Public Class seitoList
         FileClose(fn)
     End Sub
 
-    Private Function ChkFile(btn As String, title As String) As String
-        FileExt = "chk"
+    Private Function ChkFile(btn As String, title As String, Optional ext As String = "chk") As String
+        FileExt = ext
         fileIO.TextBox1.Text = ""
         fileIO.TextBox1.ReadOnly = (btn = "開く")
         fileIO.Button1.Text = btn
         fileIO.Text = title
         fileIO.ShowDialog()
-        If IkFilename <> "" Then ToolStripStatusLabel1.Text = IkFilename & ".chk"
+        If IkFilename <> "" Then ToolStripStatusLabel1.Text = IkFilename & "." & ext
         Return IkFilename
     End Function
+
+    '### 連絡票を開く・保存（テキスト：１行目はタイトル、以下　項目 TAB 内容）
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If ChkFile("開く", "連絡票を開く", "txt") = "" Then Exit Sub
+        Dim L() As String = Split(Strings.Replace(txtFileOpen(DataDrv & IkFilename & ".txt"), vbCr, ""), vbLf)
+        TextBox1.Text = L(0)
+        Grid5.Rows.Clear()
+        For i As Integer = 1 To UBound(L)
+            If L(i) <> "" Then Grid5.Rows.Add(Split(L(i), vbTab))
+        Next
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If ChkFile("保存", "連絡票の保存", "txt") = "" Then Exit Sub
+        Dim s As String = TextBox1.Text & vbCrLf
+        For Each r As DataGridViewRow In Grid5.Rows
+            s &= r.Cells(0).Value & vbTab & r.Cells(1).Value & vbCrLf
+        Next
+        txtFileSave(DataDrv & IkFilename & ".txt", s)
+    End Sub
+
+    '### 表示中のタブの表
+    Private Function TabGrid() As DataGridView
+        Return {Grid1, Grid2, Grid3, Grid5, Grid4, fGrid, Grid1}(Math.Max(0, TabControl1.SelectedIndex))
+    End Function
+
+    Private Function MenuGrid() As DataGridView
+        Return If(TryCast(ContextMenuStrip1.SourceControl, DataGridView), TabGrid())
+    End Function
+
+    Private Sub TitleSet()
+        TitleStr = If(TabGrid() Is Grid5, TextBox1.Text, GakuStr(Gaku) & "　" & TabControl1.SelectedTab.Text & If(TabGrid() Is Grid3, "　" & CmbClass.Text, ""))
+    End Sub
+
+    Private Sub ToolBarPrint_Click(sender As Object, e As EventArgs) Handles ToolBarPrint.Click
+        PageCount = 0
+        CL(0) = 0
+        TitleSet()
+        PrtOption.PrintDocument1 = PrintDocument1
+        PrtOption.ShowDialog()
+        If prtOK Then PrintDocument1.Print()
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        RowBoldSet(0)
+        SheetPrt(TabGrid(), sender, e)
+    End Sub
+
+    Private Sub ToolBarCopy_Click(sender As Object, e As EventArgs) Handles ToolBarCopy.Click
+        TitleSet()
+        CopySheet(TabGrid())
+    End Sub
+
+    '### 反転　学年の生徒の選択を入れ替える
+    Private Sub ToolReverse_Click(sender As Object, e As EventArgs) Handles ToolReverse.Click
+        Dim no, Rc1 As Integer
+        For no = 101 To ClassMax * 100 + 99
+            Rc1 = RecConv(no, Gaku - 1)
+            If Rc1 > 0 Then FCK(Rc1) = If(FCK(Rc1) > 0, 0, 1)
+        Next
+        SelectDisp()
+        MarkDisp()
+    End Sub
+
+    Private Sub コピーToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles コピーToolStripMenuItem.Click
+        CopyGrid(MenuGrid())
+    End Sub
+
+    Private Sub 切り取りToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 切り取りToolStripMenuItem.Click
+        Cut(MenuGrid())
+    End Sub
+
+    Private Sub 貼り付けToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 貼り付けToolStripMenuItem.Click
+        Paste(MenuGrid())
+    End Sub
+
+    '### 行の挿入（上・下）・削除　選択した生徒一覧は NO を振り直し、行数 MaxNinzu のまま選択を読み直す
+    Private Sub RowEdit_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click, ToolStripMenuItem2.Click, 行の削除ToolStripMenuItem.Click
+        Dim Grid As DataGridView = MenuGrid()
+        If Grid.CurrentCell Is Nothing Then Exit Sub
+        Dim r As Integer = Grid.CurrentCell.RowIndex
+        If sender Is 行の削除ToolStripMenuItem Then
+            Grid.Rows.RemoveAt(r)
+        Else
+            Grid.Rows.Insert(r + If(sender Is ToolStripMenuItem2, 1, 0), 1)
+        End If
+        If Grid IsNot Grid2 Then Exit Sub
+        loadOK = False
+        Do While Grid2.Rows.Count < MaxNinzu
+            Grid2.Rows.Add()
+        Loop
+        NoDisp(Grid2, 0)
+        loadOK = True
+        Grid2_CellValueChanged(Grid2, New DataGridViewCellEventArgs(1, 0))
+        MarkDisp()
+    End Sub
+
+    '### 生徒一覧の現在のセルの生徒（組×100＋番号）
+    Private Function Grid1No() As Integer
+        Dim c As Integer = Grid1.CurrentCell.ColumnIndex \ 3 + 1
+        Return c * 100 + ikInt(Grid1(3 * c - 3, Grid1.CurrentCell.RowIndex).Value)
+    End Function
+
+    Private Sub 写真を表示ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 写真を表示ToolStripMenuItem.Click
+        PhotoDisp(RecConv(Grid1No(), Gaku - 1))
+    End Sub
+
+    Private Sub 生徒カードを表示ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 生徒カードを表示ToolStripMenuItem.Click
+        Dim ban As Integer = Grid1No()
+        Card.Show()
+        Card.ComboBox1.SelectedIndex = Gaku - 1
+        Card.ComboBox3.SelectedIndex = ban \ 100 - 1
+        Card.BanTxt.Text = CStr(ban Mod 100)
+    End Sub
 
     '### 生徒写真
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click

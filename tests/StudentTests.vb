@@ -74,6 +74,62 @@ Public Class StudentTests
     End Sub
 
     <Fact>
+    Public Sub SeitoListSavesTheTanninThatTanninOpenReads()
+        School.KanriTool()
+        Dim s As New seitoList
+        s.Show()
+        s.Grid4(1, 1).Value = "山田　一郎"
+        School.Click(s.Button2)
+        s.Close()
+        ReDim Tannin(2, 0)
+        TanninOpen(School.Kanri, 2)
+        Assert.Equal("山田　一郎", Tannin(0, 2))
+        Assert.Equal("", Tannin(0, 1))
+    End Sub
+
+    <Fact>
+    Public Sub SeitoListSavesANoticeAndOpensItAgain()
+        School.KanriTool()
+        Using a As New Answer
+            Dim s As New seitoList
+            s.Show()
+            s.TextBox1.Text = "面談のお知らせ"
+            s.Grid5(0, 1).Value = "日時"
+            s.Grid5(1, 1).Value = "７月２０日"
+            StudentTests.PickFile(a, "面談")
+            School.Click(s.Button3)
+            s.Close()
+            s = New seitoList
+            s.Show()
+            StudentTests.PickFile(a, "面談")
+            School.Click(s.Button1)
+            Assert.Equal("面談のお知らせ", s.TextBox1.Text)
+            Assert.Equal("７月２０日", CStr(s.Grid5(1, 1).Value))
+            Assert.Equal(10, s.Grid5.Rows.Count)
+            s.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeitoListRowDeleteAndInsertKeepTheSelectionOfTheRowsLeft()
+        School.KanriTool()
+        FCK = New Byte(500) {}
+        Dim s As New seitoList
+        s.Show()
+        s.女子を選択ToolStripMenuItem.PerformClick()
+        s.TabControl1.SelectedTab = s.TabPage2
+        s.Grid2.CurrentCell = s.Grid2(1, 0)
+        s.行の削除ToolStripMenuItem.PerformClick()
+        Assert.Equal(0, CInt(FCK(2)))
+        Assert.Equal(1, CInt(FCK(52)))
+        s.ToolStripMenuItem3.PerformClick()
+        Assert.Equal("小川　桃子", CStr(s.Grid2(2, 1).Value))
+        Assert.Equal(2, CInt(s.Grid2(0, 1).Value))
+        Assert.Equal(MaxNinzu + 1, s.Grid2.Rows.Count)
+        s.Close()
+    End Sub
+
+    <Fact>
     Public Sub FileIOListsTheFolderFilesOfTheExtensionAndCancelGivesNothing()
         School.KanriTool()
         FileExt = "chk"
