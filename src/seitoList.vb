@@ -400,7 +400,7 @@ Partial Public Class seitoList
         fileIO.Button1.Text = btn
         fileIO.Text = title
         fileIO.ShowDialog()
-        If IkFilename <> "" Then ToolStripStatusLabel1.Text = IkFilename & "." & ext
+        If IkFilename <> "" And ext = "chk" Then ToolStripStatusLabel1.Text = IkFilename & ".chk"
         Return IkFilename
     End Function
 
@@ -482,7 +482,8 @@ Partial Public Class seitoList
     '### 行の挿入（上・下）・削除　選択した生徒一覧は NO を振り直し、行数 MaxNinzu のまま選択を読み直す
     Private Sub RowEdit_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click, ToolStripMenuItem2.Click, 行の削除ToolStripMenuItem.Click
         Dim Grid As DataGridView = MenuGrid()
-        If Grid.CurrentCell Is Nothing Then Exit Sub
+        '担任一覧の行は組（保存は行 c-1 を c 組に書く）
+        If Grid.CurrentCell Is Nothing Or Grid Is Grid4 Then Exit Sub
         Dim r As Integer = Grid.CurrentCell.RowIndex
         If sender Is 行の削除ToolStripMenuItem Then
             Grid.Rows.RemoveAt(r)
