@@ -197,17 +197,19 @@ Partial Module Module1
     ''' <summary>表題・日付と Grid の表を印刷する。入りきらない行は次のページへ</summary>
     Public Sub SheetPrt(ByVal Grid As DataGridView, ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
-        Dim x As Single = Leftmerge - lm
-        Dim y As Single = UpMerge - tm
-        Dim Right As Single = e.PageBounds.Width - RightMerge - lm
-        Dim Bottom As Single = e.PageBounds.Height - BtmMerge - tm
+        Dim u As GraphicsUnit = g.PageUnit
+        Dim k As Single = PointUnit(g)
+        Dim x As Single = (Leftmerge - lm) * k
+        Dim y As Single = (UpMerge - tm) * k
+        Dim Right As Single = (e.PageBounds.Width - RightMerge - lm) * k
+        Dim Bottom As Single = (e.PageBounds.Height - BtmMerge - tm) * k
         If PageCount = 0 Then SheetRow = 0
         PageCount += 1
         g.DrawString(TitleStr, TitleFont, Brushes.Black, x, y)
         Dim s As String = If(prtDate, PrtDateTime, "") & If(prtPage, "  " & PageCount & "頁", "")
         g.DrawString(s, PrtFont, Brushes.Black, Right, y, New StringFormat With {.Alignment = StringAlignment.Far})
         y += TitleFont.GetHeight(g) * 1.5F
-        SheetRow = DrawSheet(Grid, g, x, y, SheetRow, Right, Bottom)
+        SheetRow = DrawSheet(Grid, g, x, y, SheetRow, Right, Bottom, k)
         e.HasMorePages = SheetRow < Grid.Rows.Count
         If Not e.HasMorePages Then
             y = SheetZ + PrtFont.GetHeight(g)
@@ -216,22 +218,38 @@ Partial Module Module1
             If Gprint > 0 Then GraphPrt(Grid, g, x, y, Right - x, Bottom - y)
             PageCount = 0
         End If
+        SheetZ /= k
+        g.PageUnit = u
         ReDim ColBold(300), UpLine(300), RowBold(5000), StLine(5000)
     End Sub
 
     ''' <summary>縦位置 y に表題と Grid の表を印刷する（個人票）</summary>
     Public Sub KojinSheet(ByVal Title As String, ByVal Grid As DataGridView, ByVal y As Single, ByVal e As PrintPageEventArgs)
-        Dim x As Single = Leftmerge - lm
-        e.Graphics.DrawString(Title, TitleFont, Brushes.Black, x, y)
-        DrawSheet(Grid, e.Graphics, x, y + TitleFont.GetHeight(e.Graphics) * 1.5F, 0, e.PageBounds.Width - RightMerge - lm, e.PageBounds.Height - BtmMerge - tm)
+        Dim u As GraphicsUnit = e.Graphics.PageUnit
+        Dim k As Single = PointUnit(e.Graphics)
+        Dim x As Single = (Leftmerge - lm) * k
+        e.Graphics.DrawString(Title, TitleFont, Brushes.Black, x, y * k)
+        DrawSheet(Grid, e.Graphics, x, y * k + TitleFont.GetHeight(e.Graphics) * 1.5F, 0, (e.PageBounds.Width - RightMerge - lm) * k, (e.PageBounds.Height - BtmMerge - tm) * k, k)
+        SheetZ /= k
+        e.Graphics.PageUnit = u
     End Sub
 
-    ' 行 Row1 から下端 Bottom まで表を描き、次の行を返す。幅が Right を越える表は縮める
-    Private Function DrawSheet(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x0 As Single, ByVal y0 As Single, ByVal Row1 As Integer, ByVal Right As Single, ByVal Bottom As Single) As Integer
+    ' Mono places a printer's text in points whatever the PageUnit (its lines and clips in the PageUnit), so that a
+    ' table's text fell outside its cells. On a printer, whose unit is not its pixel as a preview's picture's is, the
+    ' table is drawn in points: returns the points in one unit of the page (1 if left as it is).
+    Private Function PointUnit(ByVal g As Graphics) As Single
+        Dim h As Single = PrtFont.GetHeight(g)
+        If Math.Abs(h - PrtFont.GetHeight(g.DpiX)) < 0.01 Then Return 1
+        g.PageUnit = GraphicsUnit.Point
+        Return PrtFont.GetHeight(g) / h
+    End Function
+
+    ' 行 Row1 から下端 Bottom まで表を描き、次の行を返す。幅が Right を越える表は縮める（列の幅は pt 倍）
+    Private Function DrawSheet(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x0 As Single, ByVal y0 As Single, ByVal Row1 As Integer, ByVal Right As Single, ByVal Bottom As Single, ByVal pt As Single) As Integer
         Dim cols As New List(Of Integer)
         Dim w As Single = 0
         For c As Integer = 0 To Grid.Columns.Count - 1
-            If Grid.Columns(c).Visible Then cols.Add(c) : w += Grid.Columns(c).Width
+            If Grid.Columns(c).Visible Then cols.Add(c) : w += Grid.Columns(c).Width * pt
         Next
         SheetZ = y0
         If cols.Count = 0 Then Return Grid.Rows.Count
@@ -243,7 +261,7 @@ Partial Module Module1
         Dim xs(n) As Single
         xs(0) = x0
         For i As Integer = 0 To n - 1
-            xs(i + 1) = xs(i) + Grid.Columns(cols(i)).Width * ratio
+            xs(i + 1) = xs(i) + Grid.Columns(cols(i)).Width * pt * ratio
         Next
         Dim sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
         Dim hh As Single = rh
