@@ -200,8 +200,11 @@ Partial Public Class Chousasho
         yPage = 0
         PageCount = 0
         If sender Is ToolBarPreview Then
+            ' Mono's preview leaves its own PrintController on doc: put back the one before it, as PrtOption does
+            Dim pc As Printing.PrintController = doc.PrintController
             PrintPreviewDialog1.Document = doc
             PrintPreviewDialog1.ShowDialog()
+            doc.PrintController = pc
         ElseIf MessageBox.Show("選択した生徒の調査書を印刷します", "調査書", MessageBoxButtons.YesNo,
                                MessageBoxIcon.Information, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             doc.PrinterSettings.PrintToFile = pdfPrint And pdfDrv <> ""

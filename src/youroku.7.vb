@@ -327,8 +327,11 @@ Partial Public Class youroku
         End If
 
         yPage = 1
+        ' Mono's preview leaves its own PrintController on PrintDocument1: put back the one before it, as PrtOption does
+        Dim pc As Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = pc
         SeitoNo = trsClassOrg(DataGridView1.Item(0, DataGridView1.CurrentCell.RowIndex).Value)
         TanninGet()
     End Sub
