@@ -602,6 +602,128 @@ Partial Public Class Chousasho
 
     End Sub
 
+    ''' <summary>
+    ''' Draws the front page for record Rec in A4Right's frame (left edge L, row unit i): the
+    ''' student, １ the subjects of Grid1 (HyouteiDisp) with each year's 評定 and the credits, ２ the
+    ''' 評定平均値 of KyoukaAve, ３ its 概評 (A 4.3-, B 3.5-, C 2.7-, D 1.9-, E below, as Card counts)
+    ''' and ４ the counts of RANK.
+    ''' </summary>
+    Private Sub A4Left(L As Integer, sender As Object, e As PrintPageEventArgs)
+        Const kd As Integer = 7
+        Const i As Integer = 14
+        Dim f8 As New Font("ＭＳ 明朝", 10, FontStyle.Regular)
+        Dim f7 As New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+        Dim p1 As New Pen(Color.Black, 0.5)
+        Dim g As Graphics = e.Graphics
+        ' Columns 教科, 科目, 1年, 2年, 3年 and 計 of Grid1, at xs within each 320-wide half.
+        Dim cs() As Integer = {1, 2, 3, 5, 7, 9}
+        Dim xs() As Integer = {0, 48, 200, 230, 260, 290}
+        Dim lb() As String = {"ふりがな", "性別", "氏名", "生年月日", "現住所", "", "学校名", "入学", "学科", "卒業"}
+        Dim v() As String
+        Dim s As String
+        Dim k, n, x, y As Integer
+
+        If Rec <= 0 Then Exit Sub
+        FileGet(1, f1, Rec)
+        FileGet(14, f14, Rec)
+        SeitoData = f1
+        dd4 = f14
+        PageCount = PageCount + 1
+        Leftmerge = L
+        UpMerge = 60
+        Dim x1 As Single = Leftmerge - lm
+        Dim y1 As Single = UpMerge - tm
+
+        g.DrawRectangle(p1, x1, y1, 640, 73.5F * i)
+        g.DrawString("調　　　査　　　書", New Font("ＭＳ 明朝", 12, FontStyle.Regular), Brushes.Black, x1 + 250, y1 + kd)
+
+        s = TextUp(dd4.gakka)
+        If s = "" Then s = SchoolGakka
+        v = {TextUp(SeitoData.kana), GetSex(SeitoData.sex, 1), TextUp(SeitoData.Seito), NengouTrs(dd4.Birth, 1) & "生",
+             TextUp(SeitoData.Address) & TextUp(SeitoData.Address2), "", SchoolName, TextUp(SeitoData.IntoDate) & TextUp(SeitoData.Into),
+             SchoolKatei & "　" & s, TextUp(SeitoData.GradDate) & TextUp(SeitoData.GradType)}
+        If (SeitoData.kitei <> 999) And Trim(SchoolKobe) <> "" Then v(4) = SchoolKobe & v(4)
+        ' Rows of 2*i from 2*i, a label and its value in each half (the right half from 400).
+        For k = 0 To 9
+            x = (k Mod 2) * 400
+            y = (k \ 2 + 1) * 2 * i
+            g.DrawLine(p1, x1, y1 + y, x1 + 640, y1 + y)
+            If lb(k) <> "" Then
+                g.DrawLine(p1, x1 + x, y1 + y, x1 + x, y1 + y + 2 * i)
+                g.DrawLine(p1, x1 + x + 56, y1 + y, x1 + x + 56, y1 + y + 2 * i)
+                g.DrawString(lb(k), f7, Brushes.Black, x1 + x + 4, y1 + y + kd)
+                g.DrawString(v(k), f8, Brushes.Black, x1 + x + 56 + kd, y1 + y + kd)
+            End If
+        Next
+
+#Region "１．各教科・科目等の学習の記録"
+        y = 12 * i
+        g.DrawLine(p1, x1, y1 + y, x1 + 640, y1 + y)
+        g.DrawString("１．各教科・科目等の学習の記録", f8, Brushes.Black, x1 + kd, y1 + y + kd)
+        ' Header row at 14*i, then 39 rows of i a half down to 54*i.
+        For y = 14 To 54
+            g.DrawLine(p1, x1, y1 + y * i, x1 + 640, y1 + y * i)
+        Next
+        For x = 0 To 320 Step 320
+            For k = 0 To 5
+                g.DrawLine(p1, x1 + x + xs(k), y1 + 14 * i, x1 + x + xs(k), y1 + 54 * i)
+                g.DrawString(Grid1.Columns(cs(k)).HeaderText, f7, Brushes.Black, x1 + x + xs(k) + 3, y1 + 14 * i + 1)
+            Next
+        Next
+        ' The subjects HyouteiDisp copied, then its rows of credits (総合, 留学, 合計).
+        For n = 0 To Grid1.Rows.Count - 1
+            x = (n \ 39) * 320
+            y = (15 + n Mod 39) * i
+            For k = 0 To 5
+                g.DrawString(CStr(Grid1(cs(k), n).Value), f7, Brushes.Black, x1 + x + xs(k) + 3, y1 + y + 1)
+            Next
+        Next
+#End Region
+
+#Region "２．各教科の学習成績の状況"
+        y = 54 * i
+        g.DrawString("２．各教科の学習成績の状況（評定平均値）", f8, Brushes.Black, x1 + kd, y1 + y + kd)
+        For y = 56 To 64 Step 2
+            g.DrawLine(p1, x1, y1 + y * i, x1 + 640, y1 + y * i)
+        Next
+        For x = 64 To 576 Step 64
+            g.DrawLine(p1, x1 + x, y1 + 56 * i, x1 + x, y1 + 64 * i)
+        Next
+        ' Each 教科 with an average: its name over its value, ten to a row.
+        n = 0
+        For k = 1 To Ky_SU
+            If KyoukaAve(k) > 0 Then
+                x = (n Mod 10) * 64
+                y = (56 + (n \ 10) * 4) * i
+                g.DrawString(KyoukaName(k), f7, Brushes.Black, x1 + x + 4, y1 + y + kd)
+                g.DrawString(Format(KyoukaAve(k), "0.0"), f8, Brushes.Black, x1 + x + 20, y1 + y + 2 * i + kd)
+                n += 1
+            End If
+        Next
+#End Region
+
+#Region "３．学習成績概評　４．成績段階別人数"
+        y = 64 * i
+        Select Case CInt(KyoukaAve(0) * 10)
+            Case Is >= 43 : s = "Ａ"
+            Case Is >= 35 : s = "Ｂ"
+            Case Is >= 27 : s = "Ｃ"
+            Case Is >= 19 : s = "Ｄ"
+            Case Is > 0 : s = "Ｅ"
+            Case Else : s = ""
+        End Select
+        g.DrawString("３．学習成績概評", f8, Brushes.Black, x1 + kd, y1 + y + kd + i)
+        g.DrawString(s, New Font("ＭＳ 明朝", 20, FontStyle.Regular), Brushes.Black, x1 + 200, y1 + y + kd)
+        g.DrawString("全体の評定平均値　" & Format(KyoukaAve(0), "0.0"), f8, Brushes.Black, x1 + 320, y1 + y + kd + i)
+        y = 68 * i
+        g.DrawLine(p1, x1, y1 + y, x1 + 640, y1 + y)
+        g.DrawString("４．成績段階別人数", f8, Brushes.Black, x1 + kd, y1 + y + kd + i)
+        For k = 1 To 6
+            g.DrawString(Mid("ＡＢＣＤＥ計", k, 1) & "　" & RANK(k) & "人", f8, Brushes.Black, x1 + 130 + k * 70, y1 + y + kd + i)
+        Next
+#End Region
+    End Sub
+
     Private Sub PrintDocument2_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument2.BeginPrint
 
         ' Hard margins apply only when sending to a printer; preview and file output start at zero

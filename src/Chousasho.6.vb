@@ -64,6 +64,8 @@ Partial Public Class Chousasho
         SeitoNo = trsClassOrg(DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value)
 
         Call TanninGet()
+        ' The 評定 and 推薦調査票 pages follow the row.
+        TabControl1_SelectedIndexChanged(sender, e)
 
     End Sub
 
@@ -89,6 +91,8 @@ Partial Public Class Chousasho
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
+        ' With no student shown there is nothing to save.
+        If ufilename = "" Then Exit Sub
         ' 6 is DialogResult.Yes.
         If MessageBox.Show("推薦調査票の文面（下記）を保存します", "推薦調査票", MessageBoxButtons.YesNo) = 6 Then
             txtFileSave(ufilename, TextBox3.Text)
@@ -228,23 +232,30 @@ Partial Public Class Chousasho
 
     ''' <summary>
     ''' One page for the next student row from yPage on: PrintDocument1 prints the 就職用 調査書
-    ''' (chosasho2), PrintDocument2 the 進学用 page A4Right.
+    ''' (chosasho2), PrintDocument2 the 進学用 表面 A4Left or 裏面 A4Right; with 表裏 or 両面 the
+    ''' page after a front is the same student's back (ura).
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage, PrintDocument2.PrintPage
-        Do While yPage < DataGridView1.RowCount - 1
+        Dim back As Boolean = ura
+        ura = False
+        If back Then A4Right(93, sender, e)
+        Do While yPage < DataGridView1.RowCount - 1 And Not back
             yPage += 1
             If SeitoSet(yPage - 1) Then
                 If sender Is PrintDocument1 Then
                     Leftmerge = 80
                     UpMerge = 50
                     chosasho2(sender, e)
-                Else
+                ElseIf RadioButton2.Checked Then
                     A4Right(93, sender, e)
+                Else
+                    A4Left(93, sender, e)
+                    ura = Not RadioButton1.Checked
                 End If
                 Exit Do
             End If
         Loop
-        e.HasMorePages = yPage < DataGridView1.RowCount - 1 And Not CType(sender, Printing.PrintDocument).PrinterSettings.PrintToFile
+        e.HasMorePages = ura Or yPage < DataGridView1.RowCount - 1 And Not CType(sender, Printing.PrintDocument).PrinterSettings.PrintToFile
     End Sub
 
 End Class

@@ -92,6 +92,7 @@ Partial Public Class Chousasho
     Dim ckKatei As String
     Dim ckab0 As String
     Dim yPage As Integer
+    Dim ura As Boolean
     Private pdfPrint As Boolean
     Dim ufilename As String
 #Region "章"
