@@ -241,6 +241,7 @@ Partial Public Class Chousasho
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage, PrintDocument2.PrintPage
         Dim back As Boolean = ura
         ura = False
+        PrinterPage(e.Graphics)
         If back Then A4Right(93, sender, e)
         Do While yPage < DataGridView1.RowCount - 1 And Not back
             yPage += 1

@@ -236,6 +236,14 @@ Partial Module Module1
         e.Graphics.PageUnit = u
     End Sub
 
+    ' A page a form draws itself (in 1/100 inch), on a printer under Mono: drawn in points scaled to 1/100 inch, where
+    ' Mono's text, placed in points, meets its lines (Windows, whose text follows the PageUnit, is left as it is).
+    Public Sub PrinterPage(ByVal g As Graphics)
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Math.Abs(PrtFont.GetHeight(g) - PrtFont.GetHeight(g.DpiX)) < 0.01 Then Exit Sub
+        g.PageUnit = GraphicsUnit.Point
+        g.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+    End Sub
+
     ' Mono places a printer's text in points whatever the PageUnit (its lines and clips in the PageUnit), so that a
     ' table's text fell outside its cells. On a printer, whose unit is not its pixel as a preview's picture's is, the
     ' table is drawn in points: returns the points in one unit of the page (1 if left as it is).

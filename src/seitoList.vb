@@ -329,7 +329,8 @@ Partial Public Class seitoList
             If Rc1 > 0 Then
                 FileGet(1, f1, Rc1)
                 SeitoData = f1
-                If sex = 0 Or SeitoData.sex = sex Then FCK(Rc1) = 1
+                ' 空いた番号（性別のない記録）は選ばない
+                If SeitoData.sex > 0 And (sex = 0 Or SeitoData.sex = sex) Then FCK(Rc1) = 1
             End If
         Next
         SelectDisp()
@@ -461,7 +462,11 @@ Partial Public Class seitoList
         Dim no, Rc1 As Integer
         For no = 101 To ClassMax * 100 + 99
             Rc1 = RecConv(no, Gaku - 1)
-            If Rc1 > 0 Then FCK(Rc1) = If(FCK(Rc1) > 0, 0, 1)
+            If Rc1 > 0 Then
+                FileGet(1, f1, Rc1)
+                SeitoData = f1
+                If SeitoData.sex > 0 Then FCK(Rc1) = If(FCK(Rc1) > 0, 0, 1)
+            End If
         Next
         SelectDisp()
         MarkDisp()

@@ -290,6 +290,7 @@ Partial Public Class youroku
         Dim nínban As Integer
         Dim ginyou As Integer
 
+        PrinterPage(e.Graphics)
         Leftmerge = yLeftMerge(TabControl1.SelectedIndex + 1)
         UpMerge = yUpMerge(TabControl1.SelectedIndex + 1)
         RightMerge = yRightMerge(TabControl1.SelectedIndex + 1)

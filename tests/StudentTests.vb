@@ -74,6 +74,21 @@ Public Class StudentTests
     End Sub
 
     <Fact>
+    Public Sub SeitoListSelectsEveryStudentButNoEmptySeat()
+        School.KanriTool()
+        Dim s As New seitoList
+        s.Show()
+        s.全選択ToolStripMenuItem.PerformClick()
+        ' the empty seats of the classes were selected too, and 調査書 printed a page for each
+        Dim marked = Enumerable.Range(1, MaxNinzu).Where(Function(r) FCK(r) > 0).ToList
+        Assert.Contains(1, marked)
+        Assert.All(marked, Sub(r) Assert.NotEqual("", Trim(Namae(r))))
+        s.ToolReverse.PerformClick()
+        Assert.DoesNotContain(FCK, Function(x) x > 0)
+        s.Close()
+    End Sub
+
+    <Fact>
     Public Sub SeitoListSavesTheTanninThatTanninOpenReads()
         School.KanriTool()
         Dim s As New seitoList
