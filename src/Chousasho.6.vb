@@ -168,10 +168,10 @@ Partial Public Class Chousasho
     ''' </summary>
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         If TabControl1.SelectedIndex = 0 OrElse DataGridView1.CurrentCell Is Nothing Then Exit Sub
-        If SeitoSet(DataGridView1.CurrentCell.RowIndex) Then
-            ufilename = SeitoDrv & SeitoData.ID & "推薦.txt"
-            TextBox3.Text = txtFileOpen(ufilename)
-        End If
+        ufilename = ""
+        Grid1.Rows.Clear()
+        If SeitoSet(DataGridView1.CurrentCell.RowIndex) Then ufilename = SeitoDrv & SeitoData.ID & "推薦.txt"
+        TextBox3.Text = txtFileOpen(ufilename)
     End Sub
 
     ''' <summary>

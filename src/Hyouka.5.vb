@@ -242,7 +242,7 @@ Partial Public Class Hyouka
         Do
             no += If(sender Is Button3, -1, 1)
             If no Mod 100 = 0 Or no < minNo Or no > maxNo Then Exit Sub
-        Loop Until RecConv(no, Gakunen - 1) > 0
+        Loop Until RecConv(no, Gakunen - 1) > 0 AndAlso Namae(RecConv(no, Gakunen - 1)) <> ""
         BanTxt.Text = CStr(no Mod 100)
     End Sub
 

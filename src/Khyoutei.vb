@@ -796,6 +796,8 @@ Public Class Khyoutei
     End Sub
 
     Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
+        ' The averages of the subject just edited are saved while TC still names its term.
+        aveSave()
         ' Term tables are numbered from 20, so term index 0 is table 20. TC - 19 is the term
         ' number 1 to 3, and TC - 20 its row in wGrid.
         TC = ToolStripComboBox1.SelectedIndex + 20

@@ -29,8 +29,8 @@ Partial Public Module Module1
 
     ''' <summary>科目名: record (教科 - 1) * 20 + row.</summary>
     Public Structure KamokuData
-        <VBFixedString(20)> Dim name As String
-        <VBFixedString(20)> Dim PrtName As String
+        <VBFixedString(24)> Dim name As String
+        <VBFixedString(24)> Dim PrtName As String
         Dim tani As Short
         <VBFixedString(40)> Dim ckf As String
         Dim ck As Short

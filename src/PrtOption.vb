@@ -27,7 +27,7 @@ Public Class PrtOption
                 For c As Integer = 1 To ClassMax
                     For b As Integer = c * 100 + 1 To c * 100 + 99
                         Dim r As Integer = RecConv(b, Gakunen - 1)
-                        If r > 0 Then
+                        If r > 0 AndAlso Namae(r) <> "" Then
                             Dim ck As Boolean = FCK(r) > 0
                             For i As Integer = 1 To prCount
                                 If ikInt(prSeitoStr(i)) = b Then ck = True

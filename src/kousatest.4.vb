@@ -474,12 +474,16 @@ Partial Public Class kousatest
     Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarCopy.Click
         Dim ck As Integer
         ck = TabControl1.SelectedIndex
+        ' 表題は印刷と同じ（TitleStr は最後の印刷のまま残っている）
+        TitleStr = kousaList.Text & "(" & TabControl1.SelectedTab.Text & ")" & CmbFind.Text & "/" & ComboBox1.Text
         Select Case ck
             Case 0
+                TitleStr = kousaList.Text & "(" & TabControl1.SelectedTab.Text & ") " & Gakunen & "年" & DispCL(SelectClass).Text
                 CopySheet(DataGridView1)
             Case 1
                 CopySheet(fGrid)
             Case 2
+                TitleStr = "【" & kousaList.Text & "】成績個人票 " & ComboBox6.Text & BanTxt.Text & "番 " & LinkLabel1.Text
                 CopySheet(sGrid)
             Case 3
                 CopySheet(Grid0)

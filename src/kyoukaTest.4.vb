@@ -176,7 +176,10 @@ Partial Public Class kyoukaTest
     ''' <summary>科目編集：転送先の学期の科目を 評価・欠時入力 の処理科目の一覧で</summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Flag = CmbGakki.SelectedIndex
+        ' 評価・欠時入力は DispCL を自分のボタンで作り直すので、このフォームのボタンに戻す
+        Dim MyCL() As RadioButton = DispCL
         Khyoutei.ShowDialog()
+        DispCL = MyCL
         CmbGakki_SelectedIndexChanged(sender, e)
     End Sub
 

@@ -46,7 +46,8 @@ Public Class meibo
                         FileGet(27 + 3 * G + 1, f1, rec) : FileGet(27 + 3 * G + 2, f2, rec)
                         SeitoData = f1 : ChousaData = f2
                         Dim y As Integer = G - 1
-                        M.Add(New Mem With {.G = G, .No = no, .Sex = SeitoData.sex, .Chu = SeitoData.ChugakuCode,
+                        ' 空いた番号（性別のない記録）は数えない
+                        If SeitoData.sex > 0 Then M.Add(New Mem With {.G = G, .No = no, .Sex = SeitoData.sex, .Chu = SeitoData.ChugakuCode,
                               .Name = TextUp(SeitoData.Seito),
                               .Bu = {ChousaData.Bukatudou(y), ChousaData.Bukatudou2(y), ChousaData.Bukatudou3(y)},
                               .Hr = {ChousaData.HomeRoom(y * 3), ChousaData.HomeRoom(y * 3 + 1), ChousaData.HomeRoom(y * 3 + 2)}})
