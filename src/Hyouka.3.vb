@@ -40,6 +40,7 @@ Partial Public Class Hyouka
         ' Row height is the font height plus w8 padding above and below. For example, a 14-unit
         ' font gives 20.
         Hanetemp = PrtFont.GetHeight(e.Graphics) + 2 * w8
+        PrinterPage(e.Graphics)
         Dim SF As New StringFormat
         With SF
             .Alignment = StringAlignment.Center

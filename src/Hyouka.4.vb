@@ -35,6 +35,7 @@ Partial Public Class Hyouka
         ' Data rows use PrtPichW, which adds 2 * pad to the font height. Header rows use PrtPichH.
         PrtPichW = (PrtFont.GetHeight(e.Graphics) + 2 * pad) * HabaRatio
         PrtPichH = (PrtFont.GetHeight(e.Graphics)) * HabaRatio
+        PrinterPage(e.Graphics)
 
         '表の大きさにより拡大率を比例在に変更する。
 

@@ -203,21 +203,21 @@ Partial Module Module1
         Dim k As Single = PointUnit(g)
         Dim x As Single = (Leftmerge - lm) * k
         Dim y As Single = (UpMerge - tm) * k
-        Dim Right As Single = (e.PageBounds.Width - RightMerge - lm) * k
-        Dim Bottom As Single = (e.PageBounds.Height - BtmMerge - tm) * k
+        Dim Right As Single = (PageSize(e, k).Width - RightMerge - lm) * k
+        Dim Bottom As Single = (PageSize(e, k).Height - BtmMerge - tm) * k
         If PageCount = 0 Then SheetRow = 0
         PageCount += 1
-        g.DrawString(TitleStr, TitleFont, Brushes.Black, x, y)
+        g.DrawString(TitleStr, PrintFont(TitleFont, k), Brushes.Black, x, y)
         Dim s As String = If(prtDate, PrtDateTime, "") & If(prtPage, "  " & PageCount & "頁", "")
-        g.DrawString(s, PrtFont, Brushes.Black, Right, y, New StringFormat With {.Alignment = StringAlignment.Far})
+        g.DrawString(s, PrintFont(PrtFont, k), Brushes.Black, Right, y, New StringFormat With {.Alignment = StringAlignment.Far})
         y += TitleFont.GetHeight(g) * 1.5F
         SheetRow = DrawSheet(Grid, g, x, y, SheetRow, Right, Bottom, k)
         e.HasMorePages = SheetRow < Grid.Rows.Count
         If Not e.HasMorePages Then
             y = SheetZ + PrtFont.GetHeight(g)
-            If MemoText <> "" Then g.DrawString(MemoText, PrtFont, Brushes.Black, x, y)
+            If MemoText <> "" Then g.DrawString(MemoText, PrintFont(PrtFont, k), Brushes.Black, x, y)
             MemoText = ""
-            If Gprint > 0 Then GraphPrt(Grid, g, x, y, Right - x, Bottom - y)
+            If Gprint > 0 Then GraphPrt(Grid, g, x, y, Right - x, Bottom - y, k)
             PageCount = 0
         End If
         SheetZ /= k
@@ -228,12 +228,17 @@ Partial Module Module1
     ''' <summary>縦位置 y に表題と Grid の表を印刷する（個人票）</summary>
     Public Sub KojinSheet(ByVal Title As String, ByVal Grid As DataGridView, ByVal y As Single, ByVal e As PrintPageEventArgs)
         Dim u As GraphicsUnit = e.Graphics.PageUnit
+        Dim t As Drawing2D.Matrix = e.Graphics.Transform
+        ' 呼び出し元が PrinterPage で変えたページも、元の単位から
+        e.Graphics.ResetTransform()
+        e.Graphics.PageUnit = GraphicsUnit.Display
         Dim k As Single = PointUnit(e.Graphics)
         Dim x As Single = (Leftmerge - lm) * k
-        e.Graphics.DrawString(Title, TitleFont, Brushes.Black, x, y * k)
-        DrawSheet(Grid, e.Graphics, x, y * k + TitleFont.GetHeight(e.Graphics) * 1.5F, 0, (e.PageBounds.Width - RightMerge - lm) * k, (e.PageBounds.Height - BtmMerge - tm) * k, k)
+        e.Graphics.DrawString(Title, PrintFont(TitleFont, k), Brushes.Black, x, y * k)
+        DrawSheet(Grid, e.Graphics, x, y * k + TitleFont.GetHeight(e.Graphics) * 1.5F, 0, (PageSize(e, k).Width - RightMerge - lm) * k, (PageSize(e, k).Height - BtmMerge - tm) * k, k)
         SheetZ /= k
         e.Graphics.PageUnit = u
+        e.Graphics.Transform = t
     End Sub
 
     ' A page a form draws itself (in 1/100 inch), on a printer under Mono: drawn in points scaled to 1/100 inch, where
@@ -254,6 +259,21 @@ Partial Module Module1
         Return PrtFont.GetHeight(g) / h
     End Function
 
+    ' Mono sizes a printer's text by the screen's dpi taken as points (4/3 of its size at 96 dpi): on a printer (pt is
+    ' not 1) under Mono, the font that prints at f's size; f itself elsewhere.
+    Private Function PrintFont(ByVal f As Font, ByVal pt As Single) As Font
+        If pt = 1 OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return f
+        Return New Font(f.FontFamily, f.Size * f.GetHeight(72) / f.GetHeight(), f.Style)
+    End Function
+
+    ' The page's size as it is turned: on a landscape page Mono's PageBounds stays upright (its MarginBounds is turned),
+    ' and so does its preview's picture (pt is 1 there), which keeps that size.
+    Private Function PageSize(ByVal e As PrintPageEventArgs, ByVal pt As Single) As Size
+        Dim b As Size = e.PageBounds.Size
+        If pt <> 1 AndAlso b.Width < b.Height AndAlso e.PageSettings.Landscape Then Return New Size(b.Height, b.Width)
+        Return b
+    End Function
+
     ' 行 Row1 から下端 Bottom まで表を描き、次の行を返す。幅が Right を越える表は縮める（列の幅は pt 倍）
     Private Function DrawSheet(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x0 As Single, ByVal y0 As Single, ByVal Row1 As Integer, ByVal Right As Single, ByVal Bottom As Single, ByVal pt As Single) As Integer
         Dim cols As New List(Of Integer)
@@ -265,7 +285,8 @@ Partial Module Module1
         If cols.Count = 0 Then Return Grid.Rows.Count
         Dim ratio As Single = Math.Min(1, (Right - x0) / w)
         Dim f As New Font(PrtFont.Name, NewSize * ratio)
-        Dim fi As New Font(f, FontStyle.Italic)
+        Dim fp As Font = PrintFont(f, pt)
+        Dim fi As New Font(fp, FontStyle.Italic)
         Dim rh As Single = f.GetHeight(g) * 1.4F
         Dim n As Integer = cols.Count
         Dim xs(n) As Single
@@ -276,10 +297,10 @@ Partial Module Module1
         Dim sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
         Dim hh As Single = rh
         For i As Integer = 0 To n - 1
-            hh = Math.Max(hh, g.MeasureString(Grid.Columns(cols(i)).HeaderText, f, CInt(xs(i + 1) - xs(i))).Height + rh - f.GetHeight(g))
+            hh = Math.Max(hh, g.MeasureString(Grid.Columns(cols(i)).HeaderText, fp, CInt(xs(i + 1) - xs(i))).Height + rh - f.GetHeight(g))
         Next
         For i As Integer = 0 To n - 1
-            g.DrawString(Grid.Columns(cols(i)).HeaderText, f, Brushes.Black, New RectangleF(xs(i), y0, xs(i + 1) - xs(i), hh), sf)
+            g.DrawString(Grid.Columns(cols(i)).HeaderText, fp, Brushes.Black, New RectangleF(xs(i), y0, xs(i + 1) - xs(i), hh), sf)
         Next
         g.DrawLine(P(0), x0, y0, xs(n), y0)
         Dim y As Single = y0 + hh
@@ -296,9 +317,10 @@ Partial Module Module1
                     Dim cs As DataGridViewCellStyle = rw.Cells(cols(i)).InheritedStyle
                     Dim a As Integer = cs.Alignment
                     Dim red As Boolean = cs.ForeColor.ToArgb = Color.Red.ToArgb
-                    Dim sc As New StringFormat With {.LineAlignment = StringAlignment.Center,
+                    ' 枠より長い文字は折り返さず、枠の端で切る
+                    Dim sc As New StringFormat With {.LineAlignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoWrap,
                         .Alignment = If((a And 546) <> 0, StringAlignment.Center, If((a And 1092) <> 0, StringAlignment.Far, StringAlignment.Near))}
-                    g.DrawString(CStr(rw.Cells(cols(i)).FormattedValue), If(red And RedtoItakic, fi, f), If(red And Not RedtoItakic, Brushes.Red, Brushes.Black),
+                    g.DrawString(CStr(rw.Cells(cols(i)).FormattedValue), If(red And RedtoItakic, fi, fp), If(red And Not RedtoItakic, Brushes.Red, Brushes.Black),
                                  New RectangleF(xs(i) + 2, y, xs(i + 1) - xs(i) - 4, rh), sc)
                 Next
                 y += rh
@@ -316,9 +338,10 @@ Partial Module Module1
     End Function
 
     ' Gprint のグラフ：行 0～Flag-1 の科目（列 0 科目名 1 得点 2 得点％ 3 偏差値 6 平均 7 最高 8 最低、最後の列 配点）
-    Private Sub GraphPrt(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
+    Private Sub GraphPrt(ByVal Grid As DataGridView, ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single, ByVal PtUnit As Single)
         Dim n As Integer = Math.Min(Flag, Grid.Rows.Count)
         Dim f As New Font(PrtFont.Name, NewSize * 0.8F)
+        Dim fp As Font = PrintFont(f, PtUnit)
         h = Math.Min(h, w / 2) - f.GetHeight(g)
         If n < 1 Or h < 60 Then Exit Sub
         Dim Num = Function(c As Integer, r As Integer) CSng(ikDbl(CStr(Grid(c, r).Value)))
@@ -333,7 +356,7 @@ Partial Module Module1
                 p50(i) = Pt(i, 50)
                 pv(i) = Pt(i, Math.Max(20, Math.Min(80, Num(3, i))))
                 g.DrawLine(P(0), New PointF(cx, cy), Pt(i, 80))
-                g.DrawString(CStr(Grid(0, i).Value), f, Brushes.Black, Pt(i, 88), New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center})
+                g.DrawString(CStr(Grid(0, i).Value), fp, Brushes.Black, Pt(i, 88), New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center})
             Next
             If n > 2 Then g.DrawPolygon(P(0), p50) : g.DrawPolygon(P(3), pv)
             Exit Sub
@@ -347,7 +370,7 @@ Partial Module Module1
         Next
         For i As Integer = 0 To n - 1
             Dim cx As Single = x + bw * (i + 0.5F)
-            g.DrawString(CStr(Grid(0, i).Value), f, Brushes.Black, cx, y + h, sf)
+            g.DrawString(CStr(Grid(0, i).Value), fp, Brushes.Black, cx, y + h, sf)
             Dim a As Single = Yp(Pc(6, i)), b As Single = Yp(Num(2, i))
             If Gprint = 1 Then
                 g.FillRectangle(Brushes.Gray, cx - bw / 4, b, bw / 2, y + h - b)

@@ -519,11 +519,13 @@ Partial Public Class curriculum
         Dim x As Single = Leftmerge - lm
         Dim w As Single = e.PageBounds.Width - RightMerge - lm - x
         Dim lh As Single = PrtFont.GetHeight(g) * 1.6F
+        Dim th As Single = TitleFont.GetHeight(g) * 2
+        PrinterPage(g)
         Dim sf As New StringFormat With {.Alignment = StringAlignment.Far}
         Dim r As Integer = RecConv(no, Gakunen - 1)
         KakuninShow(r)
         g.DrawString(TextBox1.Text, TitleFont, Brushes.Black, New RectangleF(x, y, w, lh * 2), New StringFormat With {.Alignment = StringAlignment.Center})
-        y += TitleFont.GetHeight(g) * 2
+        y += th
         g.DrawString(TextBox6.Text, PrtFont, Brushes.Black, x + w, y, sf)
         g.DrawString(Gakunen & "年" & ClassStr(no \ 100) & (no Mod 100) & "番　" & Namae(r), PrtFont, Brushes.Black, x, y)
         Dim pf As String = photoDrv & SeitoData.ID & ".jpg"

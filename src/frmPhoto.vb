@@ -312,6 +312,7 @@ Public Class frmPhoto
 
             PageCount = 0
             TitleStr = GakuStr(Gakunen) & classBox.Text & " 生徒写真"
+            CL(0) = 0
 
             PrtOption.PrintDocument1 = PrintDocument1
             PrtOption.ShowDialog()
@@ -331,6 +332,7 @@ Public Class frmPhoto
         Dim drawFormat As New StringFormat(StringFormatFlags.LineLimit)
 
         PageCount = PageCount + 1
+        PrinterPage(e.Graphics)
         Dim PictLeftMerge, PictTopMerge As Single
         PictLeftMerge = Leftmerge - lm
         PictTopMerge = UpMerge - tm

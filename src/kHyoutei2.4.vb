@@ -36,6 +36,7 @@ Partial Public Class kHyoutei2
         TitleStr = Nendo & " [" & ComboBox4.Text & "] " & "成績伝票" & ChrW(12288) & Gakunen & "年" & Classname(KSet) & "組"
         ' Centres the title by taking each character as one font height wide.
         KIX = (Leftmerge - lm) + (e.MarginBounds.Width / 2) - (Len(TitleStr) * TitleFont.GetHeight(e.Graphics) / 2)
+        PrinterPage(e.Graphics)
         e.Graphics.DrawString(TitleStr, TitleFont, Brushes.Black, KIX, KIY)
         PrtFont = New Font(PrtFont.FontFamily.Name, 10, FontStyle.Regular)
         KIX = kax + 600
@@ -388,12 +389,15 @@ Partial Public Class kHyoutei2
 
         ReDim CL(ClassMax)                                             ' クラス指定配列再定義
 
+        ' Mono's preview leaves its own PrintController on PrintDocument4: put back the one before it, as PrtOption does
+        Dim pc As PrintController = PrintDocument4.PrintController
         PrintPreviewDialog1.Document = PrintDocument4                        ' PrintPreviewDialog1に表示するドキュメントの設定
         PrintPreviewDialog1.Size = New Size(500, 720)
         If PrintPreviewDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintPreviewDialog1.Document = PrintDocument4
             PrintPreviewDialog1.ShowDialog()
         End If
+        PrintDocument4.PrintController = pc
 
     End Sub
 

@@ -80,6 +80,7 @@ Public Class shoumei
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim g As Graphics = e.Graphics
+        PrinterPage(g)
         Dim x As Single = Leftmerge - lm + 40
         Dim w As Single = e.PageBounds.Width - Leftmerge - RightMerge - 80
         Dim y As Single = UpMerge - tm + 80
