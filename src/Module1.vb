@@ -414,6 +414,8 @@ Partial Public Module Module1
         ' The records are laid out by 教科: (教科 - 1) * 20 + row.
         ChoKamokuOpen()
         ReDim Kname(400), KprtName(400), CKF(400), HdispOK(400), Tani(400), kDispOK(400)
+        ' code 0 is an empty slot (評価・欠時入力 lists one that 科目削除 emptied): no name, not Nothing
+        Kname(0) = "" : KprtName(0) = ""
         If Not System.IO.File.Exists(DataDrv & "科目名") Then Exit Sub
         fn = FreeFile()
         FileOpen(fn, DataDrv & "科目名", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(k))

@@ -88,9 +88,9 @@ Partial Public Class kHyoutei2
     Dim KamokuTitle(81) As String
     Dim pDat(96, 3) As Short
     ''' <summary>
-    ''' The second dimension runs from 0 to Module1.RankMax inclusive.
+    ''' The second dimension runs from 0 to Module1.RankMax + 1, the "*" that 評価・欠時入力 takes.
     ''' </summary>
-    Dim TrsH(100, Module1.RankMax) As Short	 '追加
+    Dim TrsH(100, Module1.RankMax + 1) As Short	 '追加
     Dim ckdisp(100) As Integer				 '第一
     Dim DispType As Integer
     Dim FindResult As Integer

@@ -59,6 +59,36 @@ Public Class GradeTests
     End Sub
 
     <Fact>
+    Public Sub KhyouteiSavesTheTermsAveragesWhenTheTermChanges()
+        Dim slot As Integer
+        Using a As New Answer
+            Dim k = OpenKhyoutei(a, 1)
+            slot = k.Grid0.NewRowIndex                  ' the slot kSet filled
+            k.DataGridView1(3, 0).Value = "8"
+            k.DataGridView1(3, 1).Value = "6"
+            ' issue 24: the term changed first, and the averages went to the new term
+            k.ToolStripComboBox1.SelectedIndex = 0
+            k.Close()
+        End Using
+        Assert.Equal({70S, 20S}, {seisekiGet(21, slot, 661), seisekiGet(21, slot, 663)})
+    End Sub
+
+    <Fact>
+    Public Sub KhyouteiDeletesASubjectListedBeforeAnother()
+        Using a As New Answer
+            Dim k = OpenKhyoutei(a, 1)
+            Dim slot = k.Grid0.NewRowIndex
+            School.PickSubject(a, 1, "言語文化")
+            School.Click(k.Button6)
+            k.Grid0.CurrentCell = k.Grid0(0, slot - 1)
+            School.Click(k.Button10)                    ' 科目削除 of 現代の国語
+            ' the emptied slot stays listed, with no name: the list refused code 0's name, Nothing
+            Assert.Equal({"", "言語文化"}, k.Grid0.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).Skip(slot - 1).Take(2))
+            k.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KhyouteiRefusesAGradeOffTheScale()
         Using a As New Answer
             Dim k = OpenKhyoutei(a, 1)
@@ -97,6 +127,26 @@ Public Class GradeTests
         Dim k As New kousatest
         k.Show()
         Assert.Equal("75", Trim(CStr(k.DataGridView1(3, 0).Value)))
+        k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KousatestCopiesTheShownClassAndStudentUnderTheirTitles()
+        School.GradeTool()
+        School.Scores(1, 1, 1, 1, 80, 51, 85)
+        TestC = 1
+        TitleStr = "考査(クラス別) 1年１組"
+        Dim k As New kousatest
+        k.Show()
+        DispCL(2).Checked = True
+        ' issue 24: the copy took the title last printed
+        k.ToolBarCopy.PerformClick()
+        Assert.EndsWith("1年２組", Clipboard.GetText.Split({vbCrLf}, StringSplitOptions.None)(0))
+        k.TabControl1.SelectedIndex = 2
+        k.ComboBox6.SelectedIndex = 1
+        k.BanTxt.Text = "1"
+        k.ToolBarCopy.PerformClick()
+        Assert.EndsWith("江川　三郎", Clipboard.GetText.Split({vbCrLf}, StringSplitOptions.None)(0))
         k.Close()
     End Sub
 
@@ -150,7 +200,7 @@ Public Class GradeTests
     End Sub
 
     <Fact>
-    Public Sub HyoukaStepsToThePreviousAndNextStudentOfTheClass()
+    Public Sub HyoukaStepsToThePreviousAndNextStudentAndPrintsStudentsOnly()
         School.GradeTool()
         Dim h As New Hyouka
         h.Show()
@@ -163,6 +213,21 @@ Public Class GradeTests
         School.Click(h.Button3)
         School.Click(h.Button3)     ' 101 is the class's first: it stays
         Assert.Equal("青木　一郎", h.LinkLabel1.Text)
+        ' issue 24: >> went on into the class's empty seats, and the print dialog offered them
+        h.ComboBox1.SelectedIndex = 1
+        h.BanTxt.Text = "2"
+        School.Click(h.Button4)
+        Assert.Equal("2", h.BanTxt.Text)
+        Dim items As String() = Nothing
+        Using a As New Answer
+            a.OnDialog("PrtOption") = Sub(f)
+                                          items = CType(f, PrtOption).CheckedListBox1.Items.Cast(Of String).ToArray
+                                          f.Close()
+                                      End Sub
+            h.ToolBarPrint.PerformClick()
+        End Using
+        Assert.Contains(items, Function(i) i.EndsWith("小川　桃子"))
+        Assert.DoesNotContain(items, Function(i) i.EndsWith("番 "))
         h.Close()
     End Sub
 
@@ -260,6 +325,30 @@ Public Class GradeTests
         Assert.Equal("上田　次郎", k.LinkLabel1.Text)
         Assert.Equal("総合成績", CStr(k.sGrid(0, 2).Value))
         k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KyoukaTestPrintsEachClassOnItsPageAfterEditingTheSubjects()
+        Dim names As New List(Of String)
+        Using a As New Answer
+            Dim k = OpenKyoukaTest()
+            DispCL(1).Checked = True
+            a.OnDialog("Khyoutei") = Sub(f) f.Close()
+            School.Click(k.Button3)                     ' 科目編集 rebuilds the shared class buttons
+            k.TabControl1.SelectedTab = k.TabPage2
+            a.OnDialog("PrtOption") = Sub(f)
+                                          Dim p = CType(f, PrtOption)
+                                          p.CheckedListBox1.SetItemChecked(0, True)
+                                          p.CheckedListBox1.SetItemChecked(1, True)
+                                          p.Button1.PerformClick()
+                                      End Sub
+            k.PrintDocument1.PrintController = New Drawing.Printing.PreviewPrintController
+            AddHandler k.PrintDocument1.PrintPage, Sub(s, e) names.Add(CStr(k.DataGridView1(1, 0).Value))
+            k.ToolBarPrint.PerformClick()
+            k.Close()
+        End Using
+        ' issue 24: the 2組 page held 1組's rows
+        Assert.Equal({"青木　一郎", "江川　三郎"}, names)
     End Sub
 
     <Fact>

@@ -48,6 +48,28 @@ Public Class GradeToolTests
     End Sub
 
     <Fact>
+    Public Sub TrsHyouteiTransfersASubjectOfA24ByteName()
+        School.GradeTool()
+        Dim k As New Kcode
+        k.Show()
+        k.ToolComboBox1.SelectedIndex = 7                    ' 外国語: code 141
+        k.Grid1(1, 0).Value = "英語コミュニケーションⅠ"
+        k.Grid1(3, 0).Value = "3"
+        k.Close()
+        KamokuDataOpen()
+        ' issue 24: 科目名 kept 20 bytes, 「英語コミュニケーショ」, which no 調査書 subject matches
+        Assert.Equal("英語コミュニケーションⅠ", Kname(141))
+        Term(22, 79, 141, 3, 8000)
+        Using a As New Answer
+            Dim t As New TrsHyoutei
+            t.Show()
+            t.Button1.PerformClick()
+        End Using
+        Dim m = Array.IndexOf(ChousaKamoku, "英語コミュニケーションⅠ")
+        Assert.Equal(300S, MainWindow.Saved(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 3).Htani(m - 1))
+    End Sub
+
+    <Fact>
     Public Sub TrsChkCopiesACheckerFileToTheManagementFolder()
         School.GradeTool()
         File.Copy(School.Grade & "在籍.chk", School.Grade & "国語選択.chk", True)

@@ -140,6 +140,18 @@ Public Class KanriToolTests
     End Sub
 
     <Fact>
+    Public Sub MeiboCountsTheStudentsOfEachClassBySex()
+        Dim f = OpenMeiboOnClubs()
+        f.ComboBox1.SelectedIndex = 0                       ' 生徒一覧
+        ' issue 24: the empty seats of the 30 were counted, as boys
+        Dim row = Function(r As Integer) Enumerable.Range(2, 3).Select(Function(c) ikInt(f.DataGridView1(c, r).Value)).ToArray
+        Assert.Equal({2, 1, 3}, row(0))
+        Assert.Equal({1, 1, 2}, row(1))
+        Assert.DoesNotContain(f.DataGridView2.Rows.Cast(Of DataGridViewRow), Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(2).Value) = "")
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheCohortsAreFoundBesideAManagementFolderWrittenWithSlashes()
         School.KanriTool()
         SeitoDrv = School.Kanri.Replace("\", "/")

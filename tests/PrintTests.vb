@@ -9,18 +9,56 @@ Public Class PrintTests
     Private Shared Function GdipGetPostScriptGraphicsContext(file As String, w As Integer, h As Integer, dpiX As Double, dpiY As Double, ByRef g As IntPtr) As Integer
     End Function
 
+    ''' <summary>A PostScript page (turned for landscape, as Mono turns the printer's page but not PageBounds); file is where it is written.</summary>
+    Private Shared Function PsPage(ByRef file As String, landscape As Boolean) As Drawing.Graphics
+        Dim h As IntPtr
+        file = DataTests.NewFolder() & "page.ps"
+        GdipGetPostScriptGraphicsContext(file, If(landscape, 842, 595), If(landscape, 595, 842), 300, 300, h)
+        Return CType(GetType(Drawing.Graphics).GetConstructor(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
+                                                          Nothing, {GetType(IntPtr)}, Nothing).Invoke({h}), Drawing.Graphics)
+    End Function
+
     ''' <summary>The form's PrintDocument1_PrintPage handler on one page of doc; returns the PostScript written.</summary>
     Private Shared Function PrintPage(f As Form, doc As Drawing.Printing.PrintDocument) As String
-        Dim ps = DataTests.NewFolder() & "page.ps", h As IntPtr
-        GdipGetPostScriptGraphicsContext(ps, 595, 842, 300, 300, h)
-        Using g = CType(GetType(Drawing.Graphics).GetConstructor(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
-                                                          Nothing, {GetType(IntPtr)}, Nothing).Invoke({h}), Drawing.Graphics)
+        Dim ps As String = Nothing
+        Using g = PsPage(ps, doc.DefaultPageSettings.Landscape)
             Dim page As New Drawing.Rectangle(0, 0, 827, 1169)
             f.GetType.GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(f, {doc, New Drawing.Printing.PrintPageEventArgs(g, page, page, New Drawing.Printing.PageSettings)})
+                Invoke(f, {doc, New Drawing.Printing.PrintPageEventArgs(g, page, page, doc.DefaultPageSettings)})
         End Using
         Return File.ReadAllText(ps, Text.Encoding.ASCII)
     End Function
+
+    ''' <summary>A printer for a document printed from the program's own buttons: its pages are PsPages.</summary>
+    Private Class PsPrinter
+        Inherits Drawing.Printing.PrintController
+        Public ReadOnly Pages As New List(Of String)
+        Private ps As String
+
+        Public Overrides Function OnStartPage(document As Drawing.Printing.PrintDocument, e As Drawing.Printing.PrintPageEventArgs) As Drawing.Graphics
+            Return PsPage(ps, e.PageSettings.Landscape)
+        End Function
+
+        Public Overrides Sub OnEndPage(document As Drawing.Printing.PrintDocument, e As Drawing.Printing.PrintPageEventArgs)
+            e.Graphics.Dispose()
+            Pages.Add(File.ReadAllText(ps, Text.Encoding.ASCII))
+        End Sub
+    End Class
+
+    ''' <summary>A page's texts: size, and x and y down from the top, in points (cairo's "s 0 0 -s x y Tm").</summary>
+    Private Shared Function Texts(page As String) As (Size As Double, X As Double, Y As Double)()
+        Return Text.RegularExpressions.Regex.Matches(page, "(\S+) 0 0 \S+ (\S+) (\S+) Tm").Cast(Of Text.RegularExpressions.Match).
+            Select(Function(m) (Val(m.Groups(1).Value), Val(m.Groups(2).Value), Val(m.Groups(3).Value))).ToArray
+    End Function
+
+    ''' <summary>Asserts that every text of the pages stands on an A4 page.</summary>
+    Private Shared Sub OnThePage(pages As IEnumerable(Of String))
+        Assert.NotEmpty(pages)
+        Assert.All(pages.SelectMany(AddressOf Texts), Sub(t)
+                                                          Assert.InRange(t.X, 0, 595)
+                                                          Assert.InRange(t.Y, 0, 842)
+                                                      End Sub)
+    End Sub
 
     <Fact>
     Public Sub SeitoPrintPrintsItsCellsOnAPrinter()
@@ -51,6 +89,113 @@ Public Class PrintTests
         Dim frameBottom = found("\S+ (\S+) \S+ (\S+) re").Max(Function(m) Val(m.Groups(1).Value) + Val(m.Groups(2).Value))
         Assert.InRange(found("\S+ (\S+) Tm").Max(Function(m) Val(m.Groups(1).Value)), 500, frameBottom)
         c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MasterPrintsItsTableAtThePreviewsSize()
+        School.KanriTool()
+        Dim m As New Master
+        m.Show()
+        Dim out = PrintPage(m, m.PrintDocument1)
+        m.Close()
+        ' issue 23: Mono printed a printer's text at 4/3 of its size (the 12 pt title at 16, the cells' 10 at 13.3)
+        Dim t = Texts(out)
+        Assert.Equal(TitleFont.Size, t(0).Size, 1)
+        Assert.All(t.Skip(2), Sub(x) Assert.InRange(x.Size, 1, CDbl(NewSize) + 0.05))
+    End Sub
+
+    <Fact>
+    Public Sub GradPaperPrintsItsLandscapeTableAcrossThePage()
+        School.KanriTool()
+        Dim g As New GradPaper
+        g.Show()
+        Dim out = PrintPage(g, g.PrintDocument1)
+        g.Close()
+        ' issue 23: the table stopped at the width of an upright page (595 pt) on the turned one (842 pt)
+        Dim lineEnds = Text.RegularExpressions.Regex.Matches(out, "(\S+) \S+ l S").Cast(Of Text.RegularExpressions.Match).Select(Function(x) Val(x.Groups(1).Value))
+        Assert.InRange(lineEnds.Max, 700, 842)
+    End Sub
+
+    <Fact>
+    Public Sub SelfDrawnPagesKeepTheirTextOnThePage()
+        ' issue 23: Mono placed a page's own text 100/72 times as far from its corner: the certificate's
+        ' principal and address, the report card's 評定 and seal, the photo list's names fell off the page
+        School.KanriTool()
+        Dim p As New PsPrinter
+        Using a As New Answer
+            Dim s As New shoumei
+            s.Show()
+            s.CheckBox1.Checked = True                  ' English
+            s.DataGridView1.Rows(0).Selected = True
+            s.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            s.Button1.PerformClick()
+            s.Close()
+        End Using
+        OnThePage(p.Pages)
+        School.GradeTool()
+        p = New PsPrinter
+        Dim title = TitleFont                           ' 通知票 sets its own
+        Using a As New Answer
+            Dim h As New Hyouka
+            h.Show()
+            h.TabControl1.SelectedTab = h.TabPage1
+            h.BanTxt.Text = "1"
+            h.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            h.ToolBarPrint.PerformClick()
+            h.Close()
+        End Using
+        TitleFont = title
+        OnThePage(p.Pages)
+    End Sub
+
+    <Fact>
+    Public Sub FrmPhotoPrintsItsPlainPageWithEveryName()
+        School.KanriTool()
+        CL(0) = 2                                       ' as 各種証明書 left it
+        Dim p As New PsPrinter, mode As String = Nothing
+        Using a As New Answer
+            Dim f As New frmPhoto
+            f.Show()
+            f.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(o)
+                                          mode = CType(o, PrtOption).Label1.Text
+                                          CType(o, PrtOption).Button1.PerformClick()
+                                      End Sub
+            f.ToolStripButton1.PerformClick()
+            f.Close()
+        End Using
+        ' issue 23: the dialog showed the last tool's students, and overwrote its choice
+        Assert.Equal("表示中の内容を印刷します", mode)
+        OnThePage(p.Pages)
+    End Sub
+
+    <Fact>
+    Public Sub SeisekiDenpyoPrintsAfterItsPreview()
+        School.GradeTool()
+        ' 102's "*" (RankMax + 1, as 評価・欠時入力 takes it) indexed the 5-step table past its end
+        School.Scores(22, 1, 1, 1, 4003, 2, (RankMax + 1) * 1000)
+        Dim p As New PsPrinter
+        Using a As New Answer
+            Dim k As New kHyoutei2
+            k.Show()
+            k.ComboBox4.SelectedIndex = 0
+            School.Raise(k.kGrid, "OnCellContentClick", New DataGridViewCellEventArgs(1, 2))
+            k.Button4.PerformClick()
+            k.TabControl1.SelectedTab = k.TabPage4
+            k.PrintDocument4.PrintController = p
+            a.OnDialog("PrintPreviewDialog1") = Sub(f) f.Close()
+            k.Button7.PerformClick()                    ' プレビュー
+            a.OnDialog("PrtOption") = Sub(f)
+                                          CType(f, PrtOption).CheckedListBox1.SetItemChecked(0, True)
+                                          CType(f, PrtOption).Button1.PerformClick()
+                                      End Sub
+            k.ToolBarPrint.PerformClick()
+            k.Close()
+        End Using
+        ' issue 23: the preview left its own PrintController on the document, and 印刷 sent nothing
+        OnThePage(p.Pages)
     End Sub
 
 End Class

@@ -54,6 +54,29 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ChousashoEmptyRowShowsAndSavesNothingOfTheRowBefore()
+        Dim c = Chousa()
+        c.TabControl1.SelectedTab = c.TabPage4
+        c.DataGridView1.CurrentCell = c.DataGridView1(0, 1)     ' 102
+        Dim file = School.Kanri & Saved(Of seito)(School.Kanri & "NAME", 2).ID & "推薦.txt"
+        Dim before = txtFileOpen(file)
+        c.TabControl1.SelectedTab = c.TabPage3
+        Assert.NotEqual(0, c.Grid1.Rows.Count)
+        ' issue 24: the empty last row kept 102's grades and text, and saved into 102's file
+        c.DataGridView1.CurrentCell = c.DataGridView1(0, 2)
+        Assert.Equal(0, c.Grid1.Rows.Count)
+        c.TabControl1.SelectedTab = c.TabPage4
+        Assert.Equal("", c.TextBox3.Text)
+        c.TextBox3.Text = "別の生徒の文"
+        Using a As New Answer
+            School.Click(c.Button1)
+            Assert.Empty(a.Texts)
+        End Using
+        c.Close()
+        Assert.Equal(before, txtFileOpen(file))
+    End Sub
+
+    <Fact>
     Public Sub ChousashoSaveWithNoStudentAsksNothing()
         Dim c = Chousa()
         c.DataGridView1.Rows.Clear()
