@@ -45,19 +45,33 @@ Public Class PrintTests
         End Sub
     End Class
 
-    ''' <summary>A page's texts: size, and x and y down from the top, in points (cairo's "s 0 0 -s x y Tm").</summary>
+    ''' <summary>A page's texts: size, and x and y down from the top, in points (cairo's "s a b -s x y Tm", then "dx dy Td" lines).</summary>
     Private Shared Function Texts(page As String) As (Size As Double, X As Double, Y As Double)()
-        Return Text.RegularExpressions.Regex.Matches(page, "(\S+) 0 0 \S+ (\S+) (\S+) Tm").Cast(Of Text.RegularExpressions.Match).
-            Select(Function(m) (Val(m.Groups(1).Value), Val(m.Groups(2).Value), Val(m.Groups(3).Value))).ToArray
+        Dim l As New List(Of (Size As Double, X As Double, Y As Double))
+        For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(page, "(\S+) \S+ \S+ \S+ (\S+) (\S+) Tm|(\S+) (\S+) Td")
+            If m.Groups(1).Success Then
+                l.Add((Val(m.Groups(1).Value), Val(m.Groups(2).Value), Val(m.Groups(3).Value)))
+            Else
+                Dim t = l.Last
+                l.Add((t.Size, t.X + Val(m.Groups(4).Value) * t.Size, t.Y - Val(m.Groups(5).Value) * t.Size))
+            End If
+        Next
+        Return l.ToArray
     End Function
 
-    ''' <summary>Asserts that every text of the pages stands on an A4 page.</summary>
-    Private Shared Sub OnThePage(pages As IEnumerable(Of String))
+    ''' <summary>
+    ''' Asserts that the pages' texts stand where the preview has them: on the A4 page, the leftmost at left (1/100 inch).
+    ''' Mono placed a page's own text 100/72 times as far from its corner.
+    ''' </summary>
+    Private Shared Sub Placed(pages As IEnumerable(Of String), left As Integer)
         Assert.NotEmpty(pages)
-        Assert.All(pages.SelectMany(AddressOf Texts), Sub(t)
-                                                          Assert.InRange(t.X, 0, 595)
-                                                          Assert.InRange(t.Y, 0, 842)
-                                                      End Sub)
+        For Each t In pages.Select(AddressOf Texts)
+            Assert.InRange(t.Min(Function(x) x.X), left * 0.72 - 1, left * 0.72 + 1)
+            Assert.All(t, Sub(x)
+                              Assert.InRange(x.X, 0, 595)
+                              Assert.InRange(x.Y, 0, 842)
+                          End Sub)
+        Next
     End Sub
 
     <Fact>
@@ -117,10 +131,10 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub SelfDrawnPagesKeepTheirTextOnThePage()
-        ' issue 23: Mono placed a page's own text 100/72 times as far from its corner: the certificate's
-        ' principal and address, the report card's 評定 and seal, the photo list's names fell off the page
+    Public Sub SelfDrawnPagesPlaceTheirTextAsThePreview()
+        ' issue 23: the certificate's principal and address fell off the page, the report card's name line met its tables
         School.KanriTool()
+        eSchoolMaster = "Ichiro Suzuki" : eSchoolName = "Minami High School" : eSchoolAdd = "1-1 Minami-machi, Kobe, Japan"
         Dim p As New PsPrinter
         Using a As New Answer
             Dim s As New shoumei
@@ -132,7 +146,7 @@ Public Class PrintTests
             s.Button1.PerformClick()
             s.Close()
         End Using
-        OnThePage(p.Pages)
+        Placed(p.Pages, Leftmerge + 40)
         School.GradeTool()
         p = New PsPrinter
         Dim title = TitleFont                           ' 通知票 sets its own
@@ -147,7 +161,9 @@ Public Class PrintTests
             h.Close()
         End Using
         TitleFont = title
-        OnThePage(p.Pages)
+        ' its lowest text (担任 印) stands above its lowest line
+        Dim lines = Text.RegularExpressions.Regex.Matches(p.Pages(0), "\S+ (\S+) m \S+ \S+ l").Cast(Of Text.RegularExpressions.Match)
+        Assert.InRange(Texts(p.Pages(0)).Max(Function(t) t.Y), 200, lines.Max(Function(m) Val(m.Groups(1).Value)))
     End Sub
 
     <Fact>
@@ -168,7 +184,7 @@ Public Class PrintTests
         End Using
         ' issue 23: the dialog showed the last tool's students, and overwrote its choice
         Assert.Equal("表示中の内容を印刷します", mode)
-        OnThePage(p.Pages)
+        Placed(p.Pages, Leftmerge)
     End Sub
 
     <Fact>
@@ -185,7 +201,11 @@ Public Class PrintTests
             k.Button4.PerformClick()
             k.TabControl1.SelectedTab = k.TabPage4
             k.PrintDocument4.PrintController = p
-            a.OnDialog("PrintPreviewDialog1") = Sub(f) f.Close()
+            a.OnDialog("PrintPreviewDialog1") = Sub(f)
+                                                    CType(f, PrintPreviewDialog).PrintPreviewControl.InvalidatePreview()
+                                                    Application.DoEvents()  ' its pages drawn
+                                                    f.Close()
+                                                End Sub
             k.Button7.PerformClick()                    ' プレビュー
             a.OnDialog("PrtOption") = Sub(f)
                                           CType(f, PrtOption).CheckedListBox1.SetItemChecked(0, True)
@@ -195,7 +215,7 @@ Public Class PrintTests
             k.Close()
         End Using
         ' issue 23: the preview left its own PrintController on the document, and 印刷 sent nothing
-        OnThePage(p.Pages)
+        Placed(p.Pages, Leftmerge)
     End Sub
 
 End Class
