@@ -507,7 +507,7 @@ Partial Public Class Hyouka
         End If
     End Sub
 
-    Private Sub BanTxt_TextChanged(sender As Object, e As EventArgs) Handles BanTxt.TextChanged
+    Private Sub BanTxt_TextChanged(sender As Object, e As EventArgs) Handles BanTxt.TextChanged, ComboBox1.SelectedIndexChanged
         ' The student number is built the same way as Bangou. For example, class index 1 and text
         ' "7" give 207. Only numbers inside 101 to ClassMax * 100 + 99 are checked against the
         ' minNo to maxNo permission range.

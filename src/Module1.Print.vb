@@ -200,6 +200,7 @@ Partial Module Module1
     Public Sub SheetPrt(ByVal Grid As DataGridView, ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
         Dim u As GraphicsUnit = g.PageUnit
+        Dim t As Drawing2D.Matrix = g.Transform
         Dim k As Single = PointUnit(g)
         Dim x As Single = (Leftmerge - lm) * k
         Dim y As Single = (UpMerge - tm) * k
@@ -222,6 +223,7 @@ Partial Module Module1
         End If
         SheetZ /= k
         g.PageUnit = u
+        g.Transform = t
         ReDim ColBold(300), UpLine(300), RowBold(5000), StLine(5000)
     End Sub
 
@@ -229,9 +231,6 @@ Partial Module Module1
     Public Sub KojinSheet(ByVal Title As String, ByVal Grid As DataGridView, ByVal y As Single, ByVal e As PrintPageEventArgs)
         Dim u As GraphicsUnit = e.Graphics.PageUnit
         Dim t As Drawing2D.Matrix = e.Graphics.Transform
-        ' 呼び出し元が PrinterPage で変えたページも、元の単位から
-        e.Graphics.ResetTransform()
-        e.Graphics.PageUnit = GraphicsUnit.Display
         Dim k As Single = PointUnit(e.Graphics)
         Dim x As Single = (Leftmerge - lm) * k
         e.Graphics.DrawString(Title, PrintFont(TitleFont, k), Brushes.Black, x, y * k)
@@ -253,6 +252,9 @@ Partial Module Module1
     ' table's text fell outside its cells. On a printer, whose unit is not its pixel as a preview's picture's is, the
     ' table is drawn in points: returns the points in one unit of the page (1 if left as it is).
     Private Function PointUnit(ByVal g As Graphics) As Single
+        ' a page that PrinterPage turned to points (通知票, 選択確認票) is measured from its own unit again
+        g.ResetTransform()
+        g.PageUnit = GraphicsUnit.Display
         Dim h As Single = PrtFont.GetHeight(g)
         If Math.Abs(h - PrtFont.GetHeight(g.DpiX)) < 0.01 Then Return 1
         g.PageUnit = GraphicsUnit.Point

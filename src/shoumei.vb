@@ -37,7 +37,7 @@ Public Class shoumei
         For b As Integer = 1 To 99
             no = (ComboBox1.SelectedIndex + 1) * 100 + b
             rec = RecConv(no, Gakunen - 1)
-            If rec > 0 Then
+            If rec > 0 AndAlso Namae(rec) <> "" Then
                 FileGet(1, f1, rec) : SeitoData = f1
                 FileGet(14, f14, rec) : dd4 = f14
                 DataGridView1.Rows.Add(no, b, TextUp(SeitoData.Seito), TextUp(dd4.roma), NengouTrs(dd4.Birth, 1),

@@ -213,8 +213,9 @@ Public Class GradeTests
         School.Click(h.Button3)
         School.Click(h.Button3)     ' 101 is the class's first: it stays
         Assert.Equal("青木　一郎", h.LinkLabel1.Text)
+        h.ComboBox1.SelectedIndex = 1               ' the class alone changed: its 1番 shows
+        Assert.Equal("江川　三郎", h.LinkLabel1.Text)
         ' issue 24: >> went on into the class's empty seats, and the print dialog offered them
-        h.ComboBox1.SelectedIndex = 1
         h.BanTxt.Text = "2"
         School.Click(h.Button4)
         Assert.Equal("2", h.BanTxt.Text)

@@ -223,6 +223,8 @@ Public Class KanriToolTests
         Assert.Equal("江川　三郎", CStr(s.DataGridView1(2, 0).Value))
         Assert.Equal("令和6年4月8日", CStr(s.DataGridView1(5, 0).Value))
         Assert.Equal("令和9年3月1日 卒業見込", CStr(s.DataGridView1(6, 0).Value))
+        ' the class's students, not its empty seats
+        Assert.Equal({201, 202}, s.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) ikInt(r.Cells(0).Value)))
         s.Close()
     End Sub
 

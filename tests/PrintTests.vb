@@ -161,9 +161,12 @@ Public Class PrintTests
             h.Close()
         End Using
         TitleFont = title
-        ' its lowest text (担任 印) stands above its lowest line
-        Dim lines = Text.RegularExpressions.Regex.Matches(p.Pages(0), "\S+ (\S+) m \S+ \S+ l").Cast(Of Text.RegularExpressions.Match)
-        Assert.InRange(Texts(p.Pages(0)).Max(Function(t) t.Y), 200, lines.Max(Function(m) Val(m.Groups(1).Value)))
+        ' its lowest text (担任 印) stands above its lowest line, and the rows of its 出欠 table (SheetPrt) are as high as
+        ' the preview's, 14 pt for 10 pt text, not shrunk again by the page's own scale
+        Dim rules = Text.RegularExpressions.Regex.Matches(p.Pages(0), "\S+ (\S+) m \S+ (\S+) l").Cast(Of Text.RegularExpressions.Match).
+            Where(Function(m) m.Groups(1).Value = m.Groups(2).Value).Select(Function(m) Math.Round(Val(m.Groups(1).Value))).Distinct.OrderBy(Function(y) y).ToArray
+        Assert.InRange(Texts(p.Pages(0)).Max(Function(t) t.Y), 200, rules.Last)
+        Assert.InRange(rules.Skip(1).Zip(rules, Function(y, above) y - above).Min, 13, 100)
     End Sub
 
     <Fact>
