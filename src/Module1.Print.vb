@@ -261,11 +261,11 @@ Partial Module Module1
         Return PrtFont.GetHeight(g) / h
     End Function
 
-    ' Mono sizes a printer's text by the screen's dpi taken as points (4/3 of its size at 96 dpi): on a printer (pt is
-    ' not 1) under Mono, the font that prints at f's size; f itself elsewhere.
+    ' Mono sizes a printer's text in points as it sizes its preview's in the page's unit (1/100 inch), both by the screen's
+    ' dpi: on a printer (pt points to the unit) under Mono, the font that prints at the preview's size; f itself elsewhere.
     Private Function PrintFont(ByVal f As Font, ByVal pt As Single) As Font
         If pt = 1 OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return f
-        Return New Font(f.FontFamily, f.Size * f.GetHeight(72) / f.GetHeight(), f.Style)
+        Return New Font(f.FontFamily, f.Size * pt, f.Style)
     End Function
 
     ' The page's size as it is turned: on a landscape page Mono's PageBounds stays upright (its MarginBounds is turned),
@@ -289,7 +289,7 @@ Partial Module Module1
         Dim f As New Font(PrtFont.Name, NewSize * ratio)
         Dim fp As Font = PrintFont(f, pt)
         Dim fi As New Font(fp, FontStyle.Italic)
-        Dim rh As Single = f.GetHeight(g) * 1.4F
+        Dim rh As Single = f.GetHeight(g) * 1.1F
         Dim n As Integer = cols.Count
         Dim xs(n) As Single
         xs(0) = x0

@@ -53,7 +53,7 @@ Public Class SeitoPrint
         DataGridView1.Columns(1).Width = 120
         For Each k As Integer In CheckedListBox1.CheckedIndices
             DataGridView1.Columns.Add(CStr(k + 2), CStr(CheckedListBox1.Items(k)))
-            DataGridView1.Columns(DataGridView1.Columns.Count - 1).Width = If(k = 4 Or k = 5, 240, 100)
+            DataGridView1.Columns(DataGridView1.Columns.Count - 1).Width = If(k = 4 Or k = 5, 240, If(k = 2, 140, 100))
         Next
         If c < 1 Then Exit Sub
         For b As Integer = 1 To 99

@@ -59,6 +59,12 @@ Public Class PrintTests
         Return l.ToArray
     End Function
 
+    ''' <summary>A page's horizontal rules: their heights in whole points down from the top, each once.</summary>
+    Private Shared Function Rules(page As String) As Double()
+        Return Text.RegularExpressions.Regex.Matches(page, "\S+ (\S+) m \S+ (\S+) l").Cast(Of Text.RegularExpressions.Match).
+            Where(Function(m) m.Groups(1).Value = m.Groups(2).Value).Select(Function(m) Math.Round(Val(m.Groups(1).Value))).Distinct.OrderBy(Function(y) y).ToArray
+    End Function
+
     ''' <summary>
     ''' Asserts that the pages' texts stand where the preview has them: on the A4 page, the leftmost at left (1/100 inch).
     ''' Mono placed a page's own text 100/72 times as far from its corner.
@@ -89,6 +95,24 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub ExDispPrintsTwoWholeSheetsAPage()
+        Careers.Use()
+        Dim p As New PsPrinter
+        Using a As New Answer
+            Dim x As New ExDisp
+            x.Show()
+            x.CmbNin.SelectedIndex = 1                  ' 2 a page: 101 and 102
+            x.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            x.印刷PToolStripButton.PerformClick()
+            x.Close()
+        End Using
+        ' issue 23: the first sheet's 30 rows ran under the second's title, and the second's last rows off the page:
+        ' each sheet has its 32 rules (its top, under its header, under each row)
+        Assert.Equal(64, Rules(p.Pages(0)).Length)
+    End Sub
+
+    <Fact>
     Public Sub ChousashoFrontPrintsItsLowestLinesOnThePage()
         School.KanriTool()
         FCK = New Byte(500) {}
@@ -112,10 +136,11 @@ Public Class PrintTests
         m.Show()
         Dim out = PrintPage(m, m.PrintDocument1)
         m.Close()
-        ' issue 23: Mono printed a printer's text at 4/3 of its size (the 12 pt title at 16, the cells' 10 at 13.3)
+        ' issue 23: Mono printed a printer's text at 4/3 of its size (the 12 pt title at 16, the cells' 10 at 13.3); the
+        ' preview draws a point as 96/72 of the page's 1/100 inch, 0.96 pt
         Dim t = Texts(out)
-        Assert.Equal(TitleFont.Size, t(0).Size, 1)
-        Assert.All(t.Skip(2), Sub(x) Assert.InRange(x.Size, 1, CDbl(NewSize) + 0.05))
+        Assert.Equal(TitleFont.Size * 0.96, t(0).Size, 1)
+        Assert.All(t.Skip(2), Sub(x) Assert.InRange(x.Size, 1, CDbl(NewSize) * 0.96 + 0.05))
     End Sub
 
     <Fact>
@@ -162,11 +187,10 @@ Public Class PrintTests
         End Using
         TitleFont = title
         ' its lowest text (担任 印) stands above its lowest line, and the rows of its 出欠 table (SheetPrt) are as high as
-        ' the preview's, 14 pt for 10 pt text, not shrunk again by the page's own scale
-        Dim rules = Text.RegularExpressions.Regex.Matches(p.Pages(0), "\S+ (\S+) m \S+ (\S+) l").Cast(Of Text.RegularExpressions.Match).
-            Where(Function(m) m.Groups(1).Value = m.Groups(2).Value).Select(Function(m) Math.Round(Val(m.Groups(1).Value))).Distinct.OrderBy(Function(y) y).ToArray
+        ' the preview's, 11 pt for 10 pt text, not shrunk again by the page's own scale
+        Dim rules = PrintTests.Rules(p.Pages(0))
         Assert.InRange(Texts(p.Pages(0)).Max(Function(t) t.Y), 200, rules.Last)
-        Assert.InRange(rules.Skip(1).Zip(rules, Function(y, above) y - above).Min, 13, 100)
+        Assert.InRange(rules.Skip(1).Zip(rules, Function(y, above) y - above).Min, 9.5, 100)
     End Sub
 
     <Fact>
