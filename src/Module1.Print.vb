@@ -261,6 +261,8 @@ Partial Module Module1
         Return PrtFont.GetHeight(g) / h
     End Function
 
+    Private ReadOnly PreviewPicture As Graphics = Graphics.FromImage(New Bitmap(1, 1))   '文字の幅をプレビューの絵で測る
+
     ' Mono sizes a printer's text in points as it sizes its preview's in the page's unit (1/100 inch), both by the screen's
     ' dpi: on a printer (pt points to the unit) under Mono, the font that prints at the preview's size; f itself elsewhere.
     Private Function PrintFont(ByVal f As Font, ByVal pt As Single) As Font
@@ -322,8 +324,14 @@ Partial Module Module1
                     ' 枠より長い文字は折り返さず、枠の端で切る
                     Dim sc As New StringFormat With {.LineAlignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoWrap,
                         .Alignment = If((a And 546) <> 0, StringAlignment.Center, If((a And 1092) <> 0, StringAlignment.Far, StringAlignment.Near))}
-                    g.DrawString(CStr(rw.Cells(cols(i)).FormattedValue), If(red And RedtoItakic, fi, fp), If(red And Not RedtoItakic, Brushes.Red, Brushes.Black),
-                                 New RectangleF(xs(i) + 2, y, xs(i + 1) - xs(i) - 4, rh), sc)
+                    Dim s As String = CStr(rw.Cells(cols(i)).FormattedValue)
+                    Dim cf As Font = If(red And RedtoItakic, fi, fp)
+                    ' Mono's printer sets some text (digits) wider than its preview does: as wide as the preview's
+                    If fp IsNot f AndAlso s <> "" Then
+                        Dim wp As Single = g.MeasureString(s, cf).Width, wv As Single = PreviewPicture.MeasureString(s, f).Width * pt
+                        If wp > wv Then cf = New Font(cf.FontFamily, cf.Size * wv / wp, cf.Style)
+                    End If
+                    g.DrawString(s, cf, If(red And Not RedtoItakic, Brushes.Red, Brushes.Black), New RectangleF(xs(i) + 2, y, xs(i + 1) - xs(i) - 4, rh), sc)
                 Next
                 y += rh
                 first = False
