@@ -259,6 +259,10 @@ Partial Public Class Chousasho
                 Exit Do
             End If
         Loop
+        ' rows that hold no student give no page
+        Do While yPage < DataGridView1.RowCount - 1 AndAlso RecConv(trsClassOrg(DataGridView1(0, yPage).Value), Gakunen - 1) <= 0
+            yPage += 1
+        Loop
         e.HasMorePages = ura Or yPage < DataGridView1.RowCount - 1 And Not CType(sender, Printing.PrintDocument).PrinterSettings.PrintToFile
     End Sub
 

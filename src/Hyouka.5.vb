@@ -684,11 +684,11 @@ Partial Public Class Hyouka
                 For i = 1 To K_su
                     For j = 0 To 2
                         v = pDat(i, If(j = 0, 3 * RankType, j))
-                        If v > 0 Then seisekiGrid(3 * i - 2 + j, ct).Value = v
+                        If v > 0 Then seisekiGrid(3 * i - 2 + j, ct).Value = If(j = 0 And v = RankMax + 1, CObj("*"), v)
                         RedDisp(3 * i - 2 + j, ct, i, j, v, seisekiGrid)
                     Next
                     v = pDat(i, 3 * RankType)
-                    If ExeK(i) = 1 And v > 0 Then
+                    If ExeK(i) = 1 And v > 0 And v <= RankMax Then
                         sum(i) += v
                         cnt(i) += 1
                     End If
@@ -736,7 +736,7 @@ Partial Public Class Hyouka
             If Bangou(r) > 0 And cck(r) > 0 And ExitSeito(r) >= 0 Then
                 pData(r)
                 For i = 1 To K_su
-                    If ExeK(i) = 1 And pDat(i, 0) > 0 Then
+                    If ExeK(i) = 1 And pDat(i, 0) > 0 And pDat(i, 0) <= RankMax Then
                         nin(i) += 1
                         ave(0, i) += pDat(i, 0)
                         ave(1, i) += pDat(i, 3)

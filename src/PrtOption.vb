@@ -44,6 +44,7 @@ Public Class PrtOption
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click
+        If CL(0) = 2 Then Array.Clear(FCK, 0, FCK.Length)      '一覧にない生徒（空席など）は印刷しない
         For i As Integer = 0 To CheckedListBox1.Items.Count - 1
             Dim v As Integer = If(CheckedListBox1.GetItemChecked(i), 1, 0)
             If CL(0) = 1 Then CL(i + 1) = v Else FCK(Rec(i)) = v
@@ -52,6 +53,7 @@ Public Class PrtOption
             OrgPc = PrintDocument1.PrintController
             MyPc = New PreviewPrintController
             PrintDocument1.PrintController = MyPc
+            AddHandler Application.Idle, AddressOf ShowPreview     '何も印刷されなくても元の PrintController に戻す
         End If
         prtOK = True
         Close()
@@ -68,12 +70,15 @@ Public Class PrtOption
     End Sub
 
     Private Sub ShowPreview(sender As Object, e As EventArgs)
+        If Modal Then Exit Sub          '閉じた後も ShowDialog から戻るまでは（呼び出し元が印刷する前）
         RemoveHandler Application.Idle, AddressOf ShowPreview
         PrintDocument1.PrintController = OrgPc
         MyPc = Nothing
+        If Pages.Count = 0 Then Exit Sub
         PageNo = 0
         PrintDocument2.DefaultPageSettings = PrintDocument1.DefaultPageSettings
         PrintPreviewDialog1.Document = PrintDocument2
+        PrintPreviewDialog1.PrintPreviewControl.StartPage = 0
         PrintPreviewDialog1.ShowDialog()
         Pages.Clear()
     End Sub

@@ -518,6 +518,7 @@ Partial Public Class curriculum
         Dim g As Graphics = e.Graphics
         Dim x As Single = Leftmerge - lm
         Dim w As Single = e.PageBounds.Width - RightMerge - lm - x
+        g.PageUnit = GraphicsUnit.Display       ' measured in the page's own unit, though the sheet before left it in points
         Dim lh As Single = PrtFont.GetHeight(g) * 1.6F
         Dim th As Single = TitleFont.GetHeight(g) * 2
         PrinterPage(g)

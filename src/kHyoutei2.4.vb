@@ -178,6 +178,8 @@ Partial Public Class kHyoutei2
                                     End Select
                                 End If
                         End Select
+                        ' "*" (RankMax + 1, as 評価・欠時入力 takes it) is shown as such and left out of the average
+                        If Mcd = RankMax + 1 Then kStr = "   *"
                         If iniData(14) <> "1" Then cnt = 0
                         Select Case cnt
                             Case 0
@@ -186,8 +188,10 @@ Partial Public Class kHyoutei2
                                 e.Graphics.DrawString(kStr, PrtFont, Brushes.Red, KIX + (2 * 4) + ((5 + (30 * z)) * 4), KIY + 2 + (BoxH * n))
                         End Select
 
-                        AC(z, 1) = AC(z, 1) + LNO
-                        KSU(z, 1) = KSU(z, 1) + 1
+                        If Mcd <= RankMax Then
+                            AC(z, 1) = AC(z, 1) + LNO
+                            KSU(z, 1) = KSU(z, 1) + 1
+                        End If
 
                         cnt = 0
                         Mcd = TrsH(KmkSet, pDat(z, 0))

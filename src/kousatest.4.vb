@@ -300,6 +300,7 @@ Partial Public Class kousatest
         SelectSeito.Grid1.Sort(SelectSeito.Grid1.Columns(3), System.ComponentModel.ListSortDirection.Descending)
         SelectSeito.Grid1.Columns(0).Visible = True                   'まず表示しないと、行番号が付かない
         SelectSeito.findsu.Text = "/" & SelectSeito.Grid1.Rows.Count & "人"
+        TitleStr = kousaList.Text
         SelectSeito.Text = TitleStr & "【順位表】"
         jun = 1
         dd = 0

@@ -536,7 +536,13 @@ Partial Public Class marktest
         End If
         PrtOption.PrintDocument1 = pd
         PrtOption.ShowDialog()
-        If prtOK Then pd.Print()
+        If Not prtOK Then Exit Sub
+        ' The 個人票 pages are drawn by showing each student in turn: the student shown before comes back.
+        c = ComboBox10.SelectedIndex
+        Dim ban As String = BanTxt.Text
+        pd.Print()
+        ComboBox10.SelectedIndex = c
+        BanTxt.Text = ban
     End Sub
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage

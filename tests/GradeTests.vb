@@ -111,7 +111,10 @@ Public Class GradeTests
             k.Show()
             Assert.Equal("青木　一郎", CStr(k.DataGridView1(1, 0).Value))
             Assert.Equal("150", Trim(CStr(k.DataGridView1(4, 0).Value)))
+            TitleStr = "mt1(マーク入力)"                     ' as マークテスト処理 left it
             k.合計ToolStripMenuItem.PerformClick()
+            ' issue 27: the 順位表 carried the other tool's title
+            Assert.Equal(k.kousaList.Text & "【順位表】", Application.OpenForms("SelectSeito").Text)
             k.Close()
         End Using
         ' totals 180, 150, 150, 120, 90
@@ -148,6 +151,32 @@ Public Class GradeTests
         k.ToolBarCopy.PerformClick()
         Assert.EndsWith("江川　三郎", Clipboard.GetText.Split({vbCrLf}, StringSplitOptions.None)(0))
         k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KousatestPrintsNoSheetForAnEmptySeat()
+        School.GradeTool()
+        TestC = 1
+        Dim pc As New Drawing.Printing.PreviewPrintController
+        Using a As New Answer
+            Dim k As New kousatest
+            k.Show()
+            k.TabControl1.SelectedIndex = 2
+            k.ComboBox6.SelectedIndex = 1
+            k.BanTxt.Text = "7"
+            k.PrintDocument1.PrintController = pc
+            a.OnDialog("PrtOption") = Sub(f)
+                                          Dim p = CType(f, PrtOption)
+                                          For i = 0 To p.CheckedListBox1.Items.Count - 1
+                                              p.CheckedListBox1.SetItemChecked(i, False)
+                                          Next
+                                          p.Button1.PerformClick()
+                                      End Sub
+            ' issue 27: the seat shown stayed marked though the dialog did not list it, and its empty sheet threw
+            k.ToolBarPrint.PerformClick()
+            k.Close()
+        End Using
+        Assert.Empty(pc.GetPreviewPageInfo())
     End Sub
 
     <Fact>
@@ -230,6 +259,70 @@ Public Class GradeTests
         Assert.Contains(items, Function(i) i.EndsWith("小川　桃子"))
         Assert.DoesNotContain(items, Function(i) i.EndsWith("番 "))
         h.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HyoukaPrintsAfterAPreviewOfNobodyAndOpensEachPreviewOnItsFirstPage()
+        School.GradeTool()
+        Dim pc As New Drawing.Printing.PreviewPrintController
+        Dim starts As New List(Of Integer)
+        Dim h As New Hyouka
+        h.Show()
+        h.TabControl1.SelectedTab = h.TabPage1
+        h.BanTxt.Text = "1"
+        h.PrintDocument1.PrintController = pc
+        Using a As New Answer
+            For Each n In {0, 2, 1}                         ' students ticked for a preview
+                a.OnDialog("PrtOption") = Sub(f)
+                                              Dim p = CType(f, PrtOption)
+                                              For i = 0 To p.CheckedListBox1.Items.Count - 1
+                                                  p.CheckedListBox1.SetItemChecked(i, i < n)
+                                              Next
+                                              p.Button2.PerformClick()
+                                          End Sub
+                a.OnDialog("PrintPreviewDialog1") = Sub(f)
+                                                        Dim c = CType(f, PrintPreviewDialog).PrintPreviewControl
+                                                        ' the page it draws first (Mono's StartPage reads 0 for a page past the end)
+                                                        starts.Add(CInt(c.GetType.GetField("startPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(c)))
+                                                        c.InvalidatePreview()
+                                                        Application.DoEvents()
+                                                        c.StartPage = 1         ' the user steps to page 2
+                                                        f.Close()
+                                                    End Sub
+                h.ToolBarPrint.PerformClick()
+                ' the program's loop goes idle: the preview shows
+                Using f As New Form
+                    Dim close As EventHandler = Sub(s, e) If Not Application.OpenForms.OfType(Of PrintPreviewDialog).Any(Function(d) d.Visible) Then f.Close()
+                    AddHandler Application.Idle, close
+                    f.ShowDialog()
+                    RemoveHandler Application.Idle, close
+                End Using
+            Next
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            h.ToolBarPrint.PerformClick()                  ' 印刷, 101
+            h.Close()
+        End Using
+        ' issue 27: a preview of nobody left the preview's PrintController on the document, and 印刷 sent nothing from
+        ' then on; a preview opened on the page the last one was left at
+        Assert.Equal({0, 0}, starts)
+        Assert.Single(pc.GetPreviewPageInfo())
+    End Sub
+
+    <Fact>
+    Public Sub HyoukaListsAStarGradeAsStarOutsideTheAverages()
+        School.GradeTool()
+        School.Scores(22, 1, 1, 1, 4000, 2, 6000, 3, 8000, 51, 4000, 52, (RankMax + 1) * 1000)
+        Dim h As New Hyouka
+        h.Show()
+        h.GakkiList.SelectedIndex = 2
+        h.TabControl1.SelectedTab = h.TabPage6
+        h.ComboBox2.SelectedIndex = 1
+        School.Click(h.Button9)                             ' 学年平均 too
+        Dim g = h.seisekiGrid
+        Dim col = g.Rows.Cast(Of DataGridViewRow).Skip(3).Select(Function(r) (CStr(r.Cells(0).Value), CStr(r.Cells(1).Value))).ToList
+        h.Close()
+        ' issue 27: "*" (RankMax + 1) was shown as 11 and counted as 11 in both averages
+        Assert.Equal({("2 小川　桃子", "*"), ("　クラス平均", "4.0"), ("　学年平均", "5.5")}, col.Skip(1))
     End Sub
 
     <Fact>
@@ -352,14 +445,20 @@ Public Class GradeTests
         Assert.Equal({"青木　一郎", "江川　三郎"}, names)
     End Sub
 
+    ''' <summary>マークテスト処理 with a new mark file of that name.</summary>
+    Private Shared Function NewMarkFile(a As Answer, name As String) As marktest
+        Dim m As New marktest
+        m.Show()
+        StudentTests.PickFile(a, name)
+        m.ToolBarNew.PerformClick()
+        Return m
+    End Function
+
     <Fact>
     Public Sub MarktestGradesTheAnswersAndTransfersTheTotalsToATest()
         School.GradeTool()
         Using a As New Answer
-            Dim m As New marktest
-            m.Show()
-            StudentTests.PickFile(a, "小テスト1")
-            m.ToolBarNew.PerformClick()
+            Dim m = NewMarkFile(a, "小テスト1")
             m.ComboBox1.SelectedIndex = 3
             For q = 1 To 3
                 m.Grid0(5 + q, 0).Value = "5"            ' 配点カード
@@ -389,15 +488,31 @@ Public Class GradeTests
         School.GradeTool()
         TitleStr = "mt1(個人票)"
         Using a As New Answer
-            Dim m As New marktest
-            m.Show()
-            StudentTests.PickFile(a, "mt2")
-            m.ToolBarNew.PerformClick()
+            Dim m = NewMarkFile(a, "mt2")
             m.TabControl1.SelectedIndex = 1
             m.ToolBarCopy.PerformClick()
             m.Close()
         End Using
         Assert.StartsWith("mt2(マーク入力)" & vbCrLf, Clipboard.GetText)
+    End Sub
+
+    <Fact>
+    Public Sub MarktestShowsItsStudentAgainAfterPrintingTheSheetsFromHim()
+        School.GradeTool()
+        Dim pc As New Drawing.Printing.PreviewPrintController
+        Using a As New Answer
+            Dim m = NewMarkFile(a, "mt3")
+            m.TabControl1.SelectedIndex = 6
+            m.ComboBox10.SelectedIndex = 0
+            m.BanTxt.Text = "1"
+            m.PrintDocument2.PrintController = pc
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            m.ToolBarPrint.PerformClick()                 ' 4人 from 101
+            ' issue 27: the form was left on 201, the last sheet drawn, and the next print began there
+            Assert.Equal("青木　一郎", m.LinkLabel1.Text)
+            m.Close()
+        End Using
+        Assert.Single(pc.GetPreviewPageInfo())
     End Sub
 
     <Fact>

@@ -194,6 +194,30 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub CurriculumPrintsTwoConfirmationSheetsAPageAlike()
+        School.KanriTool()
+        KanriInifile = SeitoDrv & "kanri.ini"
+        Dim p As New PsPrinter
+        Using a As New Answer
+            Dim f As New curriculum
+            f.Show()
+            f.TabControl1.SelectedIndex = 7
+            f.ComboBox8.SelectedIndex = 1               ' 2 a page
+            f.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(d)
+                                          CType(d, PrtOption).CheckedListBox1.SetItemChecked(1, True)   ' 102 beside 101
+                                          CType(d, PrtOption).Button1.PerformClick()
+                                      End Sub
+            f.ToolBarPrint.PerformClick()
+            f.Close()
+        End Using
+        ' issue 27: the second sheet's lines stood 0.72 times as far apart as the first's
+        Dim ys = Texts(p.Pages.Single).Select(Function(t) t.Y)
+        Dim span = Function(s As IEnumerable(Of Double)) s.Max - s.Min
+        Assert.InRange(span(ys.Where(Function(y) y >= 421)) - span(ys.Where(Function(y) y < 421)), -1, 1)
+    End Sub
+
+    <Fact>
     Public Sub FrmPhotoPrintsItsPlainPageWithEveryName()
         School.KanriTool()
         CL(0) = 2                                       ' as 各種証明書 left it
@@ -218,7 +242,7 @@ Public Class PrintTests
     Public Sub SeisekiDenpyoPrintsAfterItsPreview()
         School.GradeTool()
         ' 102's "*" (RankMax + 1, as 評価・欠時入力 takes it) indexed the 5-step table past its end
-        School.Scores(22, 1, 1, 1, 4003, 2, (RankMax + 1) * 1000)
+        School.Scores(22, 1, 1, 1, 4003, 2, (RankMax + 1) * 1000, 3, 6000)
         Dim p As New PsPrinter
         Using a As New Answer
             Dim k As New kHyoutei2
@@ -243,6 +267,9 @@ Public Class PrintTests
         End Using
         ' issue 23: the preview left its own PrintController on the document, and 印刷 sent nothing
         Placed(p.Pages, Leftmerge)
+        ' issue 27: the "*" printed as 11, and counted into the class average as 11
+        Assert.Contains("(*)]TJ", p.Pages(0))
+        Assert.Contains("[(5)-25(.)-25(0)", p.Pages(0))
     End Sub
 
 End Class

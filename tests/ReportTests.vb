@@ -23,6 +23,7 @@ Public Class ReportTests
         End Using
         Dim c = Chousa()
         c.RadioButton3.Checked = True               ' 表裏
+        c.DataGridView1.Rows.Add()                  ' issue 27: a blank row gave a blank last page
         Dim pc As New Drawing.Printing.PreviewPrintController
         c.PrintDocument2.PrintController = pc
         c.PrintDocument2.Print()
