@@ -408,7 +408,7 @@ Public Class Khyoutei
 
         TK = chikokuGet(TC, KamokuC, r)
         If T > 0 Then
-            DataGridView1(3, ct).Value = T
+            DataGridView1(3, ct).Value = If(T = RankMax + 1, CObj("*"), T)
             ' 100-point equivalent: grade 7 on a 10 scale is 70.
             DataGridView1(4, ct).Value = T * (100 / RankMax)
         End If

@@ -211,6 +211,8 @@ Public Class SeisekiList
                                                 If ten = 2 Then str1 = "②"
                                                 If ten = 3 Then str1 = "③"
                                                 If ten = 4 Then str1 = "④"
+                                            Case RankMax + 1                ' "*", as 評価・欠時入力 takes it
+                                                str1 = " *"
                                             Case Is >= 10
                                                 str1 = Microsoft.VisualBasic.Right("  " & Str(ten), 2)
                                             Case Else
@@ -237,8 +239,8 @@ Public Class SeisekiList
                             Else
                                 str1 = str1 & "(  )"
                             End If
-                            ' Only positive ranks go into the count, total, highest and lowest.
-                            If ten > 0 Then
+                            ' Only ranks of the scale (not "*") go into the count, total, highest and lowest.
+                            If ten > 0 And Int(s / 1000) <= RankMax Then
                                 AveTnum(0, 0) = AveTnum(0, 0) + 1
                                 AveTnum(1, 0) = AveTnum(1, 0) + ten
                                 AveTnum(0, clsi) = AveTnum(0, clsi) + 1

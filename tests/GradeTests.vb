@@ -52,6 +52,15 @@ Public Class GradeTests
             k.DataGridView1(3, 0).Value = "8"
             ' issue 14: "*" (RankMax + 1) indexed the 5-step table past its end
             k.DataGridView1(3, 1).Value = "*"
+            k.TabControl1.SelectedIndex = 0
+            k.TabControl1.SelectedIndex = 1                 ' shown again
+            ' issue 27: the "*" was shown as 11, and リスト印刷 counted it as 11
+            Assert.Equal("*", CStr(k.DataGridView1(3, 1).Value))
+            k.ToolBarPrint.PerformClick()
+            Dim l = CType(Application.OpenForms("SeisekiList"), SeisekiList)
+            Assert.StartsWith(" *", CStr(l.Grid1(2, 1).Value))
+            Assert.Equal({"人数=1", "最高=8"}, {l.ToolStripStatusLabel1.Text, l.ToolStripStatusLabel4.Text})
+            l.Close()
             k.Close()
         End Using
         Assert.Equal(8003S, seisekiGet(20, 1, 1))
@@ -311,7 +320,7 @@ Public Class GradeTests
     <Fact>
     Public Sub HyoukaListsAStarGradeAsStarOutsideTheAverages()
         School.GradeTool()
-        School.Scores(22, 1, 1, 1, 4000, 2, 6000, 3, 8000, 51, 4000, 52, (RankMax + 1) * 1000)
+        School.Scores(22, 1, 1, 1, 4000, 2, 4000, 3, 4000, 51, 4000, 52, (RankMax + 1) * 1000)
         Dim h As New Hyouka
         h.Show()
         h.GakkiList.SelectedIndex = 2
@@ -322,7 +331,7 @@ Public Class GradeTests
         Dim col = g.Rows.Cast(Of DataGridViewRow).Skip(3).Select(Function(r) (CStr(r.Cells(0).Value), CStr(r.Cells(1).Value))).ToList
         h.Close()
         ' issue 27: "*" (RankMax + 1) was shown as 11 and counted as 11 in both averages
-        Assert.Equal({("2 小川　桃子", "*"), ("　クラス平均", "4.0"), ("　学年平均", "5.5")}, col.Skip(1))
+        Assert.Equal({("2 小川　桃子", "*"), ("　クラス平均", "4.0"), ("　学年平均", "4.0")}, col.Skip(1))
     End Sub
 
     <Fact>

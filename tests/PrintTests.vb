@@ -205,16 +205,19 @@ Public Class PrintTests
             f.ComboBox8.SelectedIndex = 1               ' 2 a page
             f.PrintDocument1.PrintController = p
             a.OnDialog("PrtOption") = Sub(d)
-                                          CType(d, PrtOption).CheckedListBox1.SetItemChecked(1, True)   ' 102 beside 101
-                                          CType(d, PrtOption).Button1.PerformClick()
+                                          Dim o = CType(d, PrtOption)
+                                          For i = 0 To o.CheckedListBox1.Items.Count - 1
+                                              o.CheckedListBox1.SetItemChecked(i, i < 2)             ' 101 and 102
+                                          Next
+                                          o.Button1.PerformClick()
                                       End Sub
             f.ToolBarPrint.PerformClick()
             f.Close()
         End Using
         ' issue 27: the second sheet's lines stood 0.72 times as far apart as the first's
-        Dim ys = Texts(p.Pages.Single).Select(Function(t) t.Y)
-        Dim span = Function(s As IEnumerable(Of Double)) s.Max - s.Min
-        Assert.InRange(span(ys.Where(Function(y) y >= 421)) - span(ys.Where(Function(y) y < 421)), -1, 1)
+        Dim ys = Texts(p.Pages.Single).Select(Function(t) t.Y).OrderBy(Function(y) y).ToList
+        Dim gap = Enumerable.Range(1, ys.Count - 1).OrderByDescending(Function(i) ys(i) - ys(i - 1)).First  ' between the sheets
+        Assert.InRange((ys.Last - ys(gap)) - (ys(gap - 1) - ys.First), -1, 1)
     End Sub
 
     <Fact>
