@@ -65,8 +65,6 @@ Public Class PrtOption
         Pages.AddRange(MyPc.GetPreviewPageInfo())
         MyPc = New PreviewPrintController       '次の Print が今のページを捨てないよう
         PrintDocument1.PrintController = MyPc
-        RemoveHandler Application.Idle, AddressOf ShowPreview
-        AddHandler Application.Idle, AddressOf ShowPreview
     End Sub
 
     Private Sub ShowPreview(sender As Object, e As EventArgs)

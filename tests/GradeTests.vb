@@ -174,13 +174,7 @@ Public Class GradeTests
             k.ComboBox6.SelectedIndex = 1
             k.BanTxt.Text = "7"
             k.PrintDocument1.PrintController = pc
-            a.OnDialog("PrtOption") = Sub(f)
-                                          Dim p = CType(f, PrtOption)
-                                          For i = 0 To p.CheckedListBox1.Items.Count - 1
-                                              p.CheckedListBox1.SetItemChecked(i, False)
-                                          Next
-                                          p.Button1.PerformClick()
-                                      End Sub
+            a.OnDialog("PrtOption") = Sub(f) School.Tick(CType(f, PrtOption), 0).Button1.PerformClick()
             ' issue 27: the seat shown stayed marked though the dialog did not list it, and its empty sheet threw
             k.ToolBarPrint.PerformClick()
             k.Close()
@@ -282,13 +276,7 @@ Public Class GradeTests
         h.PrintDocument1.PrintController = pc
         Using a As New Answer
             For Each n In {0, 2, 1}                         ' students ticked for a preview
-                a.OnDialog("PrtOption") = Sub(f)
-                                              Dim p = CType(f, PrtOption)
-                                              For i = 0 To p.CheckedListBox1.Items.Count - 1
-                                                  p.CheckedListBox1.SetItemChecked(i, i < n)
-                                              Next
-                                              p.Button2.PerformClick()
-                                          End Sub
+                a.OnDialog("PrtOption") = Sub(f) School.Tick(CType(f, PrtOption), n).Button2.PerformClick()
                 a.OnDialog("PrintPreviewDialog1") = Sub(f)
                                                         Dim c = CType(f, PrintPreviewDialog).PrintPreviewControl
                                                         ' the page it draws first (Mono's StartPage reads 0 for a page past the end)

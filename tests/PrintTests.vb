@@ -204,13 +204,7 @@ Public Class PrintTests
             f.TabControl1.SelectedIndex = 7
             f.ComboBox8.SelectedIndex = 1               ' 2 a page
             f.PrintDocument1.PrintController = p
-            a.OnDialog("PrtOption") = Sub(d)
-                                          Dim o = CType(d, PrtOption)
-                                          For i = 0 To o.CheckedListBox1.Items.Count - 1
-                                              o.CheckedListBox1.SetItemChecked(i, i < 2)             ' 101 and 102
-                                          Next
-                                          o.Button1.PerformClick()
-                                      End Sub
+            a.OnDialog("PrtOption") = Sub(d) School.Tick(CType(d, PrtOption), 2).Button1.PerformClick()   ' 101 and 102
             f.ToolBarPrint.PerformClick()
             f.Close()
         End Using

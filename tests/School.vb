@@ -103,6 +103,14 @@ Friend Module School
         b.PerformClick()
     End Sub
 
+    ''' <summary>Ticks the first n entries of the print dialog's list and no others; returns the dialog.</summary>
+    Public Function Tick(p As PrtOption, n As Integer) As PrtOption
+        For i = 0 To p.CheckedListBox1.Items.Count - 1
+            p.CheckedListBox1.SetItemChecked(i, i < n)
+        Next
+        Return p
+    End Function
+
     ''' <summary>A user's action that has no public trigger (a cell content click, a double click): the control's On… method.</summary>
     Public Sub Raise(control As Object, method As String, e As EventArgs)
         control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
