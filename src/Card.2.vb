@@ -345,8 +345,8 @@ Partial Public Class Card
                 Label27.Text = "卒業"
             End If
             ' Displaying the record can write file 1: flag "u" or "s" overwrites Into when the
-            ' textbox differs. If both flags are set, "s" is written last and wins.
-            If InStr(PhotoFile, "u") > 0 And TextBox15.Text <> "転入学" Then
+            ' textbox differs. If both flags are set, "s" wins.
+            If InStr(PhotoFile, "u") > 0 And InStr(PhotoFile, "s") = 0 And TextBox15.Text <> "転入学" Then
                 SeitoData.Into = "転入学" : FilePut(1, SeitoData, Rec)
             End If
             If InStr(PhotoFile, "s") > 0 And TextBox15.Text <> "編入学" Then
@@ -470,7 +470,7 @@ Partial Public Class Card
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Dim D As Integer
         Dim DrvName, temp As String
-        If e.ColumnIndex = 10 Then
+        If e.ColumnIndex = 10 AndAlso e.RowIndex >= 0 Then
             D = e.RowIndex
             DrvName = DataGridView1(2, D).Value
             If DrvName <> "" Then
