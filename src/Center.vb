@@ -353,7 +353,7 @@ Public Class Center
     ''' Only Ten(0) is written (1 文, 2 理, 0 なし). No total depends on it, so Keisan is not rerun.
     ''' </summary>
     Private Sub KataSave()                                  '文理区分手入力時の処理
-        If LoadOK Then
+        If LoadOK And Rec > 0 Then
             LoadOK = False
             FileGet(25, f25, Rec)
             CenterData = f25
@@ -373,7 +373,7 @@ Public Class Center
     End Sub
 
     Private Sub DataSave(x As Short)                        '得点入力
-        If LoadOK Then
+        If LoadOK And Rec > 0 Then
             LoadOK = False
             FileGet(25, f25, Rec)
             CenterData = f25
@@ -911,9 +911,9 @@ Public Class Center
                     SeisekiData.Center(0) = 0
                     SeisekiData.Center(1) = CenterData.Ten(31)
                     ' Totals out of 200 are halved to a 100 scale, e.g. 150 becomes 75.
-                    SeisekiData.Center(2) = CenterData.Ten(3) / 2
-                    SeisekiData.Center(3) = CenterData.Ten(35) / 2 '数学ＩＡ２の平均を２００点に直す
-                    SeisekiData.Center(4) = CenterData.Ten(34) / 2
+                    SeisekiData.Center(2) = If(CenterData.Ten(3) < 0, -1, CenterData.Ten(3) / 2)
+                    SeisekiData.Center(3) = If(CenterData.Ten(35) < 0, -1, CenterData.Ten(35) / 2) '数学ＩＡ２の平均を２００点に直す
+                    SeisekiData.Center(4) = If(CenterData.Ten(34) < 0, -1, CenterData.Ten(34) / 2)
                     ' Center(5) is the mean of 地歴 and 公民 when both are above 0, otherwise 地歴
                     ' alone, otherwise the best 地公 score. 理系 students with a 地公 score above 0
                     ' always get that score.
