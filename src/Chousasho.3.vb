@@ -139,8 +139,10 @@ Partial Public Class Chousasho
             cc = 8 * i
             ' f8 is reassigned throughout, and every later draw uses whatever size was set last,
             ' so each temporary size must be reset to 10 afterwards.
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 8.5, FontStyle.Regular)
             e.Graphics.DrawString(AB(0, 1), f8, Brushes.Black, x1 + kd - 2, y1 + cc + kd)
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
             For y = 1 To 3
                 x2 = 41 + 13 * (y - 1) + 4
@@ -167,8 +169,10 @@ Partial Public Class Chousasho
             Next
 
             cc = 12 * i
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
             e.Graphics.DrawString(AB(0, 3), f8, Brushes.Black, x1 + kd - 2, y1 + cc + kd)
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
             For y = 1 To 3
                 x2 = 41 + 13 * (y - 1) + 4
@@ -195,6 +199,7 @@ Partial Public Class Chousasho
                     e.Graphics.DrawLine(p1, x1 + 320 + (13 * y + 28) * 4, y1 + cc, x1 + 320 + (13 * y + 41) * 4, y1 + cc + 4 * i)
 
                 Else
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", fz, FontStyle.Regular)
                     r = New RectangleF(x1 + 320 + (13 * y + 28) * 4 + 3, y1 + cc + 2, 48, 52)
                     e.Graphics.DrawString(tempstr, f8, Brushes.Black, r, sf)
@@ -202,6 +207,7 @@ Partial Public Class Chousasho
                 End If
             Next
 
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
 #End Region
 
@@ -270,12 +276,14 @@ Partial Public Class Chousasho
             e.Graphics.DrawLine(p1, x1, y1 + cc, x1 + 1 * 40, y1 + cc)
             e.Graphics.DrawString("８．", f8, Brushes.Black, x1 + (0) + kd, y1 + cc + kd)
             s = "総合的な学習の時間の内容・評価"
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
             For y = 1 To 5
                 ' Splits the 15-character title into five rows of three characters.
                 e.Graphics.DrawString(Mid(s, 3 * y - 2, 3), f8, Brushes.Black, x1 + (40 * 0) + 3, y1 + cc + i * y + kd)
             Next
 
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
             e.Graphics.DrawString("学", f8, Brushes.Black, x1 + (1 * 40) + 4 + kd, y1 + cc + 4)
             e.Graphics.DrawString("習", f8, Brushes.Black, x1 + (1 * 40) + 4 + kd, y1 + cc + 4 + i)
@@ -328,6 +336,7 @@ Partial Public Class Chousasho
             tt = 0
             cc = 16 * i
             For y = 1 To 3
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
                 yline = 0
                 ' Columns start at 40, 240 and 440, each 200 wide, and the text box is 204 - 7
@@ -360,6 +369,7 @@ Partial Public Class Chousasho
                 ' The smaller font is used only when CheckBox5 is checked and the text lines plus
                 ' Yakuin lines exceed 9.
                 If CheckBox5.Checked And tt + yline > 9 Then
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", 7.2, FontStyle.Regular)
                 End If
                 e.Graphics.DrawString(s1, f8, Brushes.Black, r, sf)
@@ -382,6 +392,7 @@ Partial Public Class Chousasho
 
             cc = 27.5 * i
             For y = 1 To 3
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 7.8, FontStyle.Regular)
                 Select Case y
                     Case 1
@@ -407,6 +418,7 @@ Partial Public Class Chousasho
                 End Select
                 ' The 6.2 size is used only when CheckBox5 is checked and the count exceeds 7.
                 If CheckBox5.Checked And tt > 7 Then
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", 6.2, FontStyle.Regular)
                 End If
 
@@ -417,6 +429,7 @@ Partial Public Class Chousasho
             s1 = ""
             cc = 33.5 * i
             For y = 1 To 3
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 7.8, FontStyle.Regular)
                 Select Case y
                     Case 1
@@ -439,6 +452,7 @@ Partial Public Class Chousasho
                         tt = GetLineCount(s, 10)
                 End Select
                 If CheckBox5.Checked And tt > 7 Then
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", 6.2, FontStyle.Regular)
                 End If
                 r = New RectangleF(x1 + x2 + lw, y1 + cc + lw, xx(y) * 4, 84)
@@ -449,6 +463,7 @@ Partial Public Class Chousasho
 
             cc = 39.5 * i
             For y = 1 To 3
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 7.8, FontStyle.Regular)
                 Select Case y
                     Case 1
@@ -470,6 +485,7 @@ Partial Public Class Chousasho
                         tt = GetLineCount(s, 10)
                 End Select
                 If CheckBox5.Checked And tt > 7 Then
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", 6.2, FontStyle.Regular)
                 End If
                 r = New RectangleF(x1 + x2 + lw, y1 + cc + lw, xx(y) * 4, 84)
@@ -489,6 +505,7 @@ Partial Public Class Chousasho
                 End If
             Next
 
+            f8.Dispose()
             f8 = New Font("ＭＳ 明朝", 7.2, FontStyle.Regular)
             cc = 45.5 * i
 
@@ -543,11 +560,13 @@ Partial Public Class Chousasho
                 If s = "" Or CheckBox2.Checked = False Then
                     e.Graphics.DrawLine(p1, x1 + 320 + 268, y1 + cc, x1 + 320 + 268 + 52, y1 + cc + 4 * i)
                 Else
+                    f8.Dispose()
                     f8 = New Font("ＭＳ 明朝", fz, FontStyle.Regular)
 
                     r = New RectangleF(x1 + 320 + 268 + 3, y1 + cc + 2, 48, 52)
                     e.Graphics.DrawString(s, f8, Brushes.Black, r, sf)
                 End If
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
 
                 cc = 54.5 * i
@@ -571,11 +590,13 @@ Partial Public Class Chousasho
                     End If
                 End If
 
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", fz, FontStyle.Regular)
 
                 r = New RectangleF(x1 + 320 + 268 + 3, y1 + cc + 2, 48, 52)
                 e.Graphics.DrawString(s, f8, Brushes.Black, r, sf)
 
+                f8.Dispose()
                 f8 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
                 cc = 54.5 * i
 
@@ -600,6 +621,10 @@ Partial Public Class Chousasho
             End If
         End If
 
+        f8.Dispose()
+        fLarge.Dispose()
+        p1.Dispose()
+        sf.Dispose()
     End Sub
 
     ''' <summary>
@@ -635,7 +660,9 @@ Partial Public Class Chousasho
         Dim y1 As Single = UpMerge - tm
 
         g.DrawRectangle(p1, x1, y1, 640, 73.5F * i)
-        g.DrawString("調　　　査　　　書", New Font("ＭＳ 明朝", 12, FontStyle.Regular), Brushes.Black, x1 + 250, y1 + kd)
+        Using fT As New Font("ＭＳ 明朝", 12, FontStyle.Regular)
+            g.DrawString("調　　　査　　　書", fT, Brushes.Black, x1 + 250, y1 + kd)
+        End Using
 
         s = TextUp(dd4.gakka)
         If s = "" Then s = SchoolGakka
@@ -713,7 +740,9 @@ Partial Public Class Chousasho
             Case Else : s = ""
         End Select
         g.DrawString("３．学習成績概評", f8, Brushes.Black, x1 + kd, y1 + y + kd + i)
-        g.DrawString(s, New Font("ＭＳ 明朝", 20, FontStyle.Regular), Brushes.Black, x1 + 200, y1 + y + kd)
+        Using fA As New Font("ＭＳ 明朝", 20, FontStyle.Regular)
+            g.DrawString(s, fA, Brushes.Black, x1 + 200, y1 + y + kd)
+        End Using
         g.DrawString("全体の評定平均値　" & Format(KyoukaAve(0), "0.0"), f8, Brushes.Black, x1 + 320, y1 + y + kd + i)
         y = 68 * i
         g.DrawLine(p1, x1, y1 + y, x1 + 640, y1 + y)
@@ -722,6 +751,7 @@ Partial Public Class Chousasho
             g.DrawString(Mid("ＡＢＣＤＥ計", k, 1) & "　" & RANK(k) & "人", f8, Brushes.Black, x1 + 130 + k * 70, y1 + y + kd + i)
         Next
 #End Region
+        f8.Dispose() : f7.Dispose() : p1.Dispose()
     End Sub
 
     Private Sub PrintDocument2_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument2.BeginPrint
