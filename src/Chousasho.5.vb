@@ -108,7 +108,7 @@ Partial Public Class Chousasho
                     e.Graphics.DrawString(Mid(Moji, j, 1), mincho7, Brushes.Black, StartX + 52 * 2, y + 48 + 16 + 32 + (j - 1) * 10 + 2, mojiCenter)
                 Next
                 ' mincho7 keeps this 10pt size until it is reset after the If block.
-                mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
+                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
                 '学校課程名
                 e.Graphics.DrawString(SchoolKatei, mincho7, Brushes.Black, StartX + 30 * 2, y + 48 + 16 + 32 + 11, mojiCenter)
                 ' An empty dd4.gakka falls back to SchoolGakka.
@@ -122,13 +122,13 @@ Partial Public Class Chousasho
             For j = 1 To 3
                 e.Graphics.DrawString(Mid(Moji, j, 1), mincho7, Brushes.Black, StartX + 6 * 2, y + 48 + 16 + 32 + (j - 1) * 10 + 2, mojiCenter)
             Next
-            mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
+            mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
             Moji2 = TextUp(dd4.gakka)
             If Moji2 = "" Then : Moji2 = SchoolGakka : End If
             e.Graphics.DrawString(Moji2, mincho7, Brushes.Black, StartX + 68 * 2, y + 48 + 16 + 32 + 11, mojiCenter)
         End If
 
-        mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
         e.Graphics.DrawString("ふりがな", mincho7, Brushes.Black, StartX + 11 * 2, y + 3, mojiCenter)
         e.Graphics.DrawString("氏名", mincho7, Brushes.Black, StartX + 11 * 2, y + 34, mojiCenter)
         e.Graphics.DrawString("性別", mincho7, Brushes.Black, StartX + 116 * 2, y + 3, mojiCenter)
@@ -168,14 +168,14 @@ Partial Public Class Chousasho
 
         ' A reading over 16 characters gets 5.8pt to fit the 160-wide rectangle.
         If Moji.Length > 16 Then
-            mincho7 = New Font("ＭＳ 明朝", 5.8, FontStyle.Regular)
+            mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 5.8, FontStyle.Regular)
         Else
-            mincho7 = New Font("ＭＳ 明朝", 7.6, FontStyle.Regular)
+            mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7.6, FontStyle.Regular)
         End If
         Dim recFuri As New RectangleF(StartX + 24 * 2, y + 3, 80 * 2, 20 * 2)
         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, recFuri, mojiCenter) 'ふりがな
 
-        mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
         ' The "z" flag passes 2 instead of 1 to NengouTrs.
         If ChousaData.TokkiData.IndexOf("z") >= 0 Then
             Moji = NengouTrs(dd4.Birth, 2) '修正18/10/25 1.4->2有効にする
@@ -185,7 +185,7 @@ Partial Public Class Chousasho
         e.Graphics.DrawString(Moji + "生", mincho7, Brushes.Black, StartX + 66 * 2, y + 50, mojiCenter)
 
         '氏名の印字変更
-        mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
         Dim minchofu As Integer = 0
         If ChousaData.TokkiData.IndexOf("w") >= 0 Then
             ' minchofu raises the name 4 units to leave room for the parenthesised name at y + 40.
@@ -196,24 +196,24 @@ Partial Public Class Chousasho
         Moji = TextUp(Moji)
         ' Names over 20 characters drop to 7.8pt to fit the 188-wide rectangle.
         If Moji.Length > 20 Then
-            mincho7 = New Font("ＭＳ 明朝", 7.8, FontStyle.Regular)
+            mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7.8, FontStyle.Regular)
         End If
         Dim recName As New RectangleF(StartX + 18 * 2, y + 14 * 2 - minchofu, 94 * 2, 20 * 2)
         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, recName, mojiCenter) '氏名
         If ChousaData.TokkiData.IndexOf("w") >= 0 Then
             Moji = TextUp(SeitoData.Seito)
-            mincho7 = New Font("ＭＳ 明朝", 7.5, FontStyle.Regular)
+            mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7.5, FontStyle.Regular)
             e.Graphics.DrawString("(" + Moji + ")", mincho7, Brushes.Black, StartX + 66 * 2, y + 40, mojiCenter)
         End If
 
-        mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
         e.Graphics.DrawString(GetSex(SeitoData.sex, 1), mincho7, Brushes.Black, StartX + 116 * 2, y + 34, mojiCenter)
 
         '学校名
-        If Len(SchoolName) > 15 Then mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        If Len(SchoolName) > 15 Then mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
         e.Graphics.DrawString(SchoolName, mincho7, Brushes.Black, StartX + 69 * 2, y + 48 + 16 + 10, mojiCenter)
 
-        mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 10, FontStyle.Regular)
         '現住所
         Moji = TextUp(SeitoData.Address)
         ' The SchoolKobe prefix is added unless kitei is 999 or the prefix is blank.
@@ -242,7 +242,7 @@ Partial Public Class Chousasho
         e.Graphics.DrawString(Moji + TextUp(SeitoData.GradType), mincho7, Brushes.Black, StartX + 140 * 2, y + 48 + 16 + 32 + 11)
 
         '学習の記録=============================================================================================
-        mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
         ' x is reused here as a vertical position: 132 for the student box plus a 10 gap.
         x = y + 142 '学習の記録
         '学習の記録の枠線
@@ -250,7 +250,7 @@ Partial Public Class Chousasho
         e.Graphics.DrawString("学　習　の　記　録", mincho7, Brushes.Black, StartX + 124 * 2, x + 6, mojiCenter)
 
         '年・教科
-        mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
         e.Graphics.DrawLine(pn, StartX, x + 28, StartX + 248 * 2, x + 28) '横線
         e.Graphics.DrawLine(pn, StartX, x + 28 + 20, StartX + 248 * 2, x + 28 + 20) '横線
         ' Left grid verticals run to x + 548 (28 + 520); the right grid stops at x + 448 above the
@@ -341,12 +341,12 @@ Partial Public Class Chousasho
         ' to this new x.
         x += 68
 
-        mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
         Moji = "各学科に共通する各教科・科目"
         For j = 1 To Len(Moji)
             e.Graphics.DrawString(Mid(Moji, j, 1), mincho7, Brushes.Black, StartX + 248 * TanniH + 8, x - 20 + DanMax + (j - 1) * 14 + RowsMaxLine, mojiCenter)
         Next
-        mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
 
         ' Two passes: Kagak = 0 prints the rows whose SenmonKyouka value is 0, then Kagak = 1
         ' prints those whose value is 1. Rows whose column 0 number is 0 or less are never
@@ -387,51 +387,51 @@ Partial Public Class Chousasho
                                 ' character draws nothing.
                                 Select Case Len(Moji)
                                     Case 2
-                                        mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 8 * 2 + 15, y2 + RowsMaxLine, mojiCenter)
 
                                     Case 3
-                                        mincho7 = New Font("ＭＳ 明朝", 6.8, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.8, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 8 * 2 + 15, y2 + RowsMaxLine, mojiCenter)
 
                                     Case 4
-                                        mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
                                         J7_Rec = New RectangleF(TanniH * 248 + StartX + 8 * 2 + 4, y2 + 1, 14 * 2, 20 * 2)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, J7_Rec, mojiStyle)
                                     Case Is > 4
-                                        mincho7 = New Font("ＭＳ 明朝", 4.5, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 4.5, FontStyle.Regular)
                                         J7_Rec = New RectangleF(TanniH * 248 + StartX + 8 * 2 + 2, y2 + 1, 29, 40)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, J7_Rec, mojiStyle)
                                 End Select
-                                mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
 
                             Case 2
-                                mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
                                 ' Longer names by LenB get smaller fonts. At 25 or more the name
                                 ' wraps inside a 112 by 20 box.
                                 Select Case LenB(Moji)
                                     Case Is <= 17
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 23 * 2 + RowsMaxLine, y2 + RowsMaxLine)
                                     Case 18, 19, 20
-                                        mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 23 * 2 + RowsMaxLine, y2 + RowsMaxLine)
                                     Case 21, 22
-                                        mincho7 = New Font("ＭＳ 明朝", 6.4, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.4, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 23 * 2 + RowsMaxLine, y2 + RowsMaxLine)
 
                                     Case 23, 24
-                                        mincho7 = New Font("ＭＳ 明朝", 5.8, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 5.8, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 23 * 2 + RowsMaxLine, y2 + RowsMaxLine)
                                     Case Is >= 25
                                         Dim Kakaf As New RectangleF(TanniH * 248 + StartX + 23 * 2 + RowsMaxLine, y2 + 1, 56 * 2, 10 * 2)
-                                        mincho7 = New Font("ＭＳ 明朝", 6.4, FontStyle.Regular)
+                                        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.4, FontStyle.Regular)
                                         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, Kakaf)
                                 End Select
-                                mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
 
                             Case 3, 5, 7 '評定
                                 If Moji = "認定" Then
-                                    mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                    mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
                                     ' j = 3, 5, 7 gives 0, 1, 2, so each year's grade is centred
                                     ' 32 further right: +16, +48, +80 from StartX + 152.
                                     Hyouka = (j - 1) / 2 - 1
@@ -440,7 +440,7 @@ Partial Public Class Chousasho
                                     Hyouka = (j - 1) / 2 - 1
                                     e.Graphics.DrawString(Moji, mincho7, Brushes.Black, TanniH * 248 + StartX + 76 * 2 + Hyouka * 16 * 2 + 16, y2 + RowsMaxLine, mojiCenter)
                                 End If
-                                mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
                         End Select
                     Next
 
@@ -454,7 +454,7 @@ Partial Public Class Chousasho
             End If
 
             If Kagak = 0 And DanData(0) = 1 Then
-                mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
+                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
                 e.Graphics.DrawLine(pn, TanniH * 248 + StartX + 8 * 2, y2 + DanMax, TanniH * 248 + StartX + 30 + 8 * 2, y2 + DanMax)
                 e.Graphics.DrawLine(pn, TanniH * 248 + StartX, y2 + DanMax, TanniH * 248 + StartX + 30 + 8 * 2, y2 + DanMax)
                 Moji = "主として専門学科において開設される各教科・科目"
@@ -462,7 +462,7 @@ Partial Public Class Chousasho
                 For j = 1 To Len(Moji)
                     e.Graphics.DrawString(Mid(Moji, j, 1), mincho7, Brushes.Black, StartX + 248 * TanniH + 8, y2 + DanMax + (j - 1) * 14 + RowsMaxLine, mojiCenter)
                 Next
-                mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
+                mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 8, FontStyle.Regular)
 
             End If
             ' Closes the category column under the last row of each pass.
@@ -491,7 +491,7 @@ Partial Public Class Chousasho
 
         '所見欄=============================================================================================
         '所見欄
-        mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
         ' The "その２" label appears only when TextBox4 contains this phrase. It is right-aligned on
         ' the right column edge, 496 from tableX.
         If InStr(TextBox4.Text, "全国高等学校統一用紙") > 0 Then
@@ -528,7 +528,7 @@ Partial Public Class Chousasho
         e.Graphics.DrawString("欠  席  の", mincho7, Brushes.Black, tableX + 276 + 8 * 2 + 40, dy + 48 + 28, mojiCenter)
         e.Graphics.DrawString("主 な 理 由", mincho7, Brushes.Black, tableX + 276 + 8 * 2 + 40, dy + 48 + 28 + 8 + 6, mojiCenter)
 
-        mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
         Moji2 = My.Forms.Card.LabelToku.Text
         ' The class-officer heading is added only when the label has text.
         If Moji2 <> "" Then Moji2 = "<学級役員>" & vbCrLf & Moji2
@@ -588,7 +588,7 @@ Partial Public Class Chousasho
         e.Graphics.DrawLine(pn, tableX + 68 * 2, y1 + 24 + 34, tableX + 104 * 2, y1 + 24 + 34)
         e.Graphics.DrawLine(pn, tableX + 112 * 2, y1 + 24 + 34, tableX + 148 * 2, y1 + 24 + 34)
 
-        mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
         e.Graphics.DrawString("身　長", mincho7, Brushes.Black, tableX + 20, y1 + 24 + 12, mojiCenter)
         e.Graphics.DrawString("体　重", mincho7, Brushes.Black, tableX + 20, y1 + 24 + 12 + 34, mojiCenter)
         Moji = "視　力"
@@ -614,16 +614,16 @@ Partial Public Class Chousasho
             e.Graphics.DrawString(Mid(Moji, j, 1), mincho7, Brushes.Black, tableX + 296 + 8, y1 + 24 + (j) * 16, mojiCenter)
         Next
 
-        mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 6.5, FontStyle.Regular)
         Moji = "(視力欄にＡ～Ｄが記載されている場合、Ａ：1.0以上、Ｂ：0.7以上、Ｃ：0.7未満0.3以上、Ｄ：0.3未満を表す)"
         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, tableX + 248, y1 + 96, mojiCenter)
 
-        mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 11, FontStyle.Regular)
         '20220105現状況を身体状況に変更
         '20220203変更
         '身体状況文字
         e.Graphics.DrawString("身　　体　　状　　況", mincho7, Brushes.Black, tableX + 74 * 2, y1 + 4, mojiCenter)
-        mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 9, FontStyle.Regular)
         '身体文字列
         Moji = TextUp(Helth.kensa)
         ' The text is right-aligned at tableX + 490, so this padding moves "検査日:" left and leaves
@@ -731,11 +731,15 @@ Partial Public Class Chousasho
         pn.DashStyle = Drawing2D.DashStyle.Solid
 
         '12/05文章の変更
-        mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
+        mincho7.Dispose() : mincho7 = New Font("ＭＳ 明朝", 7, FontStyle.Regular)
         Moji = TextBox4.Text
         ' The certificate box is 120 high, so y2 + 122 puts this text just below it, right-aligned
         ' to the box edge.
         e.Graphics.DrawString(Moji, mincho7, Brushes.Black, tableX + 496, y2 + 120 + 2, mojiRight)
+
+        mincho7.Dispose() : font7.Dispose()
+        pn.Dispose() : psn.Dispose()
+        mojiStyle.Dispose() : mojiCenter.Dispose() : mojiRight.Dispose()
 
     End Sub
 
