@@ -40,7 +40,7 @@ Partial Public Class Chousasho
                 Case Is > 0
                     GetLineCount = GetLineCount + 1
 
-                    If Len(temp) > w Then
+                    If Len(temp) > GL Then
                         temp = Strings.Right(temp, Len(temp) - GL)
                     Else
                         temp = ""
