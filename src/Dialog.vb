@@ -142,14 +142,14 @@ Public Class Dialog
         wGrid.Columns(0).ReadOnly = True
 
         ComboBox5.Items.Clear()
-        ' The blank item at index 0 makes index n correspond to "n回生". Only 1 to 98 are
+        ' The blank item at index 0 makes index n correspond to "n回生". Only 1 to 100 are
         ' preselected; otherwise nothing is selected, and writeini then saves -1.
         ComboBox5.Items.Add("")
         For I = 1 To 100
             ComboBox5.Items.Add(I & "回生")
         Next I
 
-        If startKaisei > 0 And startKaisei <= 98 Then ComboBox5.SelectedIndex = startKaisei
+        If startKaisei > 0 And startKaisei <= 100 Then ComboBox5.SelectedIndex = startKaisei
 
         ' The cohort can only be chosen when SeitoDrv is set.
         ComboBox5.Enabled = SeitoDrv <> ""
