@@ -215,7 +215,7 @@ Public Class HoomRoom
 #Enable Warning BC42105 ' 関数の結果が必ず使用されるとは限らない
         'ダブルクリックされたセルは何列目？
         If e.RowIndex >= 0 Then
-            Dim x As Integer = ikInt(DataGridView1.Item(1, e.RowIndex).Value)
+            Dim x As Integer = SelectClass * 100 + ikInt(DataGridView1.Item(1, e.RowIndex).Value)
             PhotoDisp(RecConv(x, Gakunen - 1))
         End If
     End Sub
@@ -235,17 +235,17 @@ Public Class HoomRoom
             y = ikInt(DataGridView1.Item(0, w).Value)
             Select Case x
                 Case 3, 4, 5, 6, 7, 8, 9, 10
-                    ' Input that is not a number is saved as 0. Edits always go to TC, even while
-                    ' the grid shows cumulative totals.
+                    ' Input that is not a number is saved as 0. Edits go to TC and are not saved
+                    ' while the grid shows cumulative totals of more than one term.
                     If Int16.TryParse(DataGridView1.Item(x, w).Value, d) = False Then d = 0
                     ' This reverses c - 79 in DataDisp: column 3 maps to item 82.
-                    SeisekiWrite(TC, x + 81 - 2, y, d)
+                    If CheckBox1.Checked = False Or gakki = 1 Then SeisekiWrite(TC, x + 81 - 2, y, d)
                 Case 11
                     bikou = DataGridView1.Item(x, w).Value
                     BikouSave(TC, y, bikou)
                 Case 12
                     If Int16.TryParse(DataGridView1.Item(x, w).Value, d) = False Then d = 0
-                    jyugyouSave(TC, y, d)
+                    If CheckBox1.Checked = False Or gakki = 1 Then jyugyouSave(TC, y, d)
             End Select
             ABcheck(x, w, d)
             LoadOK = True
@@ -389,6 +389,7 @@ Public Class HoomRoom
 #Enable Warning BC42105 ' 関数の結果が必ず使用されるとは限らない
         TC = GakkiList.SelectedIndex + 20
         gakki = GakkiList.SelectedIndex + 1
+        abDataGet()
         DataDisp()
         ' Cumulative totals only differ from the term itself after term 1.
         CheckBox1.Enabled = gakki > 1
