@@ -243,8 +243,9 @@ Partial Public Class Hyouka
             If sGrid.Rows(rr).Visible = True Then
                 ColPosY += Hanetemp
                 ' Rows that would fall below the bottom margin are not drawn.
-                If ColPosY > e.MarginBounds.Y + e.MarginBounds.Height Then
+                If ColPosY > e.MarginBounds.Y + e.MarginBounds.Height And rr > PrintPropIndex Then
                     e.HasMorePages = True
+                    PrintPropIndex = rr
                     Exit For
                 End If
                 Dim kariHantei As Integer
@@ -260,6 +261,7 @@ Partial Public Class Hyouka
                         End Select
                         ' The font is reset for each cell so italic or underline does not carry
                         ' into the next cell.
+                        Dim baseFont As Font = PrtFont
                         PrtFont = New Font(PrtFont.FontFamily.Name, PrtFont.Size, FontStyle.Regular)
                         Select Case cc
                             ' Absence columns show magenta cells as italic underline and red cells
@@ -267,9 +269,11 @@ Partial Public Class Hyouka
                             Case 4, 7, 10
                                 Select Case sGrid(cc, rr).Style.ForeColor
                                     Case Color.Magenta
-                                        PrtFont = New Font(PrtFont.FontFamily.Name, PrtFont.Size, FontStyle.Italic Or FontStyle.Underline)
+                                        PrtFont.Dispose()
+                                        PrtFont = New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic Or FontStyle.Underline)
                                     Case Color.Red
-                                        PrtFont = New Font(PrtFont.FontFamily.Name, PrtFont.Size, FontStyle.Italic)
+                                        PrtFont.Dispose()
+                                        PrtFont = New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic)
                                 End Select
                         End Select
                         Select Case cc
@@ -304,7 +308,8 @@ Partial Public Class Hyouka
                                 End Select
                         End Select
                         maePosX += sGrid.Columns(cc).Width
-                        PrtFont = New Font(PrtFont.Name, PrtFont.Size, FontStyle.Regular)
+                        PrtFont.Dispose()
+                        PrtFont = baseFont
                     End If
                 Next
             End If
@@ -349,6 +354,7 @@ Partial Public Class Hyouka
             End If
         Next
         e.Graphics.DrawLine(P(1), maePosX, TenPosY + (0 - w8), maePosX, ColPosY - w8)
+        If rr < sGrid.Rows.Count Then Exit Sub
 
         ColPosX = Leftmerge - lm
         PrtFont = New Font(PrtFont.Name, NewSize * 0.8, FontStyle.Regular)
@@ -443,6 +449,7 @@ Partial Public Class Hyouka
                             ColPosY += Hanetemp * 0.7
                             e.Graphics.DrawLine(mPen, ColPosX, ColPosY, e.MarginBounds.Right - lm, ColPosY)
                         Next
+                        mPen.Dispose()
                     Else
                         ColPosY += 2.5 * Hanetemp
                     End If
