@@ -305,7 +305,7 @@ Partial Public Class Hyouka
                                 End Select
                         End Select
 
-                        PrtFont = New Font("ＭＳ 明朝", NewSize * FontRatio, FontStyle.Regular)
+                        SetPrtFont(New Font("ＭＳ 明朝", NewSize * FontRatio, FontStyle.Regular))
                         index = 0
                         color2 = seisekiGrid.Item(i - 1, j).Style.ForeColor
                         If color2 = Color.Red Then
@@ -315,18 +315,18 @@ Partial Public Class Hyouka
                             col = i Mod 3
                             Select Case col
                                 Case 2
-                                    PrtFont = New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold)
+                                    SetPrtFont(New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold))
                                 Case Else
-                                    PrtFont = New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold Or FontStyle.Italic)
+                                    SetPrtFont(New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold Or FontStyle.Italic))
                             End Select
                         ElseIf color2 = Color.Magenta Then
                             index = 1
                             col = i Mod 3
                             Select Case col
                                 Case 2
-                                    PrtFont = New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold)
+                                    SetPrtFont(New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold))
                                 Case Else
-                                    PrtFont = New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
+                                    SetPrtFont(New Font("ＭＳ ゴシック", NewSize * FontRatio, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline))
                             End Select
                         End If
                         Tempstr = seisekiGrid.Item(i - 1, j).Value
@@ -352,15 +352,15 @@ Partial Public Class Hyouka
                                                 ' These words are shrunk to fit the narrow
                                                 ' right-aligned cell.
                                                 Case "認定"
-                                                    PrtFont = New Font("ＭＳ 明朝", NewSize * FontRatio * 0.7)
+                                                    SetPrtFont(New Font("ＭＳ 明朝", NewSize * FontRatio * 0.7))
                                                     e.Graphics.DrawString(Tempstr, PrtFont, color3(index), tx + cw(i - 1) * HabaRatio, sy + 1, fTate)
                                                 Case "不認定"
-                                                    PrtFont = New Font("ＭＳ 明朝", NewSize * FontRatio * 0.6)
+                                                    SetPrtFont(New Font("ＭＳ 明朝", NewSize * FontRatio * 0.6))
                                                     e.Graphics.DrawString(Tempstr, PrtFont, color3(index), tx + cw(i - 1) * HabaRatio + 2, sy + 2, fTate)
                                                 Case Else
                                                     e.Graphics.DrawString(Tempstr, PrtFont, color3(index), tx + cw(i - 1) * HabaRatio, sy, fTate)
                                             End Select
-                                            PrtFont = New Font("ＭＳ ゴシック", NewSize * FontRatio)
+                                            SetPrtFont(New Font("ＭＳ ゴシック", NewSize * FontRatio))
 
                                     End Select
                                 End If
@@ -369,7 +369,7 @@ Partial Public Class Hyouka
 
                         End Select
                         index = 0
-                        PrtFont = New Font("ＭＳ 明朝", NewSize, FontStyle.Regular)
+                        SetPrtFont(New Font("ＭＳ 明朝", NewSize, FontStyle.Regular))
 
                         tx = tx + cw(i - 1) * HabaRatio
                     End If
@@ -424,7 +424,14 @@ Partial Public Class Hyouka
             End If
         Next
 
+        Lpen.Dispose()
+        Bpen.Dispose()
+    End Sub
 
+    Private Sub SetPrtFont(ByVal f As Font)
+        Dim old As Font = PrtFont
+        PrtFont = f
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Function JyugyouGet(ByVal r As Integer) As Integer
