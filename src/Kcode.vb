@@ -87,6 +87,7 @@ Public Class Kcode
                 If Kname(i) = "" Then   '科目名無しの場合は、チェッカーファイル名も消去
                     Grid1(4, zy).Value = ""
                     k.ckf = ""
+                    CKF(i) = ""
                 Else
                     Grid1(4, zy).Value = CKF(i)     'デフォルトチェッカーファイル名を設定
                 End If
