@@ -246,7 +246,7 @@ Public Class Khyoutei
                 Case 3 : sString = 662
             End Select
             Dim sData As Short
-            For N = 1 To Grid0.Rows.Count - 1
+            For N = 1 To ToolKamoku.Items.Count
                 If Tani(KK(N)) > 0 Then
                     Grid0(1, N - 1).Value = Tani(KK(N))
                 Else
@@ -411,6 +411,8 @@ Public Class Khyoutei
             DataGridView1(3, ct).Value = If(T = RankMax + 1, CObj("*"), T)
             ' 100-point equivalent: grade 7 on a 10 scale is 70.
             DataGridView1(4, ct).Value = T * (100 / RankMax)
+        Else
+            DataGridView1(4, ct).Value = ""
         End If
         If K > 0 Then DataGridView1(5, ct).Value = StrConv(Str(K), vbWide) Else DataGridView1(5, ct).Value = ""
         If CH > 0 Then DataGridView1(6, ct).Value = CH
@@ -608,7 +610,7 @@ Public Class Khyoutei
         For I = 1 To RankMax
             trsGrid.Rows.Add(Str(RankMax - I + 1))
         Next I
-        For I = 1 To Grid0.Rows.Count - 1
+        For I = 1 To ToolKamoku.Items.Count
             For K = 1 To RankMax
                 trsGrid(I, K - 1).Value = TrsH(KC(I), RankMax - K + 1)
             Next K
@@ -726,8 +728,8 @@ Public Class Khyoutei
             For I = 1 To MaxNinzu
                 If Bangou(I) > 0 Then
                     sData = Int(seisekiGet(TC, KamokuC, I) / 1000)
-                    ' Only grades from 1 to Haiten count; 0 means not entered.
-                    If sData > 0 And sData <= Haiten Then
+                    ' Only grades from 1 to RankMax count; 0 means not entered.
+                    If sData > 0 And sData <= RankMax Then
                         tData = (TrsH(KamokuC, sData))
                         sei = sei + 1
                         K(0) = K(0) + sData
@@ -827,7 +829,8 @@ Public Class Khyoutei
                     TrsDisp = False
                     If CStr(trsGrid(e.ColumnIndex, e.RowIndex).Value) = "" Then
                         TT = 0
-                    Else : TT = trsGrid(e.ColumnIndex, e.RowIndex).Value
+                    Else
+                        If Not Short.TryParse(CStr(trsGrid(e.ColumnIndex, e.RowIndex).Value), TT) Then TT = -1
                     End If
                     Select Case TT
                         Case < 0, > 5
@@ -853,10 +856,12 @@ Public Class Khyoutei
     End Sub
 
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         PhotoDisp(ikInt(DataGridView1(0, DataGridView1.CurrentCell.RowIndex).Value))
     End Sub
 
     Private Sub fGrid_DoubleClick(sender As Object, e As EventArgs) Handles fGrid.DoubleClick
+        If fGrid.CurrentCell Is Nothing Then Exit Sub
         PhotoDisp(RecConv(trsClassOrg(fGrid(2, fGrid.CurrentCell.RowIndex).Value), Gakunen - 1))
     End Sub
 
@@ -1029,8 +1034,8 @@ Public Class Khyoutei
         Dim sGa As String
         Dim I As Integer
         If ToolKamoku.Items.Count = 0 Then Exit Sub
-        sGa = Grid0(0, zy).Value
         zy = Grid0.CurrentCell.RowIndex
+        sGa = Grid0(0, zy).Value
         If (zy = Grid0.NewRowIndex) Then Exit Sub
         If (MessageBox.Show("科目「" + sGa + "」のデータを削除します", "科目削除",
                                MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.Yes) Then
