@@ -139,7 +139,7 @@ Public Class Password
                 pass.admin = j
             Case 1 : pass.namae = PassMake(st1, i)
             Case 2 : For ii = 1 To Grid1.Rows.Count
-                    If st1 = CStr(Grid1(2, ii - 1).Value) And ii <> i And st1 <> "" Then
+                    If LCase(st1) = LCase(CStr(Grid1(2, ii - 1).Value)) And ii <> i And st1 <> "" Then
                         MessageBox.Show("このパスワードは、既に登録済みです。", "パスワード登録", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         LoadOK = False : st1 = "" : Grid1(2, SaveRow).Value = ""
 
@@ -168,8 +168,10 @@ Oki:
                 psky.kyouka = st1
                 FilePut(FileID2, psky, i)
 
+                LoadOK = False
                 Grid1(SaveCol, SaveRow).Value = st1
                 Grid1(8, SaveRow).Value = ""
+                LoadOK = True
             Case 7
 
                 If Short.TryParse(st1, j) Then Else j = 0
