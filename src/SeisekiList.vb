@@ -96,6 +96,7 @@ Public Class SeisekiList
                 BtmMerge = 5
         End Select
         ' The print title includes the count, total and average labels as they read now.
+        Dim SavedTitle As String = TitleStr
         TitleStr = Me.Text & "/" & ToolStripStatusLabel1.Text & "/" & ToolStripStatusLabel2.Text & "/" & ToolStripStatusLabel3.Text
         CL(0) = 0
         PrtOption.PrintDocument1 = PrintDocument1
@@ -103,6 +104,7 @@ Public Class SeisekiList
         If prtOK Then
             PrintDocument1.Print()
         End If
+        TitleStr = SavedTitle
     End Sub
 
     Private Sub コピーCToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolBarCopy.Click
@@ -275,7 +277,7 @@ Public Class SeisekiList
                 Grid1.Item((clsi - 1) * 3 + 1, GrL + 2).Value = "平均"
                 Grid1.Item((clsi - 1) * 3 + 2, GrL).Value = AveTnum(0, clsi)
                 Grid1.Item((clsi - 1) * 3 + 2, GrL + 1).Value = AveTnum(1, clsi)
-                Grid1.Item((clsi - 1) * 3 + 2, GrL + 2).Value = Format(AveTnum(1, clsi) / AveTnum(0, clsi), "0.0")
+                If AveTnum(0, clsi) > 0 Then Grid1.Item((clsi - 1) * 3 + 2, GrL + 2).Value = Format(AveTnum(1, clsi) / AveTnum(0, clsi), "0.0")
             End If
         Next
 
@@ -317,7 +319,7 @@ Public Class SeisekiList
                 t = RecConv(s, Gakunen - 1)
                 ' DataStr is filled only by DataDisp, so the overall list shows what the class
                 ' view last computed.
-                If t > 0 And DataStr(t) <> "" Then
+                If t > 0 AndAlso DataStr(t) <> "" Then
                     GrL = GrL + 1
                     Grid1(1, GrL - 1).Value = trsStrClass(s)
                     Select Case WakuIndex
