@@ -1,6 +1,7 @@
 Public Class SelectSeito
     Private Sub Grid1_DoubleClick(sender As Object, e As EventArgs) Handles Grid1.DoubleClick
         ' Column 1 holds the 番号 value.
+        If Grid1.CurrentCell Is Nothing Then Exit Sub
         Dim SC As String = Grid1.Item(1, Grid1.CurrentCell.RowIndex).Value
         Dim NO As Integer = RecConv(trsClassOrg(SC), Gakunen - 1)
         ' Non-positive record numbers show no photo.
@@ -65,7 +66,7 @@ Public Class SelectSeito
         ' Rows are read at r - 1; an empty grid skips the loop.
         For r = 1 To tRowCount
             NO = RecConv(trsClassOrg(CStr(Grid1.Item(1, r - 1).Value)), Gakunen - 1)
-            FCK(NO) = 1
+            If NO >= 0 Then FCK(NO) = 1
         Next
         SelectOnly = False
         My.Forms.seitoList.ShowDialog()
