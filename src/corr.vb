@@ -63,6 +63,7 @@ Public Class corr
         ' Setting SelectedIndex below fires xKamoku_SelectedIndexChanged, which replaces the 0
         ' with the new test's full marks.
         xHaiten = 0
+        If xKamokuC > xKamoku.Items.Count Then xKamokuC = xKamoku.Items.Count
         xKamoku.SelectedIndex = xKamokuC - 1
 
         Waku()
@@ -91,6 +92,7 @@ Public Class corr
             End If
         Next
         yHaiten = 0
+        If yKamokuC > yKamoku.Items.Count Then yKamokuC = yKamoku.Items.Count
         yKamoku.SelectedIndex = yKamokuC - 1
         Waku()
     End Sub
@@ -252,7 +254,7 @@ Public Class corr
                     For i = 1 To MaxNinzu
                         ' Excluded students keep -1, and Int(-1/Kizami) is -1, so they never match
                         ' the 0% bucket.
-                        If Int(Me.xx(i) / Kizami) = Int(xx / Kizami) And Int(Me.yy(i) / Kizami) = Int(yy / Kizami) Then
+                        If Not ClearOK And Int(Me.xx(i) / Kizami) = Int(xx / Kizami) And Int(Me.yy(i) / Kizami) = Int(yy / Kizami) Then
                             Count = Count + 1
                             SelectSeito.Grid1.Rows.Add(Str(Count), trsStrClass(Bangou(i)), Namae(i), "(" & Me.xx(i) & "," & Me.yy(i) & ")")
                         End If
