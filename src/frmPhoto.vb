@@ -30,7 +30,7 @@ Public Class frmPhoto
         ' with a photo. That photo's width and height set the aspect ratio for all cells.
         For i = 101 To ClassMax * 100 + 99
             j = RecConv(i, Gakunen - 1)
-            If j > 0 And CK(j) > 0 Then
+            If j > 0 And Bangou(j) > 0 Then
                 FileGet(1, f1, j)
                 SeitoData = f1
                 filename = photoDrv & SeitoData.ID & ".jpg"
@@ -40,6 +40,7 @@ Public Class frmPhoto
                         img = Image.FromFile(filename)
                         imgWidth = img.Width
                         imgHeight = img.Height
+                        img.Dispose()
                         heightCell = widthCell * imgHeight / imgWidth
                         Exit For
                     End If
@@ -127,6 +128,7 @@ Public Class frmPhoto
             lblname(i).Visible = False
             lblname(i).Font = New Font(Font.Name, fsize)
             lblphoto(i).Visible = False
+            If lblphoto(i).Image IsNot Nothing Then lblphoto(i).Image.Dispose()
             lblphoto(i).Image = Nothing
             lblphoto(i).Width = widthCell
             lblphoto(i).Height = heightCell
@@ -135,7 +137,8 @@ Public Class frmPhoto
 
         For j = 1 To rowsu
             For i = 1 To colsu
-                ' Cells are numbered row by row from 1, so rowsu * colsu must not exceed total.
+                ' Cells are numbered row by row from 1; cells past total are not shown.
+                If ((j - 1) * colsu) + i > total Then Exit For
                 With lblphoto(((j - 1) * colsu) + i)
                     k = widthCell * (i - 1)
                     ' Each row is the photo height plus the 20-high name label.
@@ -262,6 +265,7 @@ Public Class frmPhoto
         ZasekiOpen(classBox.Text)
 
         If Seitosu = 0 Then
+            zasekiOpenCk = False
             MessageBox.Show(classBox.Text & "は、不正な座席ファイルです", "座席表")
             Exit Sub
         End If
@@ -362,13 +366,15 @@ Public Class frmPhoto
 
         ' PrintPropIndex is the row this page starts at, 0 on the first page. Rows are counted
         ' from 0 here, so n = i * colsu + j. With 5 columns, row index 1 and column 2 give cell 7.
-        For i = PrintPropIndex To rowsu
+        For i = PrintPropIndex To rowsu - 1
             For j = 1 To colsu
                 Dim n As Integer = (i * colsu) + j
+                If n > total Then Exit For
                 Dim img As Image
                 If System.IO.File.Exists(imgfile(n)) Then
                     img = Image.FromFile(imgfile(n))
                     e.Graphics.DrawImage(img, (New Rectangle(x, y2, widthCell, heightCell)))
+                    img.Dispose()
                 End If
                 Dim rectf1 As New RectangleF(x, y2 + lblphoto(1).Height, widthCell, heightCell)
                 PrtFont = New Font(PrtFont.Name, fsize, FontStyle.Regular)
@@ -500,7 +506,6 @@ Public Class frmPhoto
                         End If
 
                     End While
-                    FileClose(FileNameNumber)
                     Seitosu = 0
 
                     ' The file stores seats in runs of jmax for each i, but the grid fills row by
@@ -515,7 +520,10 @@ Public Class frmPhoto
                     Next j
 
                 Catch ex As Exception
-
+                    Seitosu = 0
+                    imax = 0
+                Finally
+                    FileClose(FileNameNumber)
                 End Try
                 ' Set before colBox and rowBox change below. Those changes re-enter photodisp, and
                 ' this flag makes the nested ZasekiOpen keep the seats already read instead of
