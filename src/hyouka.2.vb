@@ -21,11 +21,11 @@ Partial Public Class Hyouka
         For i = 1 To K_su
             fGrid(i + 2, 0).Value = Tani(KKC(i))
         Next
-        ' CDbl throws on text that is not a number. All three boxes are read whatever rule is
-        ' chosen, so each must hold a number before a search.
-        sv1 = CDbl(TextBox3.Text)
-        sv2 = CDbl(TextBox4.Text)
-        sv3 = CDbl(TextBox2.Text)
+        ' Text that is not a number reads as 0. All three boxes are read whatever rule is
+        ' chosen.
+        If Not Double.TryParse(TextBox3.Text, sv1) Then sv1 = 0
+        If Not Double.TryParse(TextBox4.Text, sv2) Then sv2 = 0
+        If Not Double.TryParse(TextBox2.Text, sv3) Then sv3 = 0
 
         ProgressBar2.Visible = True
         Cursor = Cursors.WaitCursor
@@ -457,7 +457,7 @@ n10:
         Next
 
         '平均点表示処理
-        If pDat(92, 0) > 0 Then
+        If pDat(92, 3 * RankType) > 0 Then
             If Rank100 > 0 Then
                 G(K_su + 3, ct).Value = Format(pDat(93, 0 + 3 * RankType) / pDat(92, 0 + 3 * RankType) * (100 / RankMax), "0.0")
             Else
@@ -478,6 +478,7 @@ n10:
                 For j = 1 To K_su
                     zc1 = Tani(KKC(j))
                     ds = pDat(j, 1)
+                    If CInt(ABck(0)) > 0 Then ds = ds + CShort(Int(pDat(j, 2) / CInt(ABck(0))))
                     Select Case ABtype
                         Case 0 To 4
                             If ds > (AB(1, gakki) * zc1) / (ABtype + 3) Then
