@@ -323,7 +323,7 @@ Partial Public Class kHyoutei2
         Next i
 
         '統計欄
-        If pDat(92, 0) > 0 Then
+        If pDat(92, 3 * RankType) > 0 Then
             G(K_su + 2, ct).Value = pDat(93, 3 * RankType)
             G(K_su + 3, ct).Value = Format(pDat(93, 0 + 3 * RankType) / pDat(92, 0 + 3 * RankType), "0.0")
             G(K_su + 4, ct).Value = pDat(94, 0 + 3 * RankType)
@@ -369,7 +369,7 @@ Partial Public Class kHyoutei2
                     pDat(93, 0) = pDat(93, 0) + rank
                 End If
                 pDat(94, 0) = pDat(94, 0) + Tani(tc)
-                pDat(i, 3) = TrsH(i, rank)
+                pDat(i, 3) = TrsH(ComboBox5.SelectedIndex + 1, rank)
 
                 If pDat(i, 3) > 0 Then  '傾斜データがある場合
                     If HdispOK(tc) <> "1" Then
@@ -566,8 +566,11 @@ Partial Public Class kHyoutei2
     Private Sub DataGridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         If LoadOK = False Then Exit Sub
         LoadOK = False
-        ' LoadOK stays False from here on, which blocks the writes this handler causes itself.
-        If e.RowIndex < 0 Then Exit Sub
+        ' LoadOK stays False until the handler ends, which blocks the writes this handler causes itself.
+        If e.RowIndex < 0 Then
+            LoadOK = True
+            Exit Sub
+        End If
 
         Dim cno As String = DataGridView1.Item(0, e.RowIndex).Value(), r As Integer
         Dim seiseki As Short, rank As Short, chikoku As Short
@@ -583,7 +586,10 @@ Partial Public Class kHyoutei2
 
         r = RecConv(r, Gakunen - 1)
 
-        If r <= 0 Then Exit Sub
+        If r <= 0 Then
+            LoadOK = True
+            Exit Sub
+        End If
 
         zx = e.ColumnIndex
         zy = e.RowIndex
@@ -841,10 +847,10 @@ Partial Public Class kHyoutei2
         If LoadOK = False Then Exit Sub
         abDataGet()
         DataDisp()
-        For i = 2 To DataGridView1.Columns.Count - 1
-            ' Applies to every column from 2 on. In mode 1 the cells show running sums, and a
+        For i = 2 To K_su + 1
+            ' Applies to the subject columns. In mode 1 the cells show running sums, and a
             ' saved edit would store a sum as one term's value.
-            DataGridView1.Columns(i).ReadOnly = CmbSUM.SelectedIndex = 1
+            DataGridView1.Columns(i).ReadOnly = CmbSUM.SelectedIndex = 1 Or RankType = 1
         Next i
 
     End Sub
