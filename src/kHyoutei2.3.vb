@@ -143,7 +143,7 @@ Partial Public Class kHyoutei2
             End Select
             ' Index 0 needs at least one entry, and it raises CmbData_SelectedIndexChanged,
             ' which reloads FCK.
-            CmbData.SelectedIndex = 0
+            If CmbData.Items.Count > 0 Then CmbData.SelectedIndex = 0
         End If
 
     End Sub
@@ -168,11 +168,13 @@ Partial Public Class kHyoutei2
         For c = 1 To K_su
             fGrid(c + 1, 0).Value = Tani(KKC(c))
         Next c
-        ' CDbl throws on text that is not a number, so all three boxes must hold numbers
-        ' before a search.
-        A = CDbl(TextBox3.Text)
-        B = CDbl(TextBox4.Text)
-        sa = CDbl(TextBox2.Text)
+        ' CDbl throws on text that is not a number, so the boxes a search type uses must
+        ' hold numbers before that search.
+        If fComb.SelectedIndex = 1 Then
+            A = CDbl(TextBox3.Text)
+            B = CDbl(TextBox4.Text)
+        End If
+        If fComb.SelectedIndex = 4 Then sa = CDbl(TextBox2.Text)
 
         ProgressBar1.Visible = True
         Cursor = Cursors.WaitCursor
@@ -436,12 +438,12 @@ seted:
                 End If
                 ' Lates are folded in the same way as search case 2, so the absence colouring
                 ' matches the search.
-                If CInt(ABck(0)) > 0 Then P = P + CShort(Int(pDat(i, 2) / CInt(ABck(0))))
+                If c = 1 AndAlso CInt(ABck(0)) > 0 Then P = P + CShort(Int(pDat(i, 2) / CInt(ABck(0))))
                 RedDisp(i + 1, ct + c, i, c, P, G)
             Next c
         Next i
 
-        If pDat(92, 0) > 0 Then
+        If pDat(92, 3 * RankType) > 0 Then
             If Rank100 > 0 Then
                 G(K_su + 2, ct).Value = Format(pDat(93, 0 + 3 * RankType) / pDat(92, 0 + 3 * RankType) * (100 / RankMax), "0.0")
             Else
@@ -464,6 +466,7 @@ seted:
                 For i = 1 To K_su
                     c = Tani(KKC(i))
                     P = pDat(i, 1)
+                    If CInt(ABck(0)) > 0 Then P = P + CShort(Int(pDat(i, 2) / CInt(ABck(0))))
                     Select Case ABtype
                         Case 0 To 4
                             If P > AB(1, T(i) - 19) * c / (ABtype + 3) Then
