@@ -235,15 +235,15 @@ Partial Public Class kHyoutei2
                     Call GetBorder(z)
                     ' Absences and lateness print at 8pt. The reset to 10pt at the end of the loop
                     ' is needed because the next term's score reuses PrtFont.
-                    PrtFont = New Font(PrtFont.FontFamily.Name, 8, FontStyle.Regular)
+                    SwapPrtFont(8, FontStyle.Regular)
                     If Mcd > 0 Then
 
                         Select Case Mcd
                             Case Is >= Border2
                                 If iniData(16) = "1" Then
-                                    PrtFont = New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic Or FontStyle.Underline)
+                                    SwapPrtFont(8, FontStyle.Italic Or FontStyle.Underline)
                                 Else
-                                    PrtFont = New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic)
+                                    SwapPrtFont(8, FontStyle.Italic)
                                 End If
 
                                 Select Case iniData(15)
@@ -254,7 +254,7 @@ Partial Public Class kHyoutei2
                                 End Select
 
                             Case Is >= Border
-                                PrtFont = New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic)
+                                SwapPrtFont(8, FontStyle.Italic)
                                 Select Case iniData(15)
                                     Case "1"
                                         e.Graphics.DrawString(Str(Mcd), PrtFont, Brushes.Red, KIX + ((23 + (30 * z)) * 4) + Lc, KIY + 2 + (BoxH * n))
@@ -274,7 +274,7 @@ Partial Public Class kHyoutei2
                             e.Graphics.DrawString(Str(Mcd), PrtFont, Brushes.Black, KIX + 2 + ((29 + (30 * z)) * 4), KIY + 2 + (BoxH * n))
                         End If
                     End If
-                    PrtFont = New Font(PrtFont.FontFamily.Name, 10, FontStyle.Regular)
+                    SwapPrtFont(10, FontStyle.Regular)
                 Next
 
                 Dim iFile, kStr3 As String
@@ -371,6 +371,8 @@ Partial Public Class kHyoutei2
         If Not e.HasMorePages Then
             PageCount = 0 : PrintPropIndex = 0
         End If
+        ipen.Dispose()
+        bpen.Dispose()
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -552,6 +554,12 @@ Partial Public Class kHyoutei2
         Border2 = Int(k / 3) + 1
     End Sub
 
+    Private Sub SwapPrtFont(ByVal size As Single, ByVal style As FontStyle)
+        Dim oldFont As Font = PrtFont
+        PrtFont = New Font(oldFont.FontFamily.Name, size, style)
+        oldFont.Dispose()
+    End Sub
+
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         If MessageBox.Show(ComboBox2.Text & "を行います", "データの書き込み", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
@@ -576,6 +584,7 @@ Partial Public Class kHyoutei2
                 Exit For
             End If
         Next
+        If oflag = 0 Then Exit Sub
 
         ProgressBar1.Visible = True
         Cursor = Cursors.WaitCursor
@@ -650,6 +659,7 @@ Partial Public Class kHyoutei2
 
     Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.DoubleClick
         Dim BanNo As Integer
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         BanNo = ikInt(DataGridView1(K_su + 6, DataGridView1.CurrentCell.RowIndex).Value)
         If BanNo > 0 Then
             sCard.Show()
