@@ -51,6 +51,7 @@ Partial Public Class kHyoutei2
     Private Sub fGrid_DoubleClick(sender As Object, e As EventArgs) Handles fGrid.DoubleClick
         Dim NowVal As Integer
 
+        If fGrid.CurrentCell Is Nothing Then Exit Sub
         NowVal = Module1.trsClassOrg(CStr(fGrid(0, fGrid.CurrentCell.RowIndex).Value))
         ' The card opens only for a positive code, so a zero or negative result leaves it closed.
         If NowVal > 0 Then
