@@ -269,7 +269,7 @@ Partial Public Class kousatest
                 row = e.RowIndex
                 vg = Grid0.Item(icol, row).Value
                 SeisekiWrite(TestC, KC(row + 1), 669, 100 * vg)
-                WK(KC(row + 1)) = 100 * vg
+                WK(row + 1) = 100 * vg
                 ClassDisp(SelectClass)
             End If
         End If
