@@ -178,7 +178,8 @@ Partial Public Class kousatest
                     sdev = (sdev + (50 + 10 * (kk - Ave(k)) / SD(k)) * (WK(k) / 100))
                     cData(k, 3) = cData(k, 3) + (50 + 10 * (kk - Ave(k)) / SD(k)) * (WK(k) / 100)
                 Else
-                    sdev = (sdev + 50)
+                    sdev = (sdev + 50 * (WK(k) / 100))
+                    cData(k, 3) = cData(k, 3) + 50 * (WK(k) / 100)
                 End If
             End If
         Next k
@@ -255,7 +256,12 @@ Partial Public Class kousatest
                             ' Str puts a leading space on positive numbers; Right pads the value
                             ' to a width of 3.
                             Case 0 : .Cells(k + 1).Value = Microsoft.VisualBasic.Right("   " & Str(kk), 3)
-                            Case 1 : .Cells(k + 1).Value = Str(Format(50 + 10 * (kk - Ave(k)) / SD(k) * (WK(k) / 100), "00"))
+                            Case 1
+                                If SD(k) > 0 Then
+                                    .Cells(k + 1).Value = Str(Format(50 + 10 * (kk - Ave(k)) / SD(k) * (WK(k) / 100), "00"))
+                                Else
+                                    .Cells(k + 1).Value = Str(50)
+                                End If
 
                         End Select
                     ' This case only catches -1, meaning no score, which is left blank.
