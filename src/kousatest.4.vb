@@ -175,16 +175,18 @@ Partial Public Class kousatest
     Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarAllBunpu.Click
         Dim cn, rn As Integer
 
+        JbunpuGet()
         ProgressBar1.Visible = True
         For cn = 1 To MaxNinzu
             ProgressBar1.Value = CInt(cn / MaxNinzu * 100)
             ProgressBar1.PerformStep()
             If Bangou(cn) > 0 And cck(cn) > 0 Then
+                pData(cn)
                 For rn = 1 To K_SU
                     ' Tensuu is turned into percent of the full mark in place, so 45 out of 50
                     ' becomes 90. It holds percentages until ReadData fills it again, which is why
                     ' Haiten is set to 100.
-                    Tensuu(rn, cn) = CInt(Tensuu(rn, cn) / Hai(rn) * 100)
+                    If Dat(rn) >= 0 And Dat(rn) <= Hai(rn) Then Tensuu(rn, cn) = CInt(Dat(rn) / Hai(rn) * 100)
                 Next
             End If
         Next
@@ -385,10 +387,10 @@ Partial Public Class kousatest
         Dim sp, dep As Integer
 
         dep = ComboBox2.SelectedIndex + 1
-        ' Number of pages is prCount \ dep + 1. With 7 sheets at 2 per page, pages 1-3 print six
-        ' sheets and page 4 prints the last one. The Flag check stops the loop once the list runs
-        ' out.
-        sp = CInt(Int(prCount / dep) + 1)
+        ' Number of pages is prCount / dep rounded up, and at least one. With 7 sheets at 2 per
+        ' page, pages 1-3 print six sheets and page 4 prints the last one. The Flag check stops
+        ' the loop once the list runs out.
+        sp = Math.Max(1, CInt(Int((prCount + dep - 1) / dep)))
         Lr = UpMerge - tm
         PageCount += 1
         Select Case PageCount
@@ -554,7 +556,7 @@ Partial Public Class kousatest
         Dim sp, dep As Integer
 
         dep = ComboBox5.SelectedIndex + 1
-        sp = CInt(Int(prCount / dep) + 1)
+        sp = Math.Max(1, CInt(Int((prCount + dep - 1) / dep)))
         Lr = UpMerge - tm
         PageCount += 1
         Select Case PageCount
@@ -562,13 +564,12 @@ Partial Public Class kousatest
                 For jj = 1 To dep
                     Flag += 1
                     DStr = prSeitoStr(Flag)
-                    ' Empty entries are skipped on full pages. The last page checks prCount
-                    ' instead.
+                    ' Empty entries are skipped.
                     If DStr <> "" Then
                         rr = ikInt(Microsoft.VisualBasic.Left(DStr, Len(DStr) - 2))
                         ComboBox7.SelectedIndex = rr - 1
                         BanTxt2.Text = Microsoft.VisualBasic.Right(DStr, 2)
-                        RowBold(sGrid.Rows.Count) = 1
+                        RowBold(ListGrid.Rows.Count) = 1
                         KojinSheet(TitleStr + ComboBox7.Text + BanTxt2.Text + "番" + " " + LinkLabel2.Text, ListGrid, Lr, e)
                         Lr += CInt(e.MarginBounds.Bottom / dep)
                     End If
@@ -577,12 +578,12 @@ Partial Public Class kousatest
             Case sp
                 For jj = 1 To dep
                     Flag += 1
-                    If Flag <= prCount Then
+                    If Flag <= prCount AndAlso prSeitoStr(Flag) <> "" Then
                         DStr = prSeitoStr(Flag)
                         rr = ikInt(Microsoft.VisualBasic.Left(DStr, Len(DStr) - 2))
                         ComboBox7.SelectedIndex = rr - 1
                         BanTxt2.Text = Microsoft.VisualBasic.Right(DStr, 2)
-                        RowBold(sGrid.Rows.Count) = 1
+                        RowBold(ListGrid.Rows.Count) = 1
                         KojinSheet(TitleStr + ComboBox7.Text + BanTxt2.Text + "番" + " " + LinkLabel2.Text, ListGrid, Lr, e)
                         Lr += CInt(e.MarginBounds.Bottom / dep)
                     End If
@@ -598,7 +599,7 @@ Partial Public Class kousatest
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        ClassSeito(BanTxt.Text, 9, Location.X + Me.Width, Me.Top)
+        ClassSeito(BanTxt2.Text, 9, Location.X + Me.Width, Me.Top)
     End Sub
 
 
