@@ -121,7 +121,7 @@ Partial Public Class kyoukaTest
                 If SD(i) > 0 Then
                     p += CSng((50 + 10 * (dwk - Ave(i)) / SD(i)) * (WK(i) / 100))
                 Else
-                    p += 50
+                    p += CSng(50 * (WK(i) / 100))
                 End If
             End If
         Next i
@@ -275,6 +275,7 @@ Partial Public Class kyoukaTest
             Grid1(j, rr).Value = WK(nr) / 100
         End If
 
+        loadOK = True
         DataRead()
         HgridDisp()
         ClassDisp(SelectClass)
@@ -382,7 +383,7 @@ Partial Public Class kyoukaTest
         Dim s As String
 
         If IkFilename <> "" Then
-            s = DataDrv & IkFilename & "." & FileExt
+            s = SeisekiDrv & IkFilename & "." & FileExt
             Dim fn As Integer = FreeFile()
             FileOpen(fn, s, OpenMode.Output)
 
@@ -559,7 +560,7 @@ Partial Public Class kyoukaTest
 
         For r = 1 To RankMax
             hGrid(3, r - 1).Value = HBunpu(RankMax + 1 - r)
-            hGrid(4, r - 1).Value = Format(HBunpu(RankMax + 1 - r) / m * 100, "0.0")
+            hGrid(4, r - 1).Value = If(m > 0, Format(HBunpu(RankMax + 1 - r) / m * 100, "0.0"), "")
 
             If m <= 100 Then
                 Dim s As String = New String("o"c, CInt(HBunpu(RankMax + 1 - r)))
@@ -581,7 +582,7 @@ Partial Public Class kyoukaTest
             hGrid(3, RankMax + 2).Value = ""
         End If
 
-        hGrid(5, RankMax + 2).Value = "平均得点の平均＝" & Format(SStotal / ssNin, "0.0") & "%"
+        hGrid(5, RankMax + 2).Value = "平均得点の平均＝" & If(ssNin > 0, Format(SStotal / ssNin, "0.0"), "") & "%"
 
         ' Dispose, not Close: Mono ignores Close of another form while this modal form is active.
         SplashScreen1.Dispose()
