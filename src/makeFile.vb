@@ -109,6 +109,8 @@ Public Class makeFile
         If ComboBox4.SelectedIndex <= 0 Then MessageBox.Show("学年が未指定です", "管理ファイル作成") : Exit Sub
         If txtInto.Text = "" Then MessageBox.Show("入学年度が未入力です", "管理ファイル作成") : Exit Sub
         If txtGrad.Text = "" Then MessageBox.Show("卒業年度が未入力です", "管理ファイル作成") : Exit Sub
+        If Not IsDate(txtInto.Text) Then MessageBox.Show("入学年度が日付ではありません", "管理ファイル作成") : Exit Sub
+        If Not IsDate(txtGrad.Text) Then MessageBox.Show("卒業年度が日付ではありません", "管理ファイル作成") : Exit Sub
 
         Dim s2 As Integer = ikInt(TextBox2.Text)
 
@@ -141,8 +143,8 @@ Public Class makeFile
             SeitoDrv = DataDrive
             ' Opens file numbers 1 to 44 used by the FilePut calls below, after closing all files.
             MasterOpen2()
-            ' CDate raises an exception for text that is not a date. Only emptiness is checked
-            ' above.
+            ' CDate raises an exception for text that is not a date. Both texts are checked with
+            ' IsDate above.
             Dim into2 As String = NengouTrs(CDate(txtInto.Text), 1)
             Dim grad2 As String = NengouTrs(CDate(txtGrad.Text), 1)
             k = 0
