@@ -549,6 +549,7 @@ Partial Public Class marktest
                     If p = 662 Then AnsCard = ss
                     If p = 663 Then KankaiCard = ss
                     If p = 664 Then JunCard = ss
+                    If p = 665 Then TypeCard = ss
 
             End Select
 
@@ -574,7 +575,7 @@ Partial Public Class marktest
         If Not DataReadFlag Then
 
             Dim c As Short
-            ReDim JunCul(360)
+            ReDim JunCul(Math.Max(360, Goukeiten))
 
             Haiten = Goukeiten
             Flag = 0
