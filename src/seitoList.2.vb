@@ -63,7 +63,7 @@ Partial Public Class seitoList
                     ' An out-of-range school code is compared as 0, so it only passes when no
                     ' school is selected.
                     If Skip < 0 Or Skip > CodeMax(2) Then Skip = 0
-                    Kar(1) = ChugakuName(SeitoData.ChugakuCode)
+                    Kar(1) = ChugakuName(Skip)
                     If (CmbChu.SelectedIndex > 0) And (Skip <> CmbChu.SelectedIndex) Then GoTo aa1_skip
 
                     '### 部活
