@@ -45,6 +45,7 @@ Partial Public Class youroku
         ms = m + (28 * 4 * DanC)
         e.Graphics.DrawString(TextBox3.Text, PrtFont, Brushes.Black, ms, y, drawFormat)
 
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
         Upper = y + (15 * 4)
         ms = m + (120 * 4)
@@ -113,8 +114,10 @@ Partial Public Class youroku
         e.Graphics.DrawLine(P(3), ms, Upper, mt, Upper)
         Upper = y + (18 * 4 * DanC)
         e.Graphics.DrawLine(P(3), ms, Upper, mt, Upper) '証明したまで
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString("学  籍  の  記  録", PrtFont, Brushes.Black, ms + (28 * 4 * DanC), y + (15.75 * 4 * DanC), drawFormat)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
 
         ms = m + (28 * 4 * DanC)
@@ -170,9 +173,11 @@ Partial Public Class youroku
             Upper = y + ((x - 1) * 19 + 263) * DanC
             e.Graphics.DrawLine(P(1), ms, Upper, ms + (28 * 4 * DanC), Upper)
             Temp1 = yGrid.Item(0, x - 1).Value
+            PrtFont.Dispose()
             PrtFont = New System.Drawing.Font("ＭＳ 明朝", 9, System.Drawing.FontStyle.Regular)
             e.Graphics.DrawString(Temp1, PrtFont, Brushes.Black, ms + HcStr, Upper + (2 * 4 * DanC))
             Temp1 = yGrid.Item(1, x - 1).Value
+            PrtFont.Dispose()
             PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
             e.Graphics.DrawString(Temp1, PrtFont, Brushes.Black, ms + HcStr + (5.5 * 4 * DanC), Upper + (2 * 4 * DanC))
             Temp1 = yGrid.Item(2, x - 1).Value
@@ -277,10 +282,11 @@ Partial Public Class youroku
         If Tempstr = "卒業" Then
             e.Graphics.DrawString(Card.TextBox16.Text, PrtFont, Brushes.Black, ms, Upper)
         Else
-            e.Graphics.DrawString(Temp1 & "    年    月    日", PrtFont, Brushes.Black, ms, Upper)
+            e.Graphics.DrawString(Temp1, PrtFont, Brushes.Black, ms, Upper)
         End If
 
         '個人が特定できる記録　ここから
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 9, System.Drawing.FontStyle.Regular)
         Upper = y + (19 * 4 * DanC)
         ms = m + (1.75 * 4 * DanC)
@@ -309,9 +315,11 @@ Partial Public Class youroku
 
         Upper = y + (20.5 * 4 * DanC)
         ms = m + (1.75 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString("氏" & ChrW(&H3000) & ChrW(&H3000) & ChrW(&H3000) & "名", PrtFont, Brushes.Black, ms, Upper + (1.25 * 4 * DanC))
         ms = m + (15.375 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)
         box1rec = New RectangleF(m + (30 * 4), Upper, 62 * 4, 20 * 4)
         e.Graphics.DrawString(PrtSeitoName, PrtFont, Brushes.Black, box1rec, drawFormat)
@@ -321,6 +329,7 @@ Partial Public Class youroku
 
         Upper = y + (25 * 4 * DanC)
         ms = m + (15.375 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
         ' Mode 2 needs both the checkbox and "z" in TokkiData; either missing falls back to mode
         ' 1.
@@ -358,6 +367,7 @@ Partial Public Class youroku
 
         Upper = y + (38.75 * 4 * DanC)
         ms = m + (1.75 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 9, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString("ふ り が な", PrtFont, Brushes.Black, ms, Upper)
 
@@ -371,12 +381,15 @@ Partial Public Class youroku
 
         Upper = y + (40 * 4 * DanC)
         ms = m + (1.75 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString("氏" & ChrW(&H3000) & ChrW(&H3000) & ChrW(&H3000) & "名", PrtFont, Brushes.Black, ms, Upper)
 
         ms = m + (15.375 * 4 * DanC)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString(TextUp(ChousaData.parentmei), PrtFont, Brushes.Black, ms, Upper, drawFormat)
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
 
         Upper = y + (48.75 * 4 * DanC)
@@ -404,9 +417,11 @@ Partial Public Class youroku
 
         ms = m + (17.625 * 4 * DanC)
 
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 16, System.Drawing.FontStyle.Regular)
         e.Graphics.DrawString(SchoolName, PrtFont, Brushes.Black, ms, Upper, drawFormat)
 
+        PrtFont.Dispose()
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, System.Drawing.FontStyle.Regular)
         Upper = y + (72 * 4 * DanC)
         ms = m + (0.25 * 4 * DanC)
