@@ -169,6 +169,7 @@ Partial Public Class youroku
                         Kamoku_i = Kamoku_i + 1
                         Temp1 = ChousaKamoku(Kamoku_i)
                         MaxMOJI_Retu = Len(Temp1)
+                        PrtFont.Dispose()
                         ' Long subject names get a smaller font or a line break to fit the 76-wide
                         ' subject cell. Up to 5 characters print at full size, 6 or 7 one point
                         ' smaller, 8 to 10 on two lines of 5, and anything longer two points
@@ -193,10 +194,12 @@ Partial Public Class youroku
                                 Dim flm As RectangleF = New RectangleF(KamokuX + HyoujiColor, KamokuY + HyoujiColor, 72, 28)
                                 Dim fsf As StringFormat = New StringFormat(StringFormatFlags.LineLimit)
                                 e.Graphics.DrawString(Temp1, PrtFont, Brushes.Black, flm, fsf)
+                                fsf.Dispose()
                         End Select
 
                         ' Credits are always printed at the base size, whatever size the subject
                         ' name used.
+                        PrtFont.Dispose()
                         PrtFont = New System.Drawing.Font("ＭＳ 明朝", yFontSize(2), System.Drawing.FontStyle.Regular)
 
                         ' 単位数非表示とならない場合
