@@ -195,10 +195,12 @@ Partial Public Class youroku
                                 Case 3
                                     ' This smaller font stays in effect until it is reset to
                                     ' yFontSize(3) before the subject rows are drawn.
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 1, FontStyle.Regular)
                                     e.Graphics.DrawString(KyoukaStr, PrtFont, Brushes.Black, xxx + 32, CSng(JM + 1.5 + 0 * Haba), drawFormat)
 
                                 Case Is > 3
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 2, FontStyle.Regular)
                                     e.Graphics.DrawString(KyoukaStr, PrtFont, Brushes.Black, xxx + 32, CSng(JM + 2.5 + 0 * Haba), drawFormat)
                             End Select
@@ -219,11 +221,13 @@ Partial Public Class youroku
                                     e.Graphics.DrawString(Mid(KyoukaStr, 3, 2), PrtFont, Brushes.Black, xxx + 32, JM + mj + 4 * Haba, drawFormat)
 
                                 Case 5, 6
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 2, FontStyle.Regular)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 1, 3), PrtFont, Brushes.Black, xxx + 32, JM + mj + 0 * Haba, drawFormat)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 4, 3), PrtFont, Brushes.Black, xxx + 32, JM + mj + 4 * Haba, drawFormat)
 
                                 Case 7, 8
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 2, FontStyle.Regular)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 1, 4), PrtFont, Brushes.Black, xxx + 32, JM + mj + 0 * Haba, drawFormat)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 5, 4), PrtFont, Brushes.Black, xxx + 32, JM + mj + 4 * Haba, drawFormat)
@@ -247,11 +251,13 @@ Partial Public Class youroku
                                     e.Graphics.DrawString(Mid(KyoukaStr, 3, 2), PrtFont, Brushes.Black, xxx + 32, JM + mj + 6 * Haba, drawFormat)
 
                                 Case 5, 6
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 2, FontStyle.Regular)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 1, 3), PrtFont, Brushes.Black, xxx + 32, JM + mj + 2 * Haba, drawFormat)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 4, 3), PrtFont, Brushes.Black, xxx + 32, JM + mj + 6 * Haba, drawFormat)
 
                                 Case 7, 8
+                                    PrtFont.Dispose()
                                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3) - 2, FontStyle.Regular)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 1, 4), PrtFont, Brushes.Black, xxx + 32, JM + mj + 2 * Haba, drawFormat)
                                     e.Graphics.DrawString(Mid(KyoukaStr, 5, 4), PrtFont, Brushes.Black, xxx + 32, JM + mj + 6 * Haba, drawFormat)
@@ -268,6 +274,7 @@ Partial Public Class youroku
 
                     ' Resets any size reduction made for the subject label before the subject and
                     ' grade cells are drawn.
+                    PrtFont.Dispose()
                     PrtFont = New Font("ＭＳ 明朝", yFontSize(3), FontStyle.Regular)
                     For Gaku = 1 To KamokuCount(Kamoku)
                         Buff2 += 1
