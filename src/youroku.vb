@@ -56,7 +56,7 @@ Partial Public Class youroku
             If yBtmMerge(i) <= 0 Or yBtmMerge(i) > 100 Then
                 yBtmMerge(i) = 60
             End If
-            a = IniFileRead("要録", i & "font", "8", yiniFile)
+            a = IniFileRead("要録", i & "font", CStr(yFontSize(i)), yiniFile)
             ' A font size outside 5 to 15 keeps the default already in yFontSize.
             If a >= 5 And a <= 15 Then
                 yFontSize(i) = a
@@ -302,8 +302,8 @@ Partial Public Class youroku
             Case 1
                 PrintDocument1.PrinterSettings.Duplex = Printing.Duplex.Vertical
                 ' In double-sided mode, odd pages take the margins stored for the next tab's
-                ' index, which holds the back-side page's settings.
-                If PageCount Mod 2 = 1 Then
+                ' index, which holds the back-side page's settings. The last tab has no next index.
+                If PageCount Mod 2 = 1 And TabControl1.SelectedIndex < 3 Then
                     Leftmerge = yLeftMerge(TabControl1.SelectedIndex + 2)
                     UpMerge = yUpMerge(TabControl1.SelectedIndex + 2)
                     RightMerge = yRightMerge(TabControl1.SelectedIndex + 2)
