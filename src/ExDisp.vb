@@ -254,7 +254,7 @@ Public Class ExDisp
     End Sub
 
     Private Sub DataGridView1_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles uGrid.CellValueChanged
-        If LoadOK = False Then Exit Sub
+        If LoadOK = False Or Rec <= 0 Then Exit Sub
         SaveRow = e.RowIndex
         SaveCol = e.ColumnIndex
 
