@@ -17,6 +17,7 @@ Partial Module Module1
         SeitoData = f1
         Dim filename As String = photoDrv & SeitoData.ID & ".jpg"
         photo.Text = TextUp(SeitoData.Seito)
+        If photo.PictureBox1.Image IsNot Nothing Then photo.PictureBox1.Image.Dispose()
         photo.PictureBox1.Image = Nothing
         If System.IO.File.Exists(filename) Then photo.PictureBox1.Image = Image.FromFile(filename)
         If Not photo.Visible Then
