@@ -15,6 +15,8 @@ Public Class CenterUniverTests
             c.DataGridView1(2, 4).Value = "40"             ' 古文
             c.DataGridView1(2, 5).Value = "30"             ' 漢文
             c.ToolStripButton1.PerformClick()
+            c.BanTxt.Text = "35"                            ' a number with no student
+            c.DataGridView1(2, 3).Value = "50"
             c.Close()
         End Using
         ' issue 14: 転送 closed FILE (#3), which the tools open beside it go on reading

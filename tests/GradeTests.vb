@@ -73,10 +73,12 @@ Public Class GradeTests
         Using a As New Answer
             Dim k = OpenKhyoutei(a, 1)
             slot = k.Grid0.NewRowIndex                  ' the slot kSet filled
+            k.ToolStripComboBox3.SelectedIndex = 1      ' shown in five steps, kept in RankMax
             k.DataGridView1(3, 0).Value = "8"
             k.DataGridView1(3, 1).Value = "6"
             ' issue 24: the term changed first, and the averages went to the new term
             k.ToolStripComboBox1.SelectedIndex = 0
+            k.ToolStripComboBox3.SelectedIndex = 0
             k.Close()
         End Using
         Assert.Equal({70S, 20S}, {seisekiGet(21, slot, 661), seisekiGet(21, slot, 663)})
@@ -140,6 +142,23 @@ Public Class GradeTests
         k.Show()
         Assert.Equal("75", Trim(CStr(k.DataGridView1(3, 0).Value)))
         k.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KousatestWeighsTheSubjectWhoseWeightIsEditedPastAnEmptySlot()
+        School.GradeTool()
+        School.Scores(7, 1, 1, 1, 80)
+        School.Scores(7, 3, 3, 1, 60)
+        SeisekiWrite(7, 2, 670, 0)
+        TestC = 7
+        Dim k As New kousatest
+        k.Show()
+        DispCL(1).Checked = True
+        k.Grid0(6, 1).Value = 2                         ' the second subject listed, slot 3
+        Dim total = Trim(CStr(k.DataGridView1(4, 0).Value))
+        k.Close()
+        SeisekiWrite(7, 3, 669, 100)
+        Assert.Equal("200", total)
     End Sub
 
     <Fact>
@@ -559,6 +578,7 @@ Public Class GradeTests
         k.Button4.PerformClick()
         Assert.Equal("青木　一郎", CStr(k.DataGridView1(1, 0).Value))
         Assert.Equal("7", CStr(k.DataGridView1(2, 0).Value))
+        k.DataGridView1(0, 1).Value = "99"              ' a number with no student
         k.DataGridView1(2, 0).Value = "9"
         k.Close()
         Assert.Equal(9003S, seisekiGet(22, 1, 1))

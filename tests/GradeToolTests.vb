@@ -127,8 +127,11 @@ Public Class GradeToolTests
         h.GakkiList.SelectedIndex = 1
         h.CheckBox1.Checked = True              ' 累計: terms 1 and 2
         Assert.Equal(5, ikInt(h.DataGridView1(4, 2).Value))
+        h.DataGridView1(4, 2).Value = "9"       ' a sum typed over is no term's value
+        h.GakkiList.SelectedIndex = 0           ' 累計 stays ticked: term 1 is its own sum
+        h.DataGridView1(4, 2).Value = "4"
         h.Close()
-        Assert.Equal(3S, seisekiGet(20, 83, 3))
+        Assert.Equal(4S, seisekiGet(20, 83, 3))
         Assert.Equal(2S, seisekiGet(21, 83, 3))
     End Sub
 

@@ -65,6 +65,8 @@ Public Class KanriToolTests
         Assert.Equal("108", p.lblname(2).Text)
         Assert.Equal("102井上　花子", p.lblname(3).Text)
         Assert.Equal("", p.lblname(7).Text)
+        p.colBox.SelectedIndex = 7                      ' 11 columns of 30 rows: more cells than 120
+        p.rowBox.SelectedIndex = 29
         p.Close()
     End Sub
 

@@ -118,6 +118,9 @@ Public Class StartTests
             p.Show()
             p.Grid1(1, 1).Value = "tanaka"
             p.Grid1(2, 1).Value = "pw22"
+            p.Grid1(2, 2).Value = "PW22"                ' the same password, as login reads it
+            Assert.Equal({"このパスワードは、既に登録済みです。"}, a.Texts)
+            a.Texts.Clear()
             p.Grid1(3, 1).Value = School.Grade
             p.Grid1(4, 1).Value = School.Kanri
             p.Grid1(0, 1).Value = "1"
