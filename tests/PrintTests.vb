@@ -156,6 +156,32 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub TuuchiPrintsTheRowsBelowItsPageOnTheNext()
+        School.GradeTool()
+        Dim kept = Enumerable.Range(1, 20).Select(Function(s) (seisekiGet(21, s, 665), seisekiGet(21, s, 1))).ToArray
+        For slot = 1 To 20
+            School.Scores(21, slot, slot, 1, 4000 + slot)
+        Next
+        Dim p As New PsPrinter
+        Using a As New Answer
+            Dim h As New Hyouka
+            h.Show()
+            h.TabControl1.SelectedTab = h.TabPage1
+            h.BanTxt.Text = "1"
+            h.PrintDocument1.DefaultPageSettings.Margins = New Drawing.Printing.Margins(100, 100, 100, 600)
+            h.PrintDocument1.PrintController = p
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            h.ToolBarPrint.PerformClick()
+            h.Close()
+        End Using
+        For slot = 1 To 20
+            School.Scores(21, slot, kept(slot - 1).Item1, 1, kept(slot - 1).Item2)
+        Next
+        Assert.Equal(2, p.Pages.Count)
+        Assert.Equal(0, PrintPropIndex)
+    End Sub
+
+    <Fact>
     Public Sub SelfDrawnPagesPlaceTheirTextAsThePreview()
         ' issue 23: the certificate's principal and address fell off the page, the report card's name line met its tables
         School.KanriTool()
