@@ -181,7 +181,7 @@ Public Class CareerTests
         Assert.Equal("", CStr(s.DataGridView1(2, 2).Value))
         s.ListBox1.SelectedIndex = 1
         Dim before = File.ReadAllBytes(UnvDrv & "専門.DAT")
-        ' issue 14: showing a list rewrote every shown record, a blank 県コード as "0"
+        ' showing a list rewrote every shown record, a blank 県コード as "0"
         s.ComboBox1.SelectedIndex = 1
         s.ComboBox1.SelectedIndex = 0
         Assert.Equal("北高看護専門学校", TextUp(CStr(s.DataGridView1(1, 0).Value)))
@@ -223,7 +223,7 @@ Public Class CareerTests
         End Using
         ' WriteLine writes the text in the runtime's encoding (UTF-8 under LANG=ja_JP.UTF-8)
         Dim lines = File.ReadAllLines(School.Kanri & "受験結果.txt")
-        ' issue 14: Write(…, vbCrLf) ended each line with a comma and a quoted line break
+        ' Write(…, vbCrLf) ended each line with a comma and a quoted line break
         Assert.Equal("""生徒番号"",""氏名"",""大学"",""学部"",""学科"",""日程"",""方式"",""形態"",""合否"",""名称"",""日程"",""方式"",""形態"",""合否""", lines(0))
         Assert.Equal("""101"",""青木　一郎"",""1234"",""01"",""02"",""1"",""1"",""1"",""3"",""東西大学　　　文学部　日本文学科　"",""前期"",""一般"",""一般"",""◎""", lines(1))
         Assert.All(lines, Sub(l) Assert.Matches("^""[^""]*""(,""[^""]*""){13}$", l))

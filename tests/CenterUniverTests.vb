@@ -1,4 +1,4 @@
-''' <summary>センター試験処理 and 大学情報 (issue 14 in both).</summary>
+''' <summary>センター試験処理 and 大学情報.</summary>
 Public Class CenterUniverTests
     Inherits ProgramTest
 
@@ -19,7 +19,7 @@ Public Class CenterUniverTests
             c.DataGridView1(2, 3).Value = "50"
             c.Close()
         End Using
-        ' issue 14: 転送 closed FILE (#3), which the tools open beside it go on reading
+        ' 転送 closed FILE (#3), which the tools open beside it go on reading
         TSdataGet(2)
         Assert.Equal(80.0F, TsData(1, 10))        ' 国語 160 of 200
         Assert.Equal(80.0F, TsData(6, 10))
@@ -36,7 +36,7 @@ Public Class CenterUniverTests
         Next
         c.TabControl1.SelectedIndex = 1
         DispCL(1).Checked = True
-        ' issue 20: Rows.Add(n) added n blank rows with no number
+        ' Rows.Add(n) added n blank rows with no number
         Dim rows = c.DataGridView3.Rows.Cast(Of DataGridViewRow).Where(Function(w) Not w.IsNewRow).ToList
         Assert.Equal("青木　一郎", CStr(rows.Single(Function(w) CStr(w.Cells(1).Value) = "101").Cells(2).Value))
         Assert.All(rows, Sub(w) Assert.Equal(w.Index + 1, w.Cells(0).Value))
@@ -56,7 +56,7 @@ Public Class CenterUniverTests
             u.TextBox1.Text = "1234"
             Assert.Equal("東西大学", u.TextBox2.Text)
             u.ComboBox1.SelectedIndex = 2                  ' 公募推薦入試
-            ' issue 14: the scan of a student stopped at his first application of another 形態
+            ' the scan of a student stopped at his first application of another 形態
             Dim rows = u.DataGridView2.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(7).Value) = "上田　次郎").ToList
             Assert.Single(rows)
             Assert.Equal("公募", CStr(rows(0).Cells(8).Value))
@@ -78,7 +78,7 @@ Public Class CenterUniverTests
         x.BanTxt.Text = "1"
         x.uGrid.CurrentCell = x.uGrid(1, 0)
         x.ToolBarUnvInfo.PerformClick()
-        ' issue 20: the code was set before Show, while Load still skipped the display
+        ' the code was set before Show, while Load still skipped the display
         Dim u = MainWindow.Opened(Of Univer)()
         Assert.Equal("東西大学", u.TextBox2.Text)
         u.TextBox1.Text = "10a1"                          ' threw InvalidCastException
@@ -103,7 +103,7 @@ Public Class CenterUniverTests
                 pages += 1
             Loop While e.HasMorePages
         End Using
-        ' issue 20: a count that divides by the number per page gave a blank page more
+        ' a count that divides by the number per page gave a blank page more
         Assert.Equal(2, pages)
     End Sub
 

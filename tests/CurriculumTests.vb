@@ -21,7 +21,7 @@ Public Class CurriculumTests
             f.ComboBox1.SelectedIndex = kind
             School.Click(f.Button1)
             Assert.Equal({"（未選択）", "なし"}(kind), CStr(f.sumGrid(1 - kind, 0).Value))
-            ' issue 20: the row searched with no condition and listed every student
+            ' the row searched with no condition and listed every student
             School.Raise(f.sumGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
             Dim names = f.FindGrid.Rows.Cast(Of DataGridViewRow).Select(Function(w) CStr(w.Cells(1).Value)).ToList
             Assert.Contains("井上　花子", names)
@@ -34,11 +34,11 @@ Public Class CurriculumTests
     Public Sub StudentsFixedInTheListOrByASearchAreKeptForTheOptionTab()
         Dim f = Open()
         f.ClGrid(18, 0).Value = "2"                   ' 101 to new class 2
-        f.ClGrid(17, 0).Value = "固"                  ' issue 20: the 固定 column was never saved
+        f.ClGrid(17, 0).Value = "固"                  ' the 固定 column was never saved
         f.CmbSex.SelectedIndex = 2                    ' 女子: 102, 202
         School.Click(f.Button2)
         Using New Answer
-            School.Click(f.Button16)                  ' issue 20: 登録 threw ArgumentException
+            School.Click(f.Button16)                  ' 登録 threw ArgumentException
         End Using
         f.TabControl1.SelectedIndex = 6
         Assert.Equal({"101", "102", "202"}, f.fixGrid.Rows.Cast(Of DataGridViewRow).Where(Function(w) Not w.IsNewRow).Select(Function(w) CStr(w.Cells(0).Value)))

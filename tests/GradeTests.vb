@@ -50,11 +50,11 @@ Public Class GradeTests
             Assert.Equal("青木　一郎", CStr(k.DataGridView1(2, 0).Value))
             k.DataGridView1(6, 0).Value = "3"
             k.DataGridView1(3, 0).Value = "8"
-            ' issue 14: "*" (RankMax + 1) indexed the 5-step table past its end
+            ' "*" (RankMax + 1) indexed the 5-step table past its end
             k.DataGridView1(3, 1).Value = "*"
             k.TabControl1.SelectedIndex = 0
             k.TabControl1.SelectedIndex = 1                 ' shown again
-            ' issue 27: the "*" was shown as 11, and リスト印刷 counted it as 11
+            ' the "*" was shown as 11, and リスト印刷 counted it as 11
             Assert.Equal("*", CStr(k.DataGridView1(3, 1).Value))
             k.ToolBarPrint.PerformClick()
             Dim l = CType(Application.OpenForms("SeisekiList"), SeisekiList)
@@ -76,7 +76,7 @@ Public Class GradeTests
             k.ToolStripComboBox3.SelectedIndex = 1      ' shown in five steps, kept in RankMax
             k.DataGridView1(3, 0).Value = "8"
             k.DataGridView1(3, 1).Value = "6"
-            ' issue 24: the term changed first, and the averages went to the new term
+            ' the term changed first, and the averages went to the new term
             k.ToolStripComboBox1.SelectedIndex = 0
             k.ToolStripComboBox3.SelectedIndex = 0
             k.Close()
@@ -124,7 +124,7 @@ Public Class GradeTests
             Assert.Equal("150", Trim(CStr(k.DataGridView1(4, 0).Value)))
             TitleStr = "mt1(マーク入力)"                     ' as マークテスト処理 left it
             k.合計ToolStripMenuItem.PerformClick()
-            ' issue 27: the 順位表 carried the other tool's title
+            ' the 順位表 carried the other tool's title
             Assert.Equal(k.kousaList.Text & "【順位表】", Application.OpenForms("SelectSeito").Text)
             k.Close()
         End Using
@@ -170,7 +170,7 @@ Public Class GradeTests
         Dim k As New kousatest
         k.Show()
         DispCL(2).Checked = True
-        ' issue 24: the copy took the title last printed
+        ' the copy took the title last printed
         k.ToolBarCopy.PerformClick()
         Assert.EndsWith("1年２組", Clipboard.GetText.Split({vbCrLf}, StringSplitOptions.None)(0))
         k.TabControl1.SelectedIndex = 2
@@ -194,7 +194,7 @@ Public Class GradeTests
             k.BanTxt.Text = "7"
             k.PrintDocument1.PrintController = pc
             a.OnDialog("PrtOption") = Sub(f) School.Tick(CType(f, PrtOption), 0).Button1.PerformClick()
-            ' issue 27: the seat shown stayed marked though the dialog did not list it, and its empty sheet threw
+            ' the seat shown stayed marked though the dialog did not list it, and its empty sheet threw
             k.ToolBarPrint.PerformClick()
             k.Close()
         End Using
@@ -266,7 +266,7 @@ Public Class GradeTests
         Assert.Equal("青木　一郎", h.LinkLabel1.Text)
         h.ComboBox1.SelectedIndex = 1               ' the class alone changed: its 1番 shows
         Assert.Equal("江川　三郎", h.LinkLabel1.Text)
-        ' issue 24: >> went on into the class's empty seats, and the print dialog offered them
+        ' >> went on into the class's empty seats, and the print dialog offered them
         h.BanTxt.Text = "2"
         School.Click(h.Button4)
         Assert.Equal("2", h.BanTxt.Text)
@@ -318,7 +318,7 @@ Public Class GradeTests
             h.ToolBarPrint.PerformClick()                  ' 印刷, 101
             h.Close()
         End Using
-        ' issue 27: a preview of nobody left the preview's PrintController on the document, and 印刷 sent nothing from
+        ' a preview of nobody left the preview's PrintController on the document, and 印刷 sent nothing from
         ' then on; a preview opened on the page the last one was left at
         Assert.Equal({0, 0}, starts)
         Assert.Single(pc.GetPreviewPageInfo())
@@ -337,7 +337,7 @@ Public Class GradeTests
         Dim g = h.seisekiGrid
         Dim col = g.Rows.Cast(Of DataGridViewRow).Skip(3).Select(Function(r) (CStr(r.Cells(0).Value), CStr(r.Cells(1).Value))).ToList
         h.Close()
-        ' issue 27: "*" (RankMax + 1) was shown as 11 and counted as 11 in both averages
+        ' "*" (RankMax + 1) was shown as 11 and counted as 11 in both averages
         Assert.Equal({("2 小川　桃子", "*"), ("　クラス平均", "4.0"), ("　学年平均", "4.0")}, col.Skip(1))
     End Sub
 
@@ -457,7 +457,7 @@ Public Class GradeTests
             k.ToolBarPrint.PerformClick()
             k.Close()
         End Using
-        ' issue 24: the 2組 page held 1組's rows
+        ' the 2組 page held 1組's rows
         Assert.Equal({"青木　一郎", "江川　三郎"}, names)
     End Sub
 
@@ -524,7 +524,7 @@ Public Class GradeTests
             m.PrintDocument2.PrintController = pc
             a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
             m.ToolBarPrint.PerformClick()                 ' 4人 from 101
-            ' issue 27: the form was left on 201, the last sheet drawn, and the next print began there
+            ' the form was left on 201, the last sheet drawn, and the next print began there
             Assert.Equal("青木　一郎", m.LinkLabel1.Text)
             m.Close()
         End Using
@@ -541,7 +541,7 @@ Public Class GradeTests
         c.xKousa.SelectedIndex = 4
         c.yKousa.SelectedIndex = 4
         c.yKamoku.SelectedIndex = 1
-        ' issue 14: 在籍.chk.chk was opened, so no student was counted
+        ' 在籍.chk.chk was opened, so no student was counted
         c.Button1.PerformClick()
         Assert.Equal("人数＝5", c.Label4.Text)
         Assert.Equal("相関係数＝1.000", c.Label3.Text)
@@ -560,7 +560,7 @@ Public Class GradeTests
             t.CheckBox1.Checked = True
             t.Button1.PerformClick()
         End Using
-        ' issue 14: the records were written back as they had been read
+        ' the records were written back as they had been read
         Assert.Equal(80S, School.Read(Of Seiseki)(School.Kanri & "FILE", 10).OneTeiki(5))
         Assert.Equal("1", School.Read(Of chousa)(School.Kanri & "ﾁﾖｳｻｼﾖ", 10).kaikin(0))
         Assert.StartsWith("皆勤", School.Read(Of ComDat4)(School.Kanri & "ｺﾒﾝﾄ4.DAT", 10).Bikou_AB(0))

@@ -57,7 +57,7 @@ Public Class GradeToolTests
         k.Grid1(3, 0).Value = "3"
         k.Close()
         KamokuDataOpen()
-        ' issue 24: 科目名 kept 20 bytes, 「英語コミュニケーショ」, which no 調査書 subject matches
+        ' 科目名 kept 20 bytes, 「英語コミュニケーショ」, which no 調査書 subject matches
         Assert.Equal("英語コミュニケーションⅠ", Kname(141))
         Term(22, 79, 141, 3, 8000)
         Using a As New Answer

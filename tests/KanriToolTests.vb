@@ -145,7 +145,7 @@ Public Class KanriToolTests
     Public Sub MeiboCountsTheStudentsOfEachClassBySex()
         Dim f = OpenMeiboOnClubs()
         f.ComboBox1.SelectedIndex = 0                       ' 生徒一覧
-        ' issue 24: the empty seats of the 30 were counted, as boys
+        ' the empty seats of the 30 were counted, as boys
         Dim row = Function(r As Integer) Enumerable.Range(2, 3).Select(Function(c) ikInt(f.DataGridView1(c, r).Value)).ToArray
         Assert.Equal({2, 1, 3}, row(0))
         Assert.Equal({1, 1, 2}, row(1))
@@ -162,7 +162,7 @@ Public Class KanriToolTests
         Finally
             SeitoDrv = School.Kanri
         End Try
-        ' issue 20: a Linux path has no "\" to cut at, and meibo and seitoList found nobody
+        ' a Linux path has no "\" to cut at, and meibo and seitoList found nobody
         Assert.Equal("青木　一郎", pName(101, 0))
     End Sub
 
@@ -308,7 +308,7 @@ Public Class KanriToolTests
             Dim m As New Master
             m.Show()
             m.ComboBox3.SelectedIndex = 7           ' 総合的な学習の時間の評価
-            ' issue 14: the rule landed on columns 1–3 (番号, 氏名, 1年) instead of 3–5
+            ' the rule landed on columns 1–3 (番号, 氏名, 1年) instead of 3–5
             For Each c In {3, 4, 5}
                 Assert.True(m.DataGridView1.Columns(c).ReadOnly, "column " & c)
             Next

@@ -107,7 +107,7 @@ Public Class PrintTests
             x.印刷PToolStripButton.PerformClick()
             x.Close()
         End Using
-        ' issue 23: the first sheet's 30 rows ran under the second's title, and the second's last rows off the page:
+        ' the first sheet's 30 rows ran under the second's title, and the second's last rows off the page:
         ' each sheet has its 32 rules (its top, under its header, under each row)
         Assert.Equal(64, Rules(p.Pages(0)).Length)
     End Sub
@@ -136,7 +136,7 @@ Public Class PrintTests
         m.Show()
         Dim out = PrintPage(m, m.PrintDocument1)
         m.Close()
-        ' issue 23: Mono printed a printer's text at 4/3 of its size (the 12 pt title at 16, the cells' 10 at 13.3); the
+        ' Mono printed a printer's text at 4/3 of its size (the 12 pt title at 16, the cells' 10 at 13.3); the
         ' preview draws a point as 96/72 of the page's 1/100 inch, 0.96 pt
         Dim t = Texts(out)
         Assert.Equal(TitleFont.Size * 0.96, t(0).Size, 1)
@@ -150,7 +150,7 @@ Public Class PrintTests
         g.Show()
         Dim out = PrintPage(g, g.PrintDocument1)
         g.Close()
-        ' issue 23: the table stopped at the width of an upright page (595 pt) on the turned one (842 pt)
+        ' the table stopped at the width of an upright page (595 pt) on the turned one (842 pt)
         Dim lineEnds = Text.RegularExpressions.Regex.Matches(out, "(\S+) \S+ l S").Cast(Of Text.RegularExpressions.Match).Select(Function(x) Val(x.Groups(1).Value))
         Assert.InRange(lineEnds.Max, 700, 842)
     End Sub
@@ -183,7 +183,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub SelfDrawnPagesPlaceTheirTextAsThePreview()
-        ' issue 23: the certificate's principal and address fell off the page, the report card's name line met its tables
+        ' the certificate's principal and address fell off the page, the report card's name line met its tables
         School.KanriTool()
         eSchoolMaster = "Ichiro Suzuki" : eSchoolName = "Minami High School" : eSchoolAdd = "1-1 Minami-machi, Kobe, Japan"
         Dim p As New PsPrinter
@@ -234,7 +234,7 @@ Public Class PrintTests
             f.ToolBarPrint.PerformClick()
             f.Close()
         End Using
-        ' issue 27: the second sheet's lines stood 0.72 times as far apart as the first's
+        ' the second sheet's lines stood 0.72 times as far apart as the first's
         Dim ys = Texts(p.Pages.Single).Select(Function(t) t.Y).OrderBy(Function(y) y).ToList
         Dim gap = Enumerable.Range(1, ys.Count - 1).OrderByDescending(Function(i) ys(i) - ys(i - 1)).First  ' between the sheets
         Assert.InRange((ys.Last - ys(gap)) - (ys(gap - 1) - ys.First), -1, 1)
@@ -256,7 +256,7 @@ Public Class PrintTests
             f.ToolStripButton1.PerformClick()
             f.Close()
         End Using
-        ' issue 23: the dialog showed the last tool's students, and overwrote its choice
+        ' the dialog showed the last tool's students, and overwrote its choice
         Assert.Equal("表示中の内容を印刷します", mode)
         Placed(p.Pages, Leftmerge)
     End Sub
@@ -288,9 +288,9 @@ Public Class PrintTests
             k.ToolBarPrint.PerformClick()
             k.Close()
         End Using
-        ' issue 23: the preview left its own PrintController on the document, and 印刷 sent nothing
+        ' the preview left its own PrintController on the document, and 印刷 sent nothing
         Placed(p.Pages, Leftmerge)
-        ' issue 27: the "*" printed as 11, and counted into the class average as 11
+        ' the "*" printed as 11, and counted into the class average as 11
         Assert.Contains("(*)]TJ", p.Pages(0))
         Assert.Contains("[(5)-25(.)-25(0)", p.Pages(0))
     End Sub

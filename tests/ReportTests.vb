@@ -23,7 +23,7 @@ Public Class ReportTests
         End Using
         Dim c = Chousa()
         c.RadioButton3.Checked = True               ' 表裏
-        c.DataGridView1.Rows.Add()                  ' issue 27: a blank row gave a blank last page
+        c.DataGridView1.Rows.Add()                  ' a blank row gave a blank last page
         Dim pc As New Drawing.Printing.PreviewPrintController
         c.PrintDocument2.PrintController = pc
         c.PrintDocument2.Print()
@@ -63,7 +63,7 @@ Public Class ReportTests
         Dim before = txtFileOpen(file)
         c.TabControl1.SelectedTab = c.TabPage3
         Assert.NotEqual(0, c.Grid1.Rows.Count)
-        ' issue 24: the empty last row kept 102's grades and text, and saved into 102's file
+        ' the empty last row kept 102's grades and text, and saved into 102's file
         c.DataGridView1.CurrentCell = c.DataGridView1(0, 2)
         Assert.Equal(0, c.Grid1.Rows.Count)
         c.TabControl1.SelectedTab = c.TabPage4
@@ -93,7 +93,7 @@ Public Class ReportTests
         School.KanriTool()
         Dim y As New youroku
         y.Show()
-        ' issue 20: the last two items threw ArgumentOutOfRangeException
+        ' the last two items threw ArgumentOutOfRangeException
         y.ComboBox1.SelectedIndex = y.ComboBox1.Items.Count - 1
         Assert.EndsWith("67年度", CStr(y.yGrid(0, 2).Value))
         y.Close()

@@ -17,7 +17,7 @@ Public Class ScheduleTests
         s = New Schedule
         s.Show()
         Assert.Equal("始業式", CStr(s.DataGridView1(3, 4).Value))
-        ' issue 14: a search that matches the month note ("yyyymm**") threw
+        ' a search that matches the month note ("yyyymm**") threw
         s.TabControl1.SelectedIndex = 1
         s.TextBox1.Text = "式"
         s.Button4.PerformClick()

@@ -35,7 +35,7 @@ Public Class StudentTests
         Dim ch = School.Kanri & "ﾁﾖｳｻｼﾖ", nm = School.Kanri & "NAME"
         Assert.Equal("t", TextUp(School.Read(Of chousa)(ch, 2).TokkiData))
         Assert.Equal("", TextUp(School.Read(Of chousa)(ch, 1).TokkiData))
-        ' issue 14: the record last read elsewhere (101's) was written over the student's
+        ' the record last read elsewhere (101's) was written over the student's
         Assert.Equal(0S, School.Read(Of chousa)(ch, 2).Bukatudou(0))
         Assert.Equal("井上　花子", TextUp(School.Read(Of seito)(nm, 2).Seito))
         Assert.Equal("入学", TextUp(School.Read(Of seito)(nm, 2).Into))
