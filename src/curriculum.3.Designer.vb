@@ -1,4 +1,0 @@
-Partial Class curriculum
-    Inherits System.Windows.Forms.Form
-
-End Class
