@@ -101,7 +101,7 @@ Partial Public Class youroku
     ''' <summary>
     ''' Only font sizes and check boxes are written back. Margins are only read here, never saved.
     ''' </summary>
-    Private Sub Chousasho_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub youroku_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         For i = 1 To 4
             IniFileWrite("要録", i & "font", yFontSize(i), yiniFile)
         Next
@@ -152,7 +152,7 @@ Partial Public Class youroku
         Me.Dispose()
     End Sub
 
-    Private Sub Chousasho_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub youroku_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim ChCount As Integer
         Dim KamoCount As Integer
         Dim ChousaCount As Integer
