@@ -4,7 +4,7 @@ Partial Public Class Card
     Private Sub DataDisp()
         Dim i, j, k, T1, T2, T3, T4, total As Integer
         Dim Kamo(3) As Integer
-        Dim DrvName, PhotoFile As String
+        Dim DrvName, TokkiFlags As String
         If LoadOK = False Then Exit Sub
         ' LoadOK stays False while the grid is filled, so the cell writes below do not trigger the
         ' save-and-redisplay in DataGridView1_CellValueChanged; both flags are set back to True
@@ -338,18 +338,18 @@ Partial Public Class Card
             End If
             ' --- 特記事項からコード抽出
             WorkStr = "入学"
-            PhotoFile = TextUp(ChousaData.TokkiData)
-            If InStr(PhotoFile, "t") > 0 Then
+            TokkiFlags = TextUp(ChousaData.TokkiData)
+            If InStr(TokkiFlags, "t") > 0 Then
                 Label27.Text = "退学・転学"
             Else
                 Label27.Text = "卒業"
             End If
             ' Displaying the record can write file 1: flag "u" or "s" overwrites Into when the
             ' textbox differs. If both flags are set, "s" wins.
-            If InStr(PhotoFile, "u") > 0 And InStr(PhotoFile, "s") = 0 And TextBox15.Text <> "転入学" Then
+            If InStr(TokkiFlags, "u") > 0 And InStr(TokkiFlags, "s") = 0 And TextBox15.Text <> "転入学" Then
                 SeitoData.Into = "転入学" : FilePut(1, SeitoData, Rec)
             End If
-            If InStr(PhotoFile, "s") > 0 And TextBox15.Text <> "編入学" Then
+            If InStr(TokkiFlags, "s") > 0 And TextBox15.Text <> "編入学" Then
                 SeitoData.Into = "編入学" : FilePut(1, SeitoData, Rec)
             End If
 
@@ -358,8 +358,8 @@ Partial Public Class Card
             Next
             ' TokkiData is a string of flag letters. Each letter found in AtoZ checks box
             ' IndexOf+1; other characters are ignored.
-            For i = 1 To Len(PhotoFile)
-                WorkStr = Mid(PhotoFile, i, 1)
+            For i = 1 To Len(TokkiFlags)
+                WorkStr = Mid(TokkiFlags, i, 1)
                 j = AtoZ.IndexOf(WorkStr)
                 If j >= 0 Then CkTokki(j + 1).Checked = True
             Next
