@@ -428,12 +428,6 @@ Partial Public Class Hyouka
         Bpen.Dispose()
     End Sub
 
-    Private Sub SetPrtFont(ByVal f As Font)
-        Dim old As Font = PrtFont
-        PrtFont = f
-        If old IsNot Nothing Then old.Dispose()
-    End Sub
-
     Private Function JyugyouGet(ByVal r As Integer) As Integer
         Dim j As Integer
         j = 0

@@ -269,11 +269,9 @@ Partial Public Class Hyouka
                             Case 4, 7, 10
                                 Select Case sGrid(cc, rr).Style.ForeColor
                                     Case Color.Magenta
-                                        PrtFont.Dispose()
-                                        PrtFont = New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic Or FontStyle.Underline)
+                                        SetPrtFont(New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic Or FontStyle.Underline))
                                     Case Color.Red
-                                        PrtFont.Dispose()
-                                        PrtFont = New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic)
+                                        SetPrtFont(New Font(baseFont.FontFamily.Name, baseFont.Size, FontStyle.Italic))
                                 End Select
                         End Select
                         Select Case cc
@@ -308,8 +306,7 @@ Partial Public Class Hyouka
                                 End Select
                         End Select
                         maePosX += sGrid.Columns(cc).Width
-                        PrtFont.Dispose()
-                        PrtFont = baseFont
+                        SetPrtFont(baseFont)
                     End If
                 Next
             End If

@@ -42,6 +42,13 @@ Partial Module Module1
             Return Now.ToString("yyyy/MM/dd HH:mm")
         End Get
     End Property
+
+    ''' <summary>PrtFont を f に替え、それまでのフォントを破棄する（ページ内で作ったフォントに使う）</summary>
+    Public Sub SetPrtFont(ByVal f As Font)
+        Dim old As Font = PrtFont
+        PrtFont = f
+        If old IsNot Nothing Then old.Dispose()
+    End Sub
 #End Region
 
 #Region " グリッドの編集 "

@@ -235,15 +235,15 @@ Partial Public Class kHyoutei2
                     Call GetBorder(z)
                     ' Absences and lateness print at 8pt. The reset to 10pt at the end of the loop
                     ' is needed because the next term's score reuses PrtFont.
-                    SwapPrtFont(8, FontStyle.Regular)
+                    SetPrtFont(New Font(PrtFont.FontFamily.Name, 8, FontStyle.Regular))
                     If Mcd > 0 Then
 
                         Select Case Mcd
                             Case Is >= Border2
                                 If iniData(16) = "1" Then
-                                    SwapPrtFont(8, FontStyle.Italic Or FontStyle.Underline)
+                                    SetPrtFont(New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic Or FontStyle.Underline))
                                 Else
-                                    SwapPrtFont(8, FontStyle.Italic)
+                                    SetPrtFont(New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic))
                                 End If
 
                                 Select Case iniData(15)
@@ -254,7 +254,7 @@ Partial Public Class kHyoutei2
                                 End Select
 
                             Case Is >= Border
-                                SwapPrtFont(8, FontStyle.Italic)
+                                SetPrtFont(New Font(PrtFont.FontFamily.Name, 8, FontStyle.Italic))
                                 Select Case iniData(15)
                                     Case "1"
                                         e.Graphics.DrawString(Str(Mcd), PrtFont, Brushes.Red, KIX + ((23 + (30 * z)) * 4) + Lc, KIY + 2 + (BoxH * n))
@@ -274,7 +274,7 @@ Partial Public Class kHyoutei2
                             e.Graphics.DrawString(Str(Mcd), PrtFont, Brushes.Black, KIX + 2 + ((29 + (30 * z)) * 4), KIY + 2 + (BoxH * n))
                         End If
                     End If
-                    SwapPrtFont(10, FontStyle.Regular)
+                    SetPrtFont(New Font(PrtFont.FontFamily.Name, 10, FontStyle.Regular))
                 Next
 
                 Dim iFile, kStr3 As String
@@ -552,12 +552,6 @@ Partial Public Class kHyoutei2
                 Border = Int(k * (abPer / 100)) + 1
         End Select
         Border2 = Int(k / 3) + 1
-    End Sub
-
-    Private Sub SwapPrtFont(ByVal size As Single, ByVal style As FontStyle)
-        Dim oldFont As Font = PrtFont
-        PrtFont = New Font(oldFont.FontFamily.Name, size, style)
-        oldFont.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
