@@ -565,12 +565,7 @@ Partial Public Class kHyoutei2
 
     Private Sub DataGridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         If LoadOK = False Then Exit Sub
-        LoadOK = False
-        ' LoadOK stays False until the handler ends, which blocks the writes this handler causes itself.
-        If e.RowIndex < 0 Then
-            LoadOK = True
-            Exit Sub
-        End If
+        If e.RowIndex < 0 Then Exit Sub
 
         Dim cno As String = DataGridView1.Item(0, e.RowIndex).Value(), r As Integer
         Dim seiseki As Short, rank As Short, chikoku As Short
@@ -586,10 +581,9 @@ Partial Public Class kHyoutei2
 
         r = RecConv(r, Gakunen - 1)
 
-        If r <= 0 Then
-            LoadOK = True
-            Exit Sub
-        End If
+        If r <= 0 Then Exit Sub
+        ' LoadOK stays False until the handler ends, which blocks the writes this handler causes itself.
+        LoadOK = False
 
         zx = e.ColumnIndex
         zy = e.RowIndex
