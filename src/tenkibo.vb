@@ -283,14 +283,15 @@ Public Class tenkibo
                             For count = 1 To PageNinzu
                                 ' Page p, slot c maps to Grid1 column (p-1)*PageNinzu+c+1; at 15
                                 ' per page, page 2 slot 1 is column 17, the 16th student. Hidden
-                                ' columns past the last student print as blank slots.
-                                If Grid1.Columns((pagescount - 1) * PageNinzu + count + 1).Visible Then
+                                ' columns past the last student, and slots past the grid's last
+                                ' column, print as blank slots.
+                                If (pagescount - 1) * PageNinzu + count + 1 < Grid1.ColumnCount AndAlso Grid1.Columns((pagescount - 1) * PageNinzu + count + 1).Visible Then
                                     prGrid.Columns(count + 1).HeaderText = Grid1.Columns((pagescount - 1) * PageNinzu + count + 1).HeaderText
                                 Else
                                     prGrid.Columns(count + 1).HeaderText = ""
                                 End If
                                 For i1 = 1 To Grid1.Rows.Count
-                                    If Grid1.Columns((pagescount - 1) * PageNinzu + count + 1).Visible Then
+                                    If (pagescount - 1) * PageNinzu + count + 1 < Grid1.ColumnCount AndAlso Grid1.Columns((pagescount - 1) * PageNinzu + count + 1).Visible Then
                                         prGrid.Item(count + 1, i1 - 1).Value = Grid1.Item((pagescount - 1) * PageNinzu + count + 1, i1 - 1).Value
                                     Else
                                         prGrid.Item(count + 1, i1 - 1).Value = ""

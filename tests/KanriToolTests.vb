@@ -287,6 +287,27 @@ Public Class KanriToolTests
     End Sub
 
     <Fact>
+    Public Sub TenkiboPrintsAClassOf40At19APageOnThreePages()
+        School.Use()
+        Dim d = School.Root & "t40\"
+        School.MakeKanri(d, 45, 1, 40)
+        SeitoDrv = d : ClassMax = 1 : KanriTrs() : GetRecord()
+        Dim pc As New Drawing.Printing.PreviewPrintController
+        Using a As New Answer
+            Dim t As New tenkibo
+            t.Show()
+            t.ComboBox2.SelectedIndex = 14                  ' 19 a page
+            t.PrintDocument1.PrintController = pc
+            a.OnDialog("PrtOption") = Sub(f) CType(f, PrtOption).Button1.PerformClick()
+            ' page 3's slots past the grid's 52 columns threw
+            t.ToolBarPrint.PerformClick()
+            Assert.StartsWith(" 40", t.prGrid.Columns(3).HeaderText)
+            Assert.Equal("", t.prGrid.Columns(4).HeaderText)
+            t.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CommentFromTheCardSavesTheRemarkOfTheYear()
         School.KanriTool()
         Dim c = Global.Norrerex.My.MyProject.Forms.Card

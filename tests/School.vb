@@ -145,7 +145,7 @@ Friend Module School
     End Sub
 
     ''' <summary>データファイル新規作成, tab 管理ファイル: the controls filled and Button2 pressed.</summary>
-    Public Sub MakeKanri(folder As String, kaisei As Integer, classes As Integer)
+    Public Sub MakeKanri(folder As String, kaisei As Integer, classes As Integer, Optional seats As Integer = 30)
         SeitoDrv = "" : SeisekiDrv = "" : Flag = 1
         Using a As New Answer
             Dim f As New makeFile
@@ -153,7 +153,7 @@ Friend Module School
             f.TextBox1.Text = folder
             f.TextBox2.Text = CStr(kaisei)
             f.ComboBox1.SelectedIndex = classes - 1
-            f.ComboBox3.SelectedIndex = 0
+            f.ComboBox3.SelectedIndex = seats - 30
             f.ComboBox4.SelectedIndex = 1
             f.txtInto.Text = "2024/4/8"
             f.txtGrad.Text = "2027/3/1"
