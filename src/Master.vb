@@ -517,8 +517,8 @@ Partial Public Class Master
                             Next
                             ' Searches for the first empty record, one with no number in this
                             ' grade, no sex and a blank name. The search starts at an offset of 50
-                            ' records per class before the selected class.
-                            For ix = (ComboBox2.SelectedIndex - 1) * 50 + 1 To MaxNinzu
+                            ' records per class before the selected class, or at record 1 for 全体.
+                            For ix = Math.Max(1, (ComboBox2.SelectedIndex - 1) * 50 + 1) To MaxNinzu
                                 FileGet(1, f1, ix)
                                 SeitoData = CType(f1, seito)
                                 If SeitoData.GakuNo(Gaku - 1) = 0 And SeitoData.sex = 0 And TextUp(SeitoData.Seito) = "" Then
@@ -774,6 +774,7 @@ Partial Public Class Master
 
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As System.EventArgs) Handles DataGridView1.SelectionChanged
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         LinkLabel1.Text = CStr(DataGridView1.Item(2, DataGridView1.CurrentCell.RowIndex).Value)
     End Sub
 
@@ -1113,6 +1114,7 @@ Partial Public Class Master
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         Dim ix As Integer, iy As Integer
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         ix = DataGridView1.CurrentCell.ColumnIndex
         iy = DataGridView1.CurrentCell.RowIndex
         Select Case e.KeyData

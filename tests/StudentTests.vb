@@ -17,6 +17,24 @@ Public Class StudentTests
     End Sub
 
     <Fact>
+    Public Sub MasterNumbersARowAddedUnder全体AndTakesKeysInAnEmptyYear()
+        School.Use()
+        Dim d = School.Root & "m1\"
+        School.MakeKanri(d, 45, 1)
+        SeitoDrv = d : ClassMax = 1 : KanriTrs() : GetRecord()
+        Dim m As New Master
+        m.Show()
+        m.ComboBox2.SelectedIndex = 0                       ' 全体
+        Dim r = m.DataGridView1.Rows.Add()
+        ' the search for a free record began at record -49
+        m.DataGridView1(1, r).Value = "131"
+        Assert.Equal(31, RecConv(131, 0))
+        m.ComboBox1.SelectedIndex = 1                       ' 2年: nobody, no current cell
+        School.Raise(m.DataGridView1, "OnKeyDown", New KeyEventArgs(Keys.A))
+        m.Close()
+    End Sub
+
+    <Fact>
     Public Sub CardSavesATickedRemarkOnTheStudentShown()
         School.KanriTool()
         Dim c As New Card
