@@ -474,9 +474,9 @@ Partial Public Class Card
             D = e.RowIndex
             DrvName = DataGridView1(2, D).Value
             If DrvName <> "" Then
-                ' InputBox returns "" on Cancel, and that empty text is saved too, which clears
-                ' the note.
+                ' InputBox returns "" on Cancel, so empty text saves nothing and the note stays.
                 temp = InputBox("【" & DrvName & "】の備考を登録して下さい。", "備考登録", DataGridView1(10, D).Value)
+                If temp = "" Then Exit Sub
                 txtFileSave(SeitoDrv & SeitoData.ID & DrvName & ".DAT", temp)
                 DataGridView1(10, D).Value = temp
             End If

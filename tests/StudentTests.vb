@@ -60,6 +60,31 @@ Public Class StudentTests
         Assert.Equal("青木　一郎", TextUp(School.Read(Of seito)(nm, 1).Seito))
     End Sub
 
+    <Fact>
+    Public Sub CardKeepsASubjectsNoteWhenItsEntryIsCancelled()
+        School.KanriTool()
+        Dim c As New Card
+        c.Show()
+        Using a As New Answer
+            For Each r In {DialogResult.OK, DialogResult.Cancel}
+                a.OnDialog("") = Sub(f)
+                                     f.Controls.OfType(Of TextBox).Single.Text = "補習を受けた"
+                                     f.DialogResult = r
+                                 End Sub
+                School.Raise(c.DataGridView1, "OnCellDoubleClick", New DataGridViewCellEventArgs(10, 0))
+            Next
+        End Using
+        Dim note = School.Kanri & School.Read(Of seito)(School.Kanri & "NAME", 1).ID & "現代の国語.DAT"
+        Try
+            ' Cancel saved an empty note over it
+            Assert.Equal("補習を受けた", CStr(c.DataGridView1(10, 0).Value))
+            Assert.Equal("補習を受けた", txtFileOpen(note))
+        Finally
+            c.Close()
+            File.Delete(note)
+        End Try
+    End Sub
+
     ''' <summary>Answers fileIO with a file name, as the user types it and presses the button.</summary>
     Friend Shared Sub PickFile(a As Answer, name As String)
         a.OnDialog("fileIO") = Sub(f)
