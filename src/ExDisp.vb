@@ -239,8 +239,9 @@ Public Class ExDisp
     End Sub
 
     Private Sub uGrid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles uGrid.CellClick
-        ' Clicking the NO column selects the row's seven input cells for copy or cut.
-        If e.ColumnIndex = 0 Then
+        ' Clicking the NO column selects the row's seven input cells for copy or cut; its header
+        ' selects nothing.
+        If e.ColumnIndex = 0 And e.RowIndex >= 0 Then
             Dim i, j As Integer
             i = e.RowIndex
             For j = 1 To 7
