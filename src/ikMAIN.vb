@@ -73,7 +73,7 @@ Public Class ikMAIN
     End Sub
 
     ''' <summary>
-    ''' The Tag holds the label's index, which is kept for the click and leave handlers.
+    ''' The Tag holds the label's index, which is kept for the leave handler.
     ''' </summary>
     Private Sub LL_MouseHover(ByVal sender As Object, ByVal e As EventArgs)
         Dim myLinkLabel As New LinkLabel
@@ -85,7 +85,7 @@ Public Class ikMAIN
     End Sub
 
     ''' <summary>
-    ''' Restores the label last hovered, found through ExeIndex.
+    ''' Restores the label last hovered or clicked, found through ExeIndex.
     ''' </summary>
     Private Sub LL_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
         LL(ExeIndex).BackColor = Color.Transparent
@@ -94,9 +94,10 @@ Public Class ikMAIN
 
     ''' <summary>
     ''' Every click resets the print and absence settings below, so each tool starts from these
-    ''' values whatever the previous tool changed.
+    ''' values whatever the previous tool changed. The clicked label's Tag picks the tool.
     ''' </summary>
     Private Sub LL_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ExeIndex = sender.Tag
         TitleFontSize = 12
         NewSize = 10
         PrtFont = New System.Drawing.Font("ＭＳ 明朝", 10, FontStyle.Regular)
@@ -303,7 +304,7 @@ Public Class ikMAIN
                         Case 21
                             ' Slots from 19 up hold 小テスト and the term entries set in TestOpen, so
                             ' the exam tool restarts at slot 1 when TestC points there.
-                            If TestC >= 20 Then TestC = 1
+                            If TestC >= 19 Then TestC = 1
                             kousatest.ShowDialog()
                         Case 22
                             ' Slot 19 is "小テスト" in TestOpen.
@@ -372,12 +373,13 @@ Public Class ikMAIN
     End Sub
 
     ''' <summary>
-    ''' Runs each time the window regains focus. It restores Gakunen and reloads TextBox1 and scOrg
-    ''' for the selected day from ht.
+    ''' Runs each time the window regains focus. It restores Gakunen, saves the day's edits and
+    ''' reloads TextBox1 and scOrg for the selected day from ht.
     ''' </summary>
     Private Sub ikMAIN_Activated(ByVal sender As System.Object, _
                 ByVal e As System.EventArgs) Handles MyBase.Activated
         Gakunen = GakuOrg
+        SaveSC()
         PicupFromTable()
     End Sub
 

@@ -30,6 +30,40 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub MainWindowOpensTheClickedToolAndKeepsTheDaysText()
+        School.Use()
+        Dim m As New ikMAIN
+        m.Show()
+        m.TextBox1.Text = "遠足"
+        Dim ll = CType(GetType(ikMAIN).GetField("LL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m), LinkLabel())
+        Dim shown As New List(Of String)
+        Using a As New Answer
+            Dim read As Action(Of Form) = Nothing
+            read = Sub(f)
+                       Dim k = CType(f, kousatest)
+                       If k.ComboBox9.SelectedIndex < 0 Then         ' Load (its DoEvents lets this timer in) still runs
+                           a.OnDialog("kousatest") = read
+                       Else
+                           shown.Add(k.kousaList.Text)
+                           k.Close()
+                       End If
+                   End Sub
+            ' 小テスト処理, then 考査別処理, each clicked with no hover before it
+            For Each n In {22, 21}
+                a.OnDialog("kousatest") = read
+                School.Raise(ll(n), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(ll(n).Links(0)))
+            Next
+        End Using
+        ' the exam tool opened on the short test's slot 19
+        Assert.Equal({"小テスト", "１学期中間考査"}, shown)
+        ' coming back to the window reloaded the day's text unsaved
+        School.Raise(m, "OnActivated", EventArgs.Empty)
+        Assert.Equal("遠足", m.TextBox1.Text)
+        m.TextBox1.Text = ""
+        School.Raise(m, "OnActivated", EventArgs.Empty)
+    End Sub
+
+    <Fact>
     Public Sub MakeFileBuildsTheManagementAndGradeFiles()
         School.GradeTool()
         ' 2 classes of 50 records; seats up to the enrolment of 30 have a number
